@@ -1,0 +1,52 @@
+Partial Class FormePiece
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _frmPrin_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _frmPrin_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents PanelD3D As System.Windows.Forms.Panel
+    Friend WithEvents GroupResultats As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraTabControl1 As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents UltraTabSharedControlsPage1 As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents UltraTabPageControl1 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents surfacePlancher As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents surfacePlafond As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents surfaceMurs As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents perimetre As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel5 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraTabPageControl2 As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents PlusAjuPlafond As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PlusAjuPlancher As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PlusAjuMurs As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents MoinsAjuMurs As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PlusAjuPerimetre As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents MoinsAjuPlancher As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents MoinsAjuPlafond As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents MoinsAjuPerimetre As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ZoomInBouton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents ZoomOutBouton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanUpBouton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanLeftBouton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanRightBouton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanDownBouton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents CancelDernierMur As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents PanelBas As System.Windows.Forms.Panel
+    Friend WithEvents Splitter1 As System.Windows.Forms.Splitter
+    Friend WithEvents MursTableau As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents MursData As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents Locks As System.Windows.Forms.ImageList
+    Friend WithEvents UltraLabel1 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents PlafondComplet As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents PlancherComplet As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents SelectionGrp As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents UltraGroupBox3 As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents CheckPlancher As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents CheckPlafond As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SelectionSurface As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents SetLieuSurface As Infragistics.Win.Misc.UltraButton
+End Class

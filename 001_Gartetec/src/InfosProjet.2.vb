@@ -1,0 +1,17 @@
+Imports System.Data.SqlClient
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win
+Imports Infragistics.Win.Misc
+Imports Infragistics.Win.UltraWinEditors
+Imports Infragistics.Win.UltraWinToolbars
+Imports Infragistics.Win.UltraWinDataSource
+Imports Infragistics.Win.UltraWinTree
+Imports Infragistics.Win.UltraWinTabControl
+Partial Public Class InfosProjet
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows Form Designer generated code "
+
+#End Region
+
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class ProprietesBase
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,51 @@
+Partial Public Class ProprietesBase
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TypeCouts As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents TypeCoutsCombo As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents UnitesCombo As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents TypeActivitesCombo As Infragistics.Win.UltraWinGrid.UltraCombo
+    Friend WithEvents TypeActivites As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents TableauActivites As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents UltraScrollBar1 As Infragistics.Win.UltraWinScrollBar.UltraScrollBar
+    Friend WithEvents detailsActivitesGrp As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents listeActivitesGrp As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents DataCouts As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents DataActivites As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents FlowLayoutPanel As Infragistics.Win.Misc.UltraFlowLayoutManager
+    Friend WithEvents Panel1 As System.Windows.Forms.FlowLayoutPanel
+    Friend WithEvents DataAutresLieux As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents totalCouts As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TotalCoutsLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents nomItemText As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents SupprActivite As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents AjoutActivite As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents SupprCout As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents TransferButton As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents DescriptionLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents DataCategories As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents CheckVolume As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents STCheck As Infragistics.Win.UltraWinEditors.UltraCheckEditor
+    Friend WithEvents totalCoutsFiltered As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraToolTipManager1 As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+    Friend WithEvents EntreeCodeText As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents UltraLabel7 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents CalcuImages As System.Windows.Forms.ImageList
+    Friend WithEvents UltraLabel6 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents DataCoutsTemp As Infragistics.Win.UltraWinDataSource.UltraDataSource
+    Friend WithEvents UltraLabel8 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel9 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel10 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents TempsQuantite As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TempsUnites2 As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TempsNbHeures As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TempsNbHeuresParUni As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents AjoutActiviteVierge As Infragistics.Win.Misc.UltraButton
+    Friend WithEvents schemaGrp As Infragistics.Win.Misc.UltraExpandableGroupBox
+    Friend WithEvents UltraExpandableGroupBoxPanel1 As Infragistics.Win.Misc.UltraExpandableGroupBoxPanel
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+End Class
