@@ -1334,7 +1334,7 @@ Public Class AccesItems
 
                 dbcmd.ExecuteNonQuery()
             Catch ex As Exception
-                System.Windows.MessageBox.Show("erreur " + ex.Message)
+                MessageBox.Show("erreur " + ex.Message)
             End Try
 
             ' insère les coûts de l'item

@@ -3,11 +3,6 @@ Imports Infragistics.Win.UltraWinGrid
 Partial Public Class AjoutItem2
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' This draw filter carries the drop target and its above/below flag from DragOver to DragDrop,
-    ''' and both category grids share it.
-    ''' </summary>
-    Private Property UltraGrid_DropHightLight_DrawFilter As UltraGrid_DropHightLight_DrawFilter_Class
 
     '/////////////////////////////////////////LISTE DE COUTS//////////////////////////////////////////////////
 

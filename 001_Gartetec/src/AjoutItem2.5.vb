@@ -1,9 +1,7 @@
 Partial Public Class AjoutItem2
     Inherits System.Windows.Forms.Form
 
-    Public nomItemChoisi, noItemChoisi, fournitUnitesChoisi, _
-        nomCategChoisi, nomSousCategChoisi, typeActivitesChoisi, _
-        tempsUnitesChoisi As String
+    Public nomItemChoisi As String
 
     Private Sub ChoisirPorteFen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChoisirPorteFen.Click
         If ItemsList.Selected.Rows.Count > 0 Then

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Holds no members, so nothing in this class runs or stores state.
 ''' </summary>
-Friend Class Application
+Friend Class ApplicationVide
 
 End Class

@@ -2,7 +2,6 @@ Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win
 Imports Infragistics.Win.UltraWinDataSource
 Imports Infragistics.Win.Misc
-Imports System.Windows
 
 Public Class ChangeCoutUni
 	Public facade As FacadeControleur

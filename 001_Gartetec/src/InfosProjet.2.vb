@@ -12,6 +12,17 @@ Partial Public Class InfosProjet
 
 #Region " Windows Form Designer generated code "
 
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
 #End Region
 
 End Class

@@ -288,7 +288,7 @@ Public Class Licence
             If licenceStr.StartsWith("terminate") Then
                 IO.File.Delete(licenceFilename)
                 MessageBox.Show("La licence que vous utilisez a été désactivée")
-                Windows.Application.Current.Shutdown()
+                Application.Exit()
             ElseIf licenceStr.StartsWith("Erreur") Then
                 erreur = licenceStr
             ElseIf licenceStr.StartsWith("<licence>") Then

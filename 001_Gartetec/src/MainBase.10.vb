@@ -540,10 +540,7 @@ Partial Public Class MainBase
                 changeCoutUni.ShowDialog()
 
             Case "Ajuster les coûts en général..."
-                Dim changeCoutGen As New ChangeCoutGen
-                changeCoutGen.facade = facade
-                changeCoutGen.fenetrePrin = Me
-                changeCoutGen.ShowDialog()
+                ouvrirChangeCoutGen()
 
             Case "Facturation"
                 Dim facturation As New Facturation
@@ -575,5 +572,16 @@ Partial Public Class MainBase
         End Select
     End Sub
 #End Region
+
+    ''' <summary>
+    ''' ChangeCoutGen is a WPF window: kept out of the ToolClick handler, since Mono refuses a whole
+    ''' method that names a WPF type.
+    ''' </summary>
+    Private Sub ouvrirChangeCoutGen()
+        Dim changeCoutGen As New ChangeCoutGen
+        changeCoutGen.facade = facade
+        changeCoutGen.fenetrePrin = Me
+        changeCoutGen.ShowDialog()
+    End Sub
 
 End Class

@@ -24,37 +24,6 @@ Imports Infragistics.Win.UltraWinStatusBar
 Partial Public Class MainBase
 	Inherits Form
 
-    Friend facade As FacadeControleur
-    'Flag utilisé pour savoir quand il faut recalculer les 
-    'items utilisés dans une pièce (pour speed up)
-    Public nouvelleRecherche As Boolean
-    Public nouvelleRechercheQte As Boolean
-
-#Region "Ouverture des fenêtres"
-    Public fenetreAjoutItem As AjoutItem2
-#End Region
-
-    'Autres
-    Public profitValeurDec As Double
-    Public fraisValeurDec As Double
-    Public adminValeurDec As Double
-    Public taxesValeurDec As Double
-
-    Public taxesSansMDValeurDec As Double
-
-    Public pourcentProfit As Double
-    Public pourcentFrais As Double
-    Public pourcentAdmin As Double
-    Public pourcentTaxes As Double
-    Public pourcentDepr As Double
-    Public includeFeesInUnitCost As Boolean
-
-    Friend WithEvents fraisValeur As System.Windows.Forms.Label
-    Friend WithEvents profitValeur As System.Windows.Forms.Label
-    Friend WithEvents adminValeur As System.Windows.Forms.Label
-    Friend WithEvents ModeSuppression As System.Windows.Forms.Label
-    Friend WithEvents UltraToolbarsManager1 As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
-    Friend WithEvents UltraStatusBar1 As Infragistics.Win.UltraWinStatusBar.UltraStatusBar
 
     'Verifie si l'utilisateur veut enregistrer le projet avant d'effectuer une action
     Public Function demanderPourSauver() As Boolean
@@ -214,7 +183,6 @@ Partial Public Class MainBase
     End Sub
 
 #Region "Mise à jour des pourcentages"
-    Friend WithEvents PourcentFraisCombo As UltraTextEditor
     Friend Sub PourcentFraisCombo_EditorSpinButtonClick(sender As System.Object, e As SpinButtonClickEventArgs) Handles PourcentFraisCombo.EditorSpinButtonClick
         ' The text is reset from the field first, which discards any unvalidated text. The spin
         ' keeps values between 0 and 99.
@@ -250,7 +218,6 @@ Partial Public Class MainBase
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Friend WithEvents PourcentProfitCombo As UltraTextEditor
     ''' <summary>
     ''' The same pattern as the frais handlers, applied to pourcentProfit.
     ''' </summary>
@@ -281,7 +248,6 @@ Partial Public Class MainBase
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Friend WithEvents PourcentAdminCombo As UltraTextEditor
     ''' <summary>
     ''' The same pattern as the frais handlers, applied to pourcentAdmin.
     ''' </summary>
@@ -311,7 +277,6 @@ Partial Public Class MainBase
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Friend WithEvents PourcentDeprCombo As UltraTextEditor
     ''' <summary>
     ''' The same pattern as the frais handlers, applied to pourcentDepr, which is the discount in
     ''' the totals.
@@ -342,12 +307,10 @@ Partial Public Class MainBase
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
     End Sub
-    Friend WithEvents TaxesMDCombo As Infragistics.Win.UltraWinGrid.UltraCombo
 #End Region
 
 #Region "Events utilisés dans catalogue.vb"
 
-    Friend WithEvents SupprimerItem As Infragistics.Win.Misc.UltraButton
     Friend Sub SupprimerItem_Click(sender As System.Object, e As System.EventArgs) Handles SupprimerItem.Click
         ' A new Appearance replaces the old one, so the image must be set again on every click.
         Dim appearanceButton As New Infragistics.Win.Appearance
@@ -373,7 +336,6 @@ Partial Public Class MainBase
         fenetreAjoutItem.Show()
 
     End Sub
-    Friend WithEvents ItemsBar As System.Windows.Forms.Panel
     'Event pour permettre au groupes contenant les items de
     'prendre tous l'espace disponible dans l'ultratabcontrol
     Public Sub ItemsBar_Resize(sender As System.Object, e As System.EventArgs) Handles ItemsBar.Resize
@@ -387,7 +349,6 @@ Partial Public Class MainBase
             ListeItems.Size = New Size(ItemsBar.Size.Width, ItemsBar.Size.Height - 24)
         End If
     End Sub
-    Friend WithEvents ListeItemsTabs As Infragistics.Win.UltraWinTabControl.UltraTabControl
     'Event pour que les groupes dans ListeItems suivent
     'le Tab sélectionné  
     Friend Sub ListeItemsTabs_SelectedTabChanged(sender As System.Object, e As Infragistics.Win.UltraWinTabControl.SelectedTabChangedEventArgs) Handles ListeItemsTabs.SelectedTabChanged
@@ -398,10 +359,6 @@ Partial Public Class MainBase
             ListeItems.Refresh()
         End If
     End Sub
-    Friend WithEvents Cancel As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents OK As Infragistics.Win.Misc.UltraButton
-    Friend WithEvents Pieces As Infragistics.Win.UltraWinTree.UltraTree
-    Friend WithEvents ListeItems As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBar
 
 #End Region
 
@@ -526,6 +483,5 @@ Partial Public Class MainBase
         UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled = True
     End Sub
 
-	Friend WithEvents UltraTree_DropHightLight_DrawFilter As UltraTree_DropHightLight_DrawFilter_Class
 
 End Class

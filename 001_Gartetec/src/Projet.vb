@@ -98,7 +98,7 @@ Partial Public Class Projet
         Else
             ' When nothing is found, key keeps the value it was given, and the row below is still
             ' inserted with it.
-            System.Windows.MessageBox.Show("Erreur ajouterNoeud")
+            MessageBox.Show("Erreur ajouterNoeud")
         End If
 
         Resultats.Close()

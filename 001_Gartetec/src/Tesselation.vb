@@ -194,7 +194,7 @@ Public Class Tesselation
             If (tempPTR.ToInt32 <> 0) Then
                 Marshal.Copy(vertex_data((j)), tempArrayVertex(j), 0, 6)
             Else
-                System.Windows.MessageBox.Show("Erreur marshalcopy")
+                MessageBox.Show("Erreur marshalcopy")
             End If
         Next
 
