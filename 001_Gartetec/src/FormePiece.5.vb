@@ -48,7 +48,7 @@ Partial Public Class FormePiece
             If Not ActiveCell.Column.Key = "Nom" Then
                 ' Every column except Nom is validated; an invalid value is put back to its value
                 ' before the edit.
-                If Not ValideEditor(ActiveCell) Then
+                If Not ValideEntree.ValideEditor(ActiveCell) Then
                     MessageBox.Show("La longueur entrée n'est pas valide", "Erreur")
                     ActiveCell.Value = ActiveCell.OriginalValue
                 End If

@@ -82,7 +82,7 @@ Partial Public Class Images
         Dim newimage As System.Drawing.Image
         If iDatOb.GetDataPresent(DataFormats.Bitmap) Then
             Dim dialog As New GerImage 'Collage du contenu du presse-papier
-            If dialog.ShowDialog() Then
+            If dialog.ShowDialog() = DialogResult.OK Then
                 ' A row with placeholder pictures is added first so AddImage can target the last
                 ' grid row. If loading fails, that row keeps the placeholders.
                 listeImages.Rows.Add(New Object() {New Drawing.Bitmap(currentDirectory & "\templates\aucunephotosmall.jpg"), New Drawing.Bitmap(currentDirectory & "\templates\aucunephotobig.jpg"), description})
@@ -116,6 +116,13 @@ Partial Public Class Images
         End If
     End Sub
 
+
+    ''' <summary>
+    ''' The camera's storage shows in the file dialog, where its photos are picked like any others.
+    ''' </summary>
+    Private Sub TransfererPhotos_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
+        GetImagesFromFileDialog("Description")
+    End Sub
 
     Private Sub GetImagesFromFileDialog(ByVal description As String)
         Dim newimage As System.Drawing.Image

@@ -49,7 +49,7 @@ Partial Public Class MainBase
                 nomFichierGlob = "Sans titre"
                 pathFichierGlob = Nothing
 
-                ensureCompat("Projet", "")
+                Compatibility.ensureCompat("Projet", "")
 
                 montrerOutils()
             End If
@@ -113,7 +113,7 @@ Partial Public Class MainBase
                             Me.Text = Me.Text + " version d'essai"
                         End If
                         pb.UltraProgressBar1.Value = 12
-                        ensureCompat("Projet", "")
+                        Compatibility.ensureCompat("Projet", "")
                         montrerOutils()
                         pb.UltraProgressBar1.Value = 83
 
@@ -195,7 +195,7 @@ Partial Public Class MainBase
                     Me.Text = Me.Text + " version d'essai"
                 End If
                 pb.UltraProgressBar1.Value = 12
-                ensureCompat("Projet", "")
+                Compatibility.ensureCompat("Projet", "")
                 montrerOutils()
                 pb.UltraProgressBar1.Value = 82
 
@@ -352,7 +352,7 @@ Partial Public Class MainBase
             Me.Text = Me.Text + " version d'essai"
         End If
         nomFichierGlob = "Sans titre"
-        ensureCompat("Projet", "")
+        Compatibility.ensureCompat("Projet", "")
         montrerOutils()
         facade.getAutresProprietes(pourcentProfit, pourcentAdmin, pourcentTaxes, pourcentDepr, pourcentFrais, TaxesMDCombo.Value, includeFeesInUnitCost)
         PourcentProfitCombo.Value = pourcentProfit.ToString + " %"
