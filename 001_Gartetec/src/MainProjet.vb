@@ -80,7 +80,12 @@ Partial Public Class MainProjet
     ''' </summary>
     Public Function GetShortPathName(ByVal strPath As String, Optional ByVal enumDirectoryPathLength As DirectoryPathLength = DirectoryPathLength.WindowsXP) As String
         Dim BufferStringBuilder As New System.Text.StringBuilder(CInt(enumDirectoryPathLength))
-        GetShortPathName(strPath, BufferStringBuilder, enumDirectoryPathLength)
+        Try
+            GetShortPathName(strPath, BufferStringBuilder, enumDirectoryPathLength)
+        Catch ex As DllNotFoundException
+            ' No kernel32 off Windows: the long path stands for its short form.
+            Return strPath
+        End Try
         Return BufferStringBuilder.ToString
     End Function  'Utilizando a API GetShortPathName
 
