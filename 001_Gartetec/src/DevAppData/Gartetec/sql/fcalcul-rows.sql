@@ -1,0 +1,15 @@
+-- Rows of db/fcalcul.bdf (the calculation sheets), run after projet.sql: the root and the user's sheets node, and one row
+-- each of InfosGenerales, AutresProprietes and AttributsProjet.
+INSERT INTO PiecesEtNiveaux (NoPiece, Nom, NoParent, Type, OrdreHierarch, Ancetres, Couleur, CoutNoeud, CoutEnfants,
+  CoutNoeudMat, CoutNoeudMD, CoutNoeudDiv, CoutEnfantsMat, CoutEnfantsMD, CoutEnfantsDiv, SurfaceCalculeeEnfants,
+  ContientAppart, ModeGraphique, HauteurGraphique, MursIntGraphique, MursIsol, MursInsono)
+  VALUES (0, 'Feuilles de calcul', -1, 'Projet', 0, '', 'Jaune', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, -1, 8, 0, 0, 0);
+INSERT INTO PiecesEtNiveaux (NoPiece, Nom, NoParent, Type, OrdreHierarch, Ancetres, Couleur, CoutNoeud, CoutEnfants,
+  CoutNoeudMat, CoutNoeudMD, CoutNoeudDiv, CoutEnfantsMat, CoutEnfantsMD, CoutEnfantsDiv, SurfaceCalculeeEnfants,
+  ContientAppart, ModeGraphique, HauteurGraphique, MursIntGraphique, MursIsol, MursInsono)
+  VALUES (1, 'Feuilles Usager', 0, 'Bâtiment', 1, '', 'Jaune', 0, 0, 0, 0, 0, 0, 0, 0, 0, 0, -1, 8, 0, 0, 0);
+INSERT INTO ResultatsEtAjustements VALUES (0, 0, 0, 0, 0, 0, 0, 0, 0, 0);
+INSERT INTO ResultatsEtAjustements VALUES (1, 0, 0, 0, 0, 0, 0, 0, 0, 0);
+INSERT INTO InfosGenerales VALUES ('', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', '', NULL);
+INSERT INTO AutresProprietes VALUES (0, 0, 0, 0, 14.975, 5, 9.975, 0, '', '', -1, 0, 50, 0, '');
+INSERT INTO AttributsProjet VALUES (0, '');

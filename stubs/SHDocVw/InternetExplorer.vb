@@ -1,0 +1,18 @@
+' Stands in for SHDocVw (a web browser's automation object, not to be had here): the page opens in the system's
+' own browser.
+
+Namespace SHDocVw
+
+    ''' <summary>A browser window: Navigate hands the URL to the system, which opens it in its browser.</summary>
+    Public Class InternetExplorer
+
+        Public Property Visible As Boolean
+
+        ''' <summary>Opens <paramref name="URL"/>; the other arguments of the browser's own call are not used.</summary>
+        Public Sub Navigate(URL As String, Optional Flags As Object = Nothing, Optional TargetFrameName As Object = Nothing,
+                            Optional PostData As Object = Nothing, Optional Headers As Object = Nothing)
+            Process.Start(New ProcessStartInfo(URL) With {.UseShellExecute = True})?.Dispose()
+        End Sub
+    End Class
+
+End Namespace
