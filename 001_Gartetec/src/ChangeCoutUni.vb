@@ -128,7 +128,7 @@ Public Class ChangeCoutUni
 
 
 	Private Sub NouveauTaux_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NouveauTaux.KeyDown
-		If e.KeyCode = Forms.Keys.Enter Then
+		If e.KeyCode = Keys.Enter Then
 			' Enter leaves edit mode, so BeforeExitEditMode validation runs.
 			NouveauTaux.Editor.ExitEditMode(False, True)
 		End If

@@ -797,21 +797,21 @@ Public Class FacadeControleur
 
     Public Sub getItemsComplets(ByVal listeCompleteRows As Infragistics.Win.UltraWinDataSource.UltraDataRowsCollection, _
                                 ByVal typeDonnees As String, _
-                                ByVal noParent As String, ByVal noGrandParent As String)
+                                Optional ByVal noParent As String = "", Optional ByVal noGrandParent As String = "")
         bdItems.getItemsComplets(listeCompleteRows, typeDonnees, noParent, noGrandParent)
     End Sub
 
     Public Sub ajouteItemComplet(ByVal typeDonnees As String, ByVal numero As String, _
-                     ByVal ordre As Integer, ByVal noParent As String, ByVal noGrandParent As String)
+                     ByVal ordre As Integer, Optional ByVal noParent As String = "", Optional ByVal noGrandParent As String = "")
 
         bdItems.ajouteItemComplet(typeDonnees, numero, ordre, noParent, noGrandParent)
     End Sub
 
-    Public Sub supprItemComplet(ByVal numero As String, ByVal typeDonnees As String, ByVal noParent As String, ByVal noGrandParent As String)
+    Public Sub supprItemComplet(ByVal numero As String, ByVal typeDonnees As String, Optional ByVal noParent As String = "", Optional ByVal noGrandParent As String = "")
         bdItems.supprItemComplet(numero, typeDonnees, noParent, noGrandParent)
     End Sub
 
-    Public Sub modifierItemComplet(ByVal numero As String, ByVal nom As String, ByVal typeDonnees As String, ByVal noParent As String, ByVal noGrandParent As String)
+    Public Sub modifierItemComplet(ByVal numero As String, ByVal nom As String, ByVal typeDonnees As String, Optional ByVal noParent As String = "", Optional ByVal noGrandParent As String = "")
         bdItems.modifierItemComplet(numero, nom, typeDonnees, noParent, noGrandParent)
     End Sub
 
@@ -1165,7 +1165,7 @@ Public Class FacadeControleur
         projetCourant.supprItemBarre(ListeItemsTabs, ListeItems, itemKey)
     End Sub
 
-    Public Sub modifierOrdreItem(ByVal type As String, ByVal numero As String, ByVal numeroParent As String, ByVal numeroGrandParent As String, ByVal ordre As Integer)
+    Public Sub modifierOrdreItem(ByVal type As String, ByVal numero As String, Optional ByVal numeroParent As String = "", Optional ByVal numeroGrandParent As String = "", Optional ByVal ordre As Integer = 0)
         bdItems.modifierOrdreItem(type, numero, numeroParent, numeroGrandParent, ordre)
     End Sub
 

@@ -211,7 +211,7 @@ Partial Public Class MainBase
         facade.setAutresProprietes(pourcentProfit, pourcentAdmin, pourcentTaxes, pourcentDepr, pourcentFrais, TaxesMDCombo.Value, includeFeesInUnitCost)
         updateStatusBar()
     End Sub
-    Friend Sub PourcentFraisCombo_BeforeExitEditMode(sender As System.Object, e As BeforeExitEditModeEventArgs) Handles PourcentFraisCombo.BeforeExitEditMode
+    Friend Sub PourcentFraisCombo_BeforeExitEditMode(sender As System.Object, e As Infragistics.Win.BeforeExitEditModeEventArgs) Handles PourcentFraisCombo.BeforeExitEditMode
         ' Invalid text only shows the message. Edit mode is not cancelled, and the next step
         ' redisplays whatever pourcentFrais holds.
         If Not ValideEntree.ValidePourcentage(PourcentFraisCombo.Text, pourcentFrais) Then
@@ -243,7 +243,7 @@ Partial Public Class MainBase
         facade.setAutresProprietes(pourcentProfit, pourcentAdmin, pourcentTaxes, pourcentDepr, pourcentFrais, TaxesMDCombo.Value, includeFeesInUnitCost)
         updateStatusBar()
     End Sub
-    Friend Sub PourcentProfitCombo_BeforeExitEditMode(sender As System.Object, e As BeforeExitEditModeEventArgs) Handles PourcentProfitCombo.BeforeExitEditMode
+    Friend Sub PourcentProfitCombo_BeforeExitEditMode(sender As System.Object, e As Infragistics.Win.BeforeExitEditModeEventArgs) Handles PourcentProfitCombo.BeforeExitEditMode
         If Not ValideEntree.ValidePourcentage(PourcentProfitCombo.Text, pourcentProfit) Then
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
@@ -272,7 +272,7 @@ Partial Public Class MainBase
         facade.setAutresProprietes(pourcentProfit, pourcentAdmin, pourcentTaxes, pourcentDepr, pourcentFrais, TaxesMDCombo.Value, includeFeesInUnitCost)
         updateStatusBar()
     End Sub
-    Friend Sub PourcentAdminCombo_BeforeExitEditMode(sender As System.Object, e As BeforeExitEditModeEventArgs) Handles PourcentAdminCombo.BeforeExitEditMode
+    Friend Sub PourcentAdminCombo_BeforeExitEditMode(sender As System.Object, e As Infragistics.Win.BeforeExitEditModeEventArgs) Handles PourcentAdminCombo.BeforeExitEditMode
         If Not ValideEntree.ValidePourcentage(PourcentAdminCombo.Text, pourcentAdmin) Then
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
@@ -302,7 +302,7 @@ Partial Public Class MainBase
         facade.setAutresProprietes(pourcentProfit, pourcentAdmin, pourcentTaxes, pourcentDepr, pourcentFrais, TaxesMDCombo.Value, includeFeesInUnitCost)
         updateStatusBar()
     End Sub
-    Friend Sub PourcentDeprCombo_BeforeExitEditMode(sender As System.Object, e As BeforeExitEditModeEventArgs) Handles PourcentDeprCombo.BeforeExitEditMode
+    Friend Sub PourcentDeprCombo_BeforeExitEditMode(sender As System.Object, e As Infragistics.Win.BeforeExitEditModeEventArgs) Handles PourcentDeprCombo.BeforeExitEditMode
         If Not ValideEntree.ValidePourcentage(PourcentDeprCombo.Text, pourcentDepr) Then
             MessageBox.Show("Veuillez entrer un nombre entre 0 et 99", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If

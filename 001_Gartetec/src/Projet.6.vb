@@ -194,7 +194,7 @@ Partial Public Class Projet
         End Select
     End Function
 
-    Function rechercheQte(ByVal DescriptionActivite As String, ByVal ComboTypeCout As String, ByVal QteRecherchee, ByVal CoutRecherche, ByRef listeNoeuds As ArrayList) As ArrayList
+    Function rechercheQte(ByVal DescriptionActivite As String, ByVal ComboTypeCout As String, ByVal QteRecherchee As Object, ByVal CoutRecherche As Object, ByRef listeNoeuds As ArrayList) As ArrayList
         rechercheQte = New ArrayList
         For i As Integer = 0 To listeNoeuds.Count - 1
             For j As Integer = 0 To CType(CType(listeNoeuds(i), UltraTreeNode).Tag, Node).Activites.Count - 1
@@ -511,7 +511,7 @@ Partial Public Class Projet
         ANCIENrecherche = dtsResultats
     End Function
 
-    Function ANCIENrechercheQte(ByVal DescriptionActivite As String, ByVal ComboTypeCout As String, ByVal QteRecherchee, ByVal CoutRecherche) As DataSet
+    Function ANCIENrechercheQte(ByVal DescriptionActivite As String, ByVal ComboTypeCout As String, ByVal QteRecherchee As Object, ByVal CoutRecherche As Object) As DataSet
 
         Dim adaRecherche As New SqliteDataAdapter
         Dim commandeTexte As String

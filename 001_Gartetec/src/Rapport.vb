@@ -2,6 +2,7 @@ Imports System.IO
 Imports System.Text
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
+Imports Mono.Data.SqliteClient
 
 
 ''' <summary>
@@ -104,5 +105,113 @@ Public Class Rapport
         Return True
     End Function
 
+
+    ''' <summary>
+    ''' Builds the report of typeRapport from the tables it reads, binds the layout's logo, then
+    ''' writes it to directExportFilename as PDF (direct export) or shows it in the viewer window.
+    ''' Nothing is shown when the layout cannot be loaded: ajusteMiseEnPage has said why.
+    ''' </summary>
+    Public Sub afficherRapport()
+        Dim rapport As ReportDocument
+        Dim tables() As String = {"PiecesEtNiveaux", "Activites", "CoutsActivite", "InfosGenerales", "AutresProprietes"}
+        Dim typeLogo As String = "entete"
+        Dim baseDonnees As String = VarGlob.currentDirectory & "\db\projet.db"
+
+        Select Case typeRapport
+            Case "EvalCouts", "EvalCoutsSansQt", "EvalCoutsSousTotal"
+                rpt = New RptDetails
+                rapport = rpt
+                rapport.SetParameterValue("montrerQte", typeRapport <> "EvalCoutsSansQt")
+                rapport.SetParameterValue("montrerPrix", True)
+                rapport.SetParameterValue("montrerSousTotal", typeRapport = "EvalCoutsSousTotal")
+            Case "EvalCoutsSansCouts"
+                rptSansCouts = New RptDetailsSansCouts
+                rapport = rptSansCouts
+            Case "EvalCoutsSansCoutsNiQt"
+                rptSansCoutsNiQt = New RptDetailsSansCoutsNiQt
+                rapport = rptSansCoutsNiQt
+            Case "CoutPC"
+                rptCoutPC = New RptCoutPC
+                rapport = rptCoutPC
+            Case "Categ", "CategPaquet", "CategResume"
+                rptCategories = New RptCategs
+                rapport = rptCategories
+            Case "CategDivRpt"
+                rptCategsDivs = New RptCategsDivs
+                rapport = rptCategsDivs
+            Case "RptCategsDivsTotauxSeulement"
+                rptCategsDivsTotauxSeulement = New RptCategsDivsTotauxSeulement
+                rapport = rptCategsDivsTotauxSeulement
+            Case "Resume", "ResumeSansDetails", "ResumeContrat"
+                rptResume = New ReportClass With {.ResourceName = typeRapport & ".rpt"}
+                rapport = rptResume
+            Case "RapportNotes"
+                rptNotes = New RptNotes
+                rapport = rptNotes
+                tables = {"PiecesEtNiveaux", "Notes", "InfosGenerales"}
+            Case "Photos"
+                rapport = New RptImages
+                tables = {"PiecesEtNiveaux", "Images", "InfosGenerales"}
+            Case "Page couverture"
+                rptCouv = New RptCouverture
+                rapport = rptCouv
+                tables = {"InfosGenerales", "Contacts"}
+                typeLogo = "couverture"
+            Case "RapportContacts"
+                rapport = New ReportClass With {.ResourceName = "RapportContacts.rpt"}
+                tables = {"InfosGenerales", "Contacts"}
+            Case "Formes"
+                rapport = New ReportClass With {.ResourceName = "Formes.rpt"}
+                tables = {"PiecesEtNiveaux", "ResultatsEtAjustements", "Murs", "Dimensions"}
+            Case "BDItems"
+                rapport = New RptBdItems
+                tables = {"Categories", "SousCategories", "Items", "CoutsItems", "TempsItems"}
+                baseDonnees = VarGlob.currentDirectory & "\db\items.bdi"
+            Case "rtffile"
+                ' A Word file chosen for the combined PDF: its text becomes the report's one table.
+                rapport = New ReportClass With {.ResourceName = Path.GetFileName(rtfFilename)}
+                tables = {}
+                Dim texte As New DataTable("Texte")
+                texte.Columns.Add("Texte")
+                Using rtf As New RichTextBox
+                    rtf.LoadFile(rtfFilename)
+                    For Each ligne As String In rtf.Lines
+                        texte.Rows.Add(ligne)
+                    Next
+                End Using
+                rapport.SetDataSource(texte)
+            Case Else
+                VarGlob.pb.Hide()
+                Exit Sub
+        End Select
+
+        If Not ajusteMiseEnPage(rapport, typeLogo) Then
+            Exit Sub
+        End If
+
+        Dim donnees As New DataSet
+        Dim connexion As New SqliteConnection("URI=file:" & baseDonnees & ",version=3")
+        connexion.Open()
+        For Each table As String In tables
+            Dim adaptateur As New SqliteDataAdapter
+            adaptateur.SelectCommand = connexion.CreateCommand
+            adaptateur.SelectCommand.CommandText = "SELECT * FROM " & table
+            adaptateur.Fill(donnees, table)
+            adaptateur.Dispose()
+        Next
+        connexion.Close()
+        connexion.Dispose()
+        rapport.SetDataSource(donnees)
+        VarGlob.pb.Hide()
+
+        If directExportPdf Then
+            rapport.ExportToDisk(ExportFormatType.PortableDocFormat, directExportFilename)
+            rapport.Close()
+        Else
+            viewerform.CrystalReportViewer1.ReportSource = rapport
+            viewerform.Text = typeRapport
+            viewerform.Show()
+        End If
+    End Sub
 
 End Class

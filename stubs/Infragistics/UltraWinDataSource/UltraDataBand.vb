@@ -32,11 +32,11 @@ Namespace Infragistics.Win.UltraWinDataSource
         End Sub
     End Class
 
-    ''' <summary>A column: its key, the type its values take and the value new rows get.</summary>
+    ''' <summary>A column: its key, the type its values take and the value new rows get (DBNull unless set).</summary>
     Public Class UltraDataColumn
         Public Property Key As String
         Public Property DataType As Type = GetType(String)
-        Public Property DefaultValue As Object
+        Public Property DefaultValue As Object = DBNull.Value
         Public Property Band As UltraDataBand
 
         Public Sub New(key As String)

@@ -104,6 +104,13 @@ Namespace Infragistics.Win.UltraWinDock
             End Set
         End Property
 
+        ''' <summary>The height given to the pane (its share of its area's height).</summary>
+        Friend ReadOnly Property ShareHeight As Integer
+            Get
+                Return MyBase.Size.Height
+            End Get
+        End Property
+
         Public Sub Show()
             Closed = False
         End Sub
@@ -168,7 +175,7 @@ Namespace Infragistics.Win.UltraWinDock
                 Dim thickness = If(shown.Count = 0, TabThickness, If(Tab.Horizontal, Size.Width, Size.Height))
                 If Tab.Horizontal Then Host.Width = thickness Else Host.Height = thickness
             End If
-            Dim total = Math.Max(1, shown.Sum(Function(p) p.Size.Height))
+            Dim total = Math.Max(1, shown.Sum(Function(p) p.ShareHeight))
             Dim room = If(TypeOf Host Is Form, DirectCast(Host, Form).ClientSize.Height, Host.Height)
             For Each pane In Panes.OfType(Of DockableControlPane)()
                 pane.Window.Visible = shown.Contains(pane)
@@ -176,7 +183,7 @@ Namespace Infragistics.Win.UltraWinDock
             ' Brought to the front in turn, so the first docks first (at the top) and the last fills the rest.
             For i = 0 To shown.Count - 1
                 shown(i).Window.Dock = If(i = shown.Count - 1, DockStyle.Fill, DockStyle.Top)
-                If i < shown.Count - 1 Then shown(i).Window.Height = room * shown(i).Size.Height \ total
+                If i < shown.Count - 1 Then shown(i).Window.Height = room * shown(i).ShareHeight \ total
                 shown(i).Window.BringToFront()
             Next
             If shown.Count > 0 AndAlso TypeOf Host Is Form AndAlso Not Host.Visible Then

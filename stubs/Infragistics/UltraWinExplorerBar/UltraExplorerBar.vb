@@ -8,14 +8,13 @@ Namespace Infragistics.Win.UltraWinExplorerBar
     Public Enum ItemDragStyle
         [Default]
         None
-        WithinGroup
         All
     End Enum
 
+    ''' <summary>What a drop does: None refuses it.</summary>
     Public Enum ItemDragAction
         None
         Move
-        Copy
     End Enum
 
     Public Enum ItemHotTrackStyle
@@ -463,7 +462,6 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             Dim item = DraggedItem(e.Data)
             Dim row = RowAt(PointToClient(New Point(e.X, e.Y)))
             If item Is Nothing OrElse row Is Nothing OrElse row.Item3 Is item Then Return
-            If ItemSettings.AllowDragMove = ItemDragStyle.WithinGroup AndAlso row.Item2 IsNot item.Group Then Return
             Dim target = row.Item2.Items
             target.Insert(If(row.Item3 Is Nothing, 0, target.IndexOf(row.Item3)), item)
             RaiseEvent ItemDropped(Me, New ItemDroppedEventArgs(item))

@@ -280,8 +280,10 @@ Namespace Infragistics.Win.UltraWinGrid
         ''' A reference [Key] reads the row's cell; an error result leaves DBNull.
         ''' </summary>
         Private Sub ComputeFormulas()
-            If CalcManager Is Nothing OrElse _computing OrElse Not _bound OrElse _source Is Nothing OrElse Layout.Bands.Count = 0 Then Return
-            Dim band As UltraGridBand = Layout.Bands(0)
+            If CalcManager Is Nothing OrElse _computing OrElse _binding OrElse _source Is Nothing OrElse Layout.BandsSerializer.Count = 0 Then Return
+            Dim band As UltraGridBand = Layout.BandsSerializer(0)
+            If Not band.Columns.Cast(Of UltraGridColumn).Any(Function(c) Not String.IsNullOrEmpty(c.Formula)) Then Return
+            EnsureBound()
             Dim formulas = band.Columns.Cast(Of UltraGridColumn).Where(Function(c) Not String.IsNullOrEmpty(c.Formula) AndAlso c.DataColumn IsNot Nothing).ToList()
             If formulas.Count = 0 Then Return
             _computing = True

@@ -195,9 +195,9 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
-        ''' <summary>Sets the value from an edit (text or value), converting it to the column's type.</summary>
+        ''' <summary>Sets the value from an edit (text or value), converting it to the column's type; an emptied cell gives DBNull.</summary>
         Friend Sub SetFromEditor(edited As Object)
-            If TypeOf edited Is String AndAlso CStr(edited) = "" AndAlso Column.DataType IsNot GetType(String) Then edited = DBNull.Value
+            If TypeOf edited Is String AndAlso CStr(edited) = "" Then edited = DBNull.Value
             If TypeOf edited Is String AndAlso Column.DataType IsNot GetType(String) AndAlso Column.DataType IsNot GetType(Object) Then
                 edited = Convert.ChangeType(edited, Column.DataType, If(Column.FormatInfo, Globalization.CultureInfo.CurrentCulture))
             End If

@@ -20,6 +20,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Private _syncing As Boolean
         Private _pending As Boolean
         Private _cancelling As Boolean
+        Private _painting As Boolean
         Private _editBox As Control
         Private _dragStart As Point?
         Private _dragRaised As Boolean
@@ -252,7 +253,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ''' <summary>Makes the DataGridView's columns and row count follow the layout and the rows shown.</summary>
         Private Sub EnsureView()
-            If Not _pending OrElse Not IsHandleCreated Then Return
+            If Not _pending OrElse Not IsHandleCreated OrElse _painting Then Return
             _pending = False
             _syncing = True
             Try
@@ -416,8 +417,13 @@ Namespace Infragistics.Win.UltraWinGrid
 
         ''' <summary>Lets the draw filter draw over the rows' text elements once the grid is drawn.</summary>
         Protected Overrides Sub OnPaint(e As PaintEventArgs)
-            MyBase.OnPaint(e)
-            If DrawFilter IsNot Nothing Then BuildUIElement().Draw(e.Graphics, DrawFilter)
+            _painting = True
+            Try
+                MyBase.OnPaint(e)
+                If DrawFilter IsNot Nothing Then BuildUIElement().Draw(e.Graphics, DrawFilter)
+            Finally
+                _painting = False
+            End Try
         End Sub
 
         Protected Overrides Sub OnCellMouseClick(e As DataGridViewCellMouseEventArgs)

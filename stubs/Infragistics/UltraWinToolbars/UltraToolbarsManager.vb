@@ -13,15 +13,12 @@ Namespace Infragistics.Win.UltraWinToolbars
     End Enum
 
     Public Enum StateButtonMenuDisplayStyle
-        DisplayCheckmark
+        [Default]
         DisplayToolImage
     End Enum
 
     Public Enum GrabHandleStyle
         [Default]
-        None
-        Standard
-        Office2000
         Etched
     End Enum
 

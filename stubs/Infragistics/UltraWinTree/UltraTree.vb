@@ -12,22 +12,18 @@ Namespace Infragistics.Win.UltraWinTree
         Descending
     End Enum
 
+    ''' <summary>Extended lets Ctrl+click add nodes to the selection.</summary>
     Public Enum SelectType
         [Default]
-        None
-        [Single]
         Extended
     End Enum
 
     Public Enum CellClickAction
         [Default]
-        ActivateNode
         EditCell
     End Enum
 
     Public Enum NodePosition
-        First
-        Last
         Previous
         [Next]
     End Enum
@@ -78,8 +74,29 @@ Namespace Infragistics.Win.UltraWinTree
         ''' it, nodes sort by text, Descending reversing the order.
         ''' </summary>
         Public Property SortComparer As IComparer
+        Private _activeNodeAppearance, _selectedNodeAppearance As AppearanceBase
+
+        ''' <summary>Plain (made when first read): the TreeView shows the active node with its own highlight.</summary>
         Public Property ActiveNodeAppearance As AppearanceBase
+            Get
+                If _activeNodeAppearance Is Nothing Then _activeNodeAppearance = New Appearance
+                Return _activeNodeAppearance
+            End Get
+            Set(value As AppearanceBase)
+                _activeNodeAppearance = value
+            End Set
+        End Property
+
+        ''' <summary>Plain (made when first read), as ActiveNodeAppearance.</summary>
         Public Property SelectedNodeAppearance As AppearanceBase
+            Get
+                If _selectedNodeAppearance Is Nothing Then _selectedNodeAppearance = New Appearance
+                Return _selectedNodeAppearance
+            End Get
+            Set(value As AppearanceBase)
+                _selectedNodeAppearance = value
+            End Set
+        End Property
         Public Property SelectionType As SelectType
         Public Property CellClickAction As CellClickAction
         Public Property ImageSize As Size
@@ -373,7 +390,7 @@ Namespace Infragistics.Win.UltraWinTree
         Public Property Tag As Object
         Public Property DataKey As Object
         ''' <summary>Images shown left of the text: kept for the caller.</summary>
-        Public ReadOnly Property LeftImages As New List(Of Object)
+        Public ReadOnly Property LeftImages As New List(Of Image)
 
         ''' <summary>The key; unique in a tree (GetNodeByKey).</summary>
         Public Property Key As String
@@ -559,17 +576,12 @@ Namespace Infragistics.Win.UltraWinTree
             nodes.Add(Me)
         End Sub
 
-        ''' <summary>Moves the node just before or after another node, or first or last among its siblings.</summary>
+        ''' <summary>Moves the node just before or after another node.</summary>
         Public Sub Reposition(node As UltraTreeNode, position As NodePosition)
             If node Is Me Then Return
             Dim target = node.Owner
             Detach()
-            Select Case position
-                Case NodePosition.First : target.Place(0, Me)
-                Case NodePosition.Last : target.Place(target.Count, Me)
-                Case NodePosition.Previous : target.Place(target.IndexOf(node), Me)
-                Case Else : target.Place(target.IndexOf(node) + 1, Me)
-            End Select
+            target.Place(target.IndexOf(node) + If(position = NodePosition.Next, 1, 0), Me)
         End Sub
 
         ''' <summary>A copy of the node and its descendants (key, text, tag, data key, look, visibility), in no tree.</summary>

@@ -636,7 +636,7 @@ Namespace Infragistics.Win.UltraWinEditors
         ''' <summary>The checked item's text; setting it checks the item with that text.</summary>
         Public Overrides Property Text As String
             Get
-                Return CheckedItem?.DisplayText
+                Return If(CheckedItem?.DisplayText, "")
             End Get
             Set(value As String)
                 CheckedIndex = Items.ToList().FindIndex(Function(i) i.DisplayText = value)
