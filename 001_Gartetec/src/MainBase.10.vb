@@ -574,11 +574,11 @@ Partial Public Class MainBase
 #End Region
 
     ''' <summary>
-    ''' ChangeCoutGen is a WPF window: kept out of the ToolClick handler, since Mono refuses a whole
-    ''' method that names a WPF type.
+    ''' ChangeCoutGen is a WPF window, built in Gartetec.Wpf.dll beside the program, and opened by
+    ''' its name.
     ''' </summary>
     Private Sub ouvrirChangeCoutGen()
-        Dim changeCoutGen As New ChangeCoutGen
+        Dim changeCoutGen As Object = Activator.CreateInstance("Gartetec.Wpf", "Gartetec.ChangeCoutGen").Unwrap()
         changeCoutGen.facade = facade
         changeCoutGen.fenetrePrin = Me
         changeCoutGen.ShowDialog()

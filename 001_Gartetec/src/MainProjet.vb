@@ -82,7 +82,7 @@ Partial Public Class MainProjet
         Dim BufferStringBuilder As New System.Text.StringBuilder(CInt(enumDirectoryPathLength))
         Try
             GetShortPathName(strPath, BufferStringBuilder, enumDirectoryPathLength)
-        Catch ex As DllNotFoundException
+        Catch ex As TypeLoadException
             ' No kernel32 off Windows: the long path stands for its short form.
             Return strPath
         End Try
