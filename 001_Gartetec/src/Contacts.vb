@@ -406,11 +406,19 @@ Public Class Contacts
     End Sub
 
     Private Sub Colonne1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Colonne1.MouseDown
-        HideCaret(Colonne1.Handle.ToInt32)
+        Try
+            HideCaret(Colonne1.Handle.ToInt32)
+        Catch ex As TypeLoadException
+            ' No user32 off Windows: the caret stays.
+        End Try
     End Sub
 
     Private Sub Colonne1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        HideCaret(Colonne1.Handle.ToInt32)
+        Try
+            HideCaret(Colonne1.Handle.ToInt32)
+        Catch ex As TypeLoadException
+            ' No user32 off Windows: the caret stays.
+        End Try
     End Sub
 
 

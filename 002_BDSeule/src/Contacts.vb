@@ -441,12 +441,20 @@ Public Class Contacts
     ''' </summary>
     Private Sub Colonne1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Colonne1.MouseDown
         'fonction permet de cacher le curseur du Colonne1 Textbox
-        HideCaret(Colonne1.Handle.ToInt32())
+        Try
+            HideCaret(Colonne1.Handle.ToInt32())
+        Catch ex As TypeLoadException
+            ' No user32 off Windows: the caret stays.
+        End Try
     End Sub
 
     Private Sub Colonne1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         'fonction permet de cacher le curseur du Colonne1 Textbox
-        HideCaret(Colonne1.Handle.ToInt32())
+        Try
+            HideCaret(Colonne1.Handle.ToInt32())
+        Catch ex As TypeLoadException
+            ' No user32 off Windows: the caret stays.
+        End Try
     End Sub
 
     Private Sub timerFired(ByVal sender As Object, ByVal e As ElapsedEventArgs)
