@@ -172,8 +172,8 @@ Namespace Infragistics.Win.UltraWinDock
             If docked Then
                 Tab.Visible = unpinned
                 Tab.Invalidate()
-                Dim thickness = If(shown.Count = 0, TabThickness, If(Tab.Horizontal, Size.Width, Size.Height))
-                If Tab.Horizontal Then Host.Width = thickness Else Host.Height = thickness
+                Dim thickness = If(shown.Count = 0, TabThickness, If(Tab.IsColumn, Size.Width, Size.Height))
+                If Tab.IsColumn Then Host.Width = thickness Else Host.Height = thickness
             End If
             Dim total = Math.Max(1, shown.Sum(Function(p) p.ShareHeight))
             Dim room = If(TypeOf Host Is Form, DirectCast(Host, Form).ClientSize.Height, Host.Height)
@@ -303,7 +303,7 @@ Namespace Infragistics.Win.UltraWinDock
         Public Property Owner As UltraDockManager
 
         ''' <summary>True on a left or right area: the strip is a column and its text runs downwards.</summary>
-        Friend ReadOnly Property Horizontal As Boolean
+        Friend ReadOnly Property IsColumn As Boolean
             Get
                 Return Dock = DockStyle.Left OrElse Dock = DockStyle.Right
             End Get
@@ -313,7 +313,7 @@ Namespace Infragistics.Win.UltraWinDock
             MyBase.OnPaint(e)
             If Area Is Nothing Then Return
             Dim text = String.Join("  |  ", Area.Panes.OfType(Of DockableControlPane)().Where(Function(p) Not p.Closed).Select(Function(p) p.Text))
-            Using format As New StringFormat With {.FormatFlags = If(Horizontal, StringFormatFlags.DirectionVertical, 0)}
+            Using format As New StringFormat With {.FormatFlags = If(IsColumn, StringFormatFlags.DirectionVertical, 0)}
                 e.Graphics.DrawString(text, Font, SystemBrushes.ControlText, New RectangleF(3, 3, Width - 3, Height - 3), format)
             End Using
         End Sub

@@ -333,6 +333,7 @@ Namespace Infragistics.Win.UltraWinExplorerBar
         Private _selectedGroup As UltraExplorerBarGroup
         Private _pressed As UltraExplorerBarItem
         Private _pressPoint As Point
+        Private _headerFont As Font
 
         Public Event ItemClick As EventHandler(Of ItemEventArgs)
         Public Event ItemDragOver As EventHandler(Of ItemDragOverEventArgs)
@@ -401,10 +402,11 @@ Namespace Infragistics.Win.UltraWinExplorerBar
             MyBase.OnPaint(e)
             Dim rows = Me.Rows()
             AutoScrollMinSize = New Size(0, rows.Count * RowHeight)
+            If _headerFont Is Nothing OrElse _headerFont.Size <> Font.Size Then _headerFont = New Font(Font, FontStyle.Bold)
             For Each r In rows
                 If r.Item3 Is Nothing Then
                     e.Graphics.FillRectangle(SystemBrushes.Control, r.Item1)
-                    TextRenderer.DrawText(e.Graphics, r.Item2.Text, New Font(Font, FontStyle.Bold), r.Item1, SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
+                    TextRenderer.DrawText(e.Graphics, r.Item2.Text, _headerFont, r.Item1, SystemColors.ControlText, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
                 Else
                     TextRenderer.DrawText(e.Graphics, r.Item3.Text, Font, New Rectangle(r.Item1.X + 6, r.Item1.Y, r.Item1.Width - 6, r.Item1.Height), ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.EndEllipsis)
                 End If

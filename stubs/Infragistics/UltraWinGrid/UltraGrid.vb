@@ -55,6 +55,18 @@ Namespace Infragistics.Win.UltraWinGrid
             EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2
         End Sub
 
+        ''' <summary>A click in a cell enters edit mode when the cell's click action (the column's, else the override's) is an edit action.</summary>
+        Private Function ClickEdits(cell As UltraGridCell) As Boolean
+            Dim action As CellClickAction = If(cell.Column.CellClickAction <> CellClickAction.Default, cell.Column.CellClickAction, Core.Layout.Override.CellClickAction)
+            Return action = CellClickAction.Default OrElse action = CellClickAction.Edit OrElse action = CellClickAction.EditAndSelectText
+        End Function
+
+        ''' <summary>Leaving the grid writes a pending edit to the source.</summary>
+        Protected Overrides Sub OnLeave(e As EventArgs)
+            If Core.EditingCell IsNot Nothing AndAlso IsCurrentCellInEditMode Then EndEdit()
+            MyBase.OnLeave(e)
+        End Sub
+
         Public Shadows Property DataSource As Object
             Get
                 Return Core.DataSource
@@ -277,8 +289,6 @@ Namespace Infragistics.Win.UltraWinGrid
                 Dim ovr As UltraGridOverride = Core.Layout.Override
                 Dim mode As DataGridViewSelectionMode = If(ovr.CellClickAction = CellClickAction.RowSelect, DataGridViewSelectionMode.FullRowSelect, DataGridViewSelectionMode.RowHeaderSelect)
                 If SelectionMode <> mode Then SelectionMode = mode
-                Dim edit As DataGridViewEditMode = If(ovr.CellClickAction = CellClickAction.Edit OrElse ovr.CellClickAction = CellClickAction.EditAndSelectText, DataGridViewEditMode.EditOnEnter, DataGridViewEditMode.EditOnKeystrokeOrF2)
-                If EditMode <> edit Then EditMode = edit
                 Dim multi As Boolean = ovr.SelectTypeRow = SelectType.Extended OrElse ovr.SelectTypeRow = SelectType.ExtendedAutoDrag OrElse ovr.SelectTypeRow = SelectType.Default
                 If MultiSelect <> multi Then MultiSelect = multi
                 If RowHeadersVisible <> (ovr.RowSelectors <> DefaultableBoolean.False) Then RowHeadersVisible = Not RowHeadersVisible
@@ -432,6 +442,7 @@ Namespace Infragistics.Win.UltraWinGrid
             If cell Is Nothing Then Return
             If e.ColumnIndex = 0 AndAlso cell.Row.HasChildBand AndAlso e.X < cell.Row.Level * 16 + 16 Then
                 ToggleExpanded(cell.Row)
+                Return
             ElseIf HasCellButton(cell) AndAlso CellButtonRect(New Rectangle(Point.Empty, GetCellDisplayRectangle(e.ColumnIndex, e.RowIndex, False).Size)).Contains(e.Location) Then
                 Dim editor As UltraWinEditors.UltraTextEditor = TryCast(If(cell.Column.EditorComponent, cell.Column.EditorControl), UltraWinEditors.UltraTextEditor)
                 If editor IsNot Nothing AndAlso editor.ButtonsRight.Count > 0 Then
@@ -439,6 +450,8 @@ Namespace Infragistics.Win.UltraWinGrid
                 Else
                     RaiseEvent ClickCellButton(Me, New CellEventArgs(cell))
                 End If
+            ElseIf e.Button = MouseButtons.Left AndAlso Not IsCurrentCellInEditMode AndAlso ClickEdits(cell) AndAlso Not TypeOf Columns(e.ColumnIndex) Is DataGridViewCheckBoxColumn Then
+                BeginEdit(True)
             End If
         End Sub
 

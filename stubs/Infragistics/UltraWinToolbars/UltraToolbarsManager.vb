@@ -264,6 +264,7 @@ Namespace Infragistics.Win.UltraWinToolbars
         End Property
 
         Public Property DisplayCheckmark As Boolean
+        ''' <summary>How many items show in the menu itself (0: all); the others go under MoreItemsText.</summary>
         Public Property MaxItemsToDisplay As Integer
         Public Property MoreItemsText As String
 
@@ -705,20 +706,34 @@ Namespace Infragistics.Win.UltraWinToolbars
             If TypeOf item Is ToolStripButton Then DirectCast(item, ToolStripButton).Checked = state.Checked
         End Sub
 
-        ''' <summary>Puts the current items of each ListTool of a menu after its marker.</summary>
+        ''' <summary>
+        ''' Puts the current items of each ListTool of a menu after its marker: the first MaxItemsToDisplay ones (all
+        ''' when 0), the others under a MoreItemsText submenu.
+        ''' </summary>
         Friend Shared Sub RefreshLists(items As ToolStripItemCollection)
-            For Each old In items.OfType(Of ToolStripMenuItem)().Where(Function(i) TypeOf i.Tag Is ListToolItem).ToList()
+            For Each old In items.OfType(Of ToolStripMenuItem)().Where(Function(i) TypeOf i.Tag Is ListToolItem OrElse TypeOf i.Tag Is ListToolItemsCollection).ToList()
                 items.Remove(old)
             Next
             For Each marker In items.OfType(Of ToolStripSeparator)().Where(Function(i) TypeOf i.Tag Is ListTool).ToList()
                 Dim tool = DirectCast(marker.Tag, ListTool)
+                Dim root = DirectCast(tool.Root, ListTool)
                 Dim at = items.IndexOf(marker)
+                Dim more As ToolStripMenuItem = Nothing
                 For Each entry As ListToolItem In tool.ListToolItems
                     Dim e = entry
                     Dim item As New ToolStripMenuItem(e.Text) With {.Tag = e}
                     AddHandler item.Click, Sub() tool.Manager.OnToolClick(tool, e)
-                    at += 1
-                    items.Insert(at, item)
+                    If root.MaxItemsToDisplay > 0 AndAlso e.Index >= root.MaxItemsToDisplay Then
+                        If more Is Nothing Then
+                            more = New ToolStripMenuItem(If(root.MoreItemsText, "...")) With {.Tag = tool.ListToolItems}
+                            at += 1
+                            items.Insert(at, more)
+                        End If
+                        more.DropDownItems.Add(item)
+                    Else
+                        at += 1
+                        items.Insert(at, item)
+                    End If
                 Next
             Next
         End Sub

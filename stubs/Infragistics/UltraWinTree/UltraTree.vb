@@ -245,6 +245,29 @@ Namespace Infragistics.Win.UltraWinTree
             Nodes.SortAll()
         End Sub
 
+        Private ReadOnly _imageIndexes As New Dictionary(Of Image, Integer)
+        Private _blankIndex As Integer = -1
+
+        ''' <summary>
+        ''' The index of an image in the TreeView's ImageList (made if needed), added the first time; for Nothing a blank
+        ''' image, since the TreeView would otherwise draw its first image for a node without one.
+        ''' </summary>
+        Friend Function ImageIndexOf(image As Image) As Integer
+            If ImageList Is Nothing Then ImageList = New ImageList With {.ColorDepth = ColorDepth.Depth32Bit}
+            If image Is Nothing Then
+                If _blankIndex < 0 Then
+                    ImageList.Images.Add(New Bitmap(ImageList.ImageSize.Width, ImageList.ImageSize.Height))
+                    _blankIndex = ImageList.Images.Count - 1
+                End If
+                Return _blankIndex
+            End If
+            If Not _imageIndexes.ContainsKey(image) Then
+                ImageList.Images.Add(image)
+                _imageIndexes(image) = ImageList.Images.Count - 1
+            End If
+            Return _imageIndexes(image)
+        End Function
+
         ''' <summary>The override of a level, or Nothing.</summary>
         Friend Function LevelOverride(level As Integer) As Override
             Return If(level < NodeLevelOverrides.Count, NodeLevelOverrides(level), Nothing)
@@ -389,8 +412,8 @@ Namespace Infragistics.Win.UltraWinTree
         Public ReadOnly Property Handle As IntPtr
         Public Property Tag As Object
         Public Property DataKey As Object
-        ''' <summary>Images shown left of the text: kept for the caller.</summary>
-        Public ReadOnly Property LeftImages As New List(Of Image)
+        ''' <summary>Images left of the text: the first shows when the NodeAppearance has no Image.</summary>
+        Public ReadOnly Property LeftImages As New NodeImagesCollection(Me)
 
         ''' <summary>The key; unique in a tree (GetNodeByKey).</summary>
         Public Property Key As String
@@ -646,6 +669,8 @@ Namespace Infragistics.Win.UltraWinTree
             Next
             View.ForeColor = fore
             View.BackColor = back
+            Dim tree = Control
+            If image Is Nothing AndAlso tree IsNot Nothing AndAlso (LeftImages.Count > 0 OrElse tree.ImageList IsNot Nothing) Then image = tree.ImageIndexOf(If(LeftImages.Count > 0, LeftImages(0), Nothing))
             View.ImageIndex = If(image Is Nothing, -1, CInt(image))
             View.SelectedImageIndex = View.ImageIndex
         End Sub
@@ -653,6 +678,21 @@ Namespace Infragistics.Win.UltraWinTree
         Public Overrides Function ToString() As String
             Return _text
         End Function
+    End Class
+
+    ''' <summary>A node's left images; adding one shows it.</summary>
+    Public Class NodeImagesCollection
+        Inherits List(Of Image)
+        Private ReadOnly _node As UltraTreeNode
+
+        Friend Sub New(node As UltraTreeNode)
+            _node = node
+        End Sub
+
+        Public Shadows Sub Add(image As Image)
+            MyBase.Add(image)
+            _node.ApplyLook()
+        End Sub
     End Class
 
     ''' <summary>The children of a node, or the root nodes of a tree; kept in sort order when a sort applies.</summary>

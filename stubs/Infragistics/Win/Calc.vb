@@ -1,5 +1,5 @@
-' Stand-in for the outside control library's Infragistics.Win.UltraWinEditors.UltraWinCalc namespace (not to be
-' had here): a working four-operation calculator control, and a drop-down button that opens one.
+' Stand-in for the outside control library's calculator namespace (declared below; not to be had here): a working
+' four-operation calculator control, and a drop-down button that opens one.
 Imports System.ComponentModel
 Imports System.Globalization
 Imports Infragistics.Win.UltraWinEditors

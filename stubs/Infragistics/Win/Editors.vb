@@ -1,4 +1,4 @@
-' Stand-in for the outside control library's Infragistics.Win.UltraWinEditors namespace (not to be had here):
+' Stand-in for the outside control library's editors namespace (declared below; not to be had here):
 ' the text editor (a TextBox with editor and spin buttons), the combo editor (a ComboBox), the check editor
 ' (a CheckBox) and the option set (a panel of radio buttons), with the edit-mode events the code handles.
 Imports System.ComponentModel
@@ -182,6 +182,7 @@ Namespace Infragistics.Win.UltraWinEditors
             inner.Dock = DockStyle.Fill
             Controls.Add(inner)
             MyBase.TabStop = False
+            SetStyle(ControlStyles.SupportsTransparentBackColor, True)
             AddHandler inner.Enter, Sub() EnterEditMode()
             AddHandler inner.MouseDown, Sub(s, e) If Not _inEditMode Then EnterEditMode()
             AddHandler inner.KeyPress, Sub(s, e)

@@ -1,5 +1,5 @@
-' Stand-in for the outside control library's embeddable editors (Infragistics.Win root namespace, not to be had
-' here): an editor that a control or a grid cell hosts, and the element that draws its value.
+' Stand-in for the outside control library's embeddable editors (its root namespace, declared below; not to be
+' had here): an editor that a control or a grid cell hosts, and the element that draws its value.
 
 Namespace Infragistics.Win
 

@@ -1,4 +1,4 @@
-' Stand-in for the outside control library's Infragistics.Win.Layout namespace (not to be had here): the
+' Stand-in for the outside control library's layout namespace (declared below; not to be had here): the
 ' constraints that the grid-bag layout manager places a control by.
 
 Namespace Infragistics.Win.Layout

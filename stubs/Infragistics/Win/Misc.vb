@@ -1,4 +1,4 @@
-' Stand-in for the outside control library's Infragistics.Win.Misc namespace (not to be had here): label, buttons,
+' Stand-in for the outside control library's Misc namespace (declared below; not to be had here): label, buttons,
 ' group boxes (the expandable one collapses to its header) and the layout managers, on the WinForms controls.
 Imports System.ComponentModel
 Imports Infragistics.Win.Layout

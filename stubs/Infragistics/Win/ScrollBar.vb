@@ -1,4 +1,4 @@
-' Stand-in for the outside control library's Infragistics.Win.UltraWinScrollBar namespace (not to be had here):
+' Stand-in for the outside control library's scroll-bar namespace (declared below; not to be had here):
 ' a vertical scroll bar with its settings object and scroll actions, on the WinForms VScrollBar.
 Imports System.ComponentModel
 

@@ -1,4 +1,4 @@
-' Stand-in for the outside control library's Infragistics.Win.UltraWinToolTip namespace (not to be had here):
+' Stand-in for the outside control library's tooltip namespace (declared below; not to be had here):
 ' tooltips per control, shown by a WinForms ToolTip.
 Imports System.ComponentModel
 

@@ -1,4 +1,4 @@
-' Stand-in for the outside control library's Infragistics.Win root namespace (not to be had here): appearances,
+' Stand-in for the outside control library's root Win namespace (declared below; not to be had here): appearances,
 ' fonts, value lists, the shared enums, UI elements with their draw filters, the embeddable-editor bases and
 ' tooltip items, written from the project's callers on top of WinForms.
 Imports System.ComponentModel

@@ -1,0 +1,88 @@
+Imports Gartetec
+Imports Infragistics.Win.UltraWinToolbars
+
+''' <summary>
+''' The program as a user meets it: a new user's folders in a temp folder (%APPDATA% and My
+''' Documents), the data laid there as on a first run, and the main window joined as MainProjet's
+''' load handler joins it once the licence is valid.
+''' </summary>
+Public Class Programme
+    Public Shared Racine As String
+
+    ''' <summary>
+    ''' A new user: empty folders, %APPDATA%\Gartetec made from the DevAppData that the build lays
+    ''' beside the program, as MainProjet does on its first run.
+    ''' </summary>
+    Public Shared Sub NouvelUtilisateur()
+        Racine = Path.Combine(Path.GetTempPath(), "gartetec-tests-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(Racine)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Path.Combine(Racine, "config"))
+        Environment.SetEnvironmentVariable("HOME", Racine)
+        VarGlob.currentDirectory = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Gartetec")
+        FileIO.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DevAppData", "Gartetec"), VarGlob.currentDirectory)
+        VarGlob.autosaveFolderGlob = Path.Combine(Racine, "Sauvegardes")
+        VarGlob.repertoireRecent = Racine
+    End Sub
+
+    ''' <summary>
+    ''' The main window as the program joins it behind the licence check (MainProjet.PfrmPrin_Load
+    ''' from "licenceValide = True" on), on a new project. Runs on the forms' thread.
+    ''' </summary>
+    Public Shared Function Demarrer() As MainBase
+        NouvelUtilisateur()
+        Dim fen As MainBase = Nothing
+        Ui.Executer(Sub()
+                        fen = New MainBase()
+                        VarGlob.pb = New Progres
+                        VarGlob.calcuGlob = New Calcu()
+                        fen.Show()
+                        fen.facade = New FacadeControleur(VarGlob.currentDirectory & "\db\projet.db")
+                        fen.facade.fenetrePrin = fen
+                        fen.ModeCombo.DataBind()
+                        fen.ModeCombo.Rows(0).Activate()
+                        fen.TaxesMDCombo.DataBind()
+                        fen.TaxesMDCombo.Rows(0).Activate()
+                        fen.ModeCombo_AfterCloseUp(Nothing, Nothing)
+                        fen.ChampRechercheCombo.DataBind()
+                        fen.ChampRechercheCombo.Rows(0).Activate()
+                        fen.FiltreCombo.DataBind()
+                        fen.FiltreCombo.Rows(0).Activate()
+                        fen.Pieces.DrawFilter = fen.UltraTree_DropHightLight_DrawFilter
+                        fen.Pieces.Override.SortComparer = New NodeCompare()
+                        For Each aju In {fen.aju_surfacePlancher, fen.aju_surfacePlafond, fen.aju_surfaceMurs, fen.aju_perimetre}
+                            aju.Tag = 0
+                            aju.Value = 0
+                        Next
+                        VarGlob.nomFichierGlob = ""
+                        fen.fenetreProprietesPiece = New ProprietesPiece()
+                        fen.fenetreProprietesPiece.MdiParent = fen
+                        fen.fenetreProprietesPiece.facade = fen.facade
+                        fen.fenetreProprietesPiece.fenetrePrin = fen
+                        fen.facade.getCategories(fen.fenetreProprietesPiece.DataCategories)
+                        fen.fenetreAjoutItem = New AjoutItem2()
+                        fen.fenetreAjoutItem.facade = fen.facade
+                        fen.fenetreAjoutItem.fenetrePrin = fen
+                        fen.fenetreAjoutItem.fenetreProprietesPiece = fen.fenetreProprietesPiece
+                        fen.fenetreAjoutItem.Owner = fen
+                        fen.fenetreAjoutItem.loadCategories()
+                        fen.fenOuverture = New OuvertureProjet()
+                        fen.fenImages = New Images() With {.typeImages = "Division", .facade = fen.facade, .fenetrePrin = fen, .Owner = fen}
+                        fen.fenNotes = New Notes() With {.typeImages = "Division", .facade = fen.facade, .Owner = fen}
+                        fen.ComboTypeCout.Text = "Matériel"
+                        AddHandler fen.aju_surfacePlancher.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
+                        AddHandler fen.aju_perimetre.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
+                        AddHandler fen.aju_surfaceMurs.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
+                        AddHandler fen.aju_surfacePlafond.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
+                        fen.nouveauProjet(False)
+                        fen.updateStatusBar()
+                    End Sub)
+        Return fen
+    End Function
+
+    ''' <summary>
+    ''' Clicks a tool of the menus or toolbars, as the user does.
+    ''' </summary>
+    Public Shared Sub Cliquer(ByVal fen As MainBase, ByVal cle As String, ByVal ParamArray reponses() As Action(Of Form))
+        Ui.Executer(Sub() fen.UltraToolbarsManager1_ToolClick(fen.UltraToolbarsManager1, New ToolClickEventArgs(fen.UltraToolbarsManager1.Tools(cle), Nothing)), reponses)
+    End Sub
+End Class
