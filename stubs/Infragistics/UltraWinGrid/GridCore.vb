@@ -20,6 +20,8 @@ Namespace Infragistics.Win.UltraWinGrid
         Sub CancelEdit()
         Sub OnAfterRowUpdate(row As UltraGridRow)
         Sub OnAfterCellUpdate(cell As UltraGridCell)
+        ''' <summary>The selection is about to change from code; True cancels the change.</summary>
+        Function OnBeforeSelectChange() As Boolean
         Sub OnSelectionChanged()
         Sub OnActiveChanged(oldRow As UltraGridRow)
         ''' <summary>The layout has just been matched to the source (raise InitializeLayout).</summary>
@@ -230,6 +232,7 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Sub SetSelected(row As UltraGridRow, value As Boolean)
             Dim list As List(Of UltraGridRow) = Selected.Rows.List
             If value = list.Contains(row) AndAlso (Not value OrElse list.Count = 1) Then Return
+            If View.OnBeforeSelectChange() Then Return
             If value Then
                 list.Clear()
                 list.Add(row)

@@ -289,6 +289,10 @@ Namespace Infragistics.Win.UltraWinGrid
             RaiseEvent ValueChanged(Me, EventArgs.Empty)
         End Sub
 
+        Private Function OnBeforeSelectChange() As Boolean Implements IGridView.OnBeforeSelectChange
+            Return False
+        End Function
+
         Private Sub OnSelectionChanged() Implements IGridView.OnSelectionChanged
             Dim row As UltraGridRow = Core.Selected.Rows.List.LastOrDefault()
             If row IsNot Nothing AndAlso row IsNot Core.ActiveRow Then Core.SetActiveRow(row)

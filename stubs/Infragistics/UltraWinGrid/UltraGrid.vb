@@ -305,10 +305,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 If AllowUserToAddRows <> template Then AllowUserToAddRows = template
                 _display = rowsShown
                 If MyBase.RowCount <> _display.Count + If(template, 1, 0) Then MyBase.RowCount = _display.Count + If(template, 1, 0)
-                For i As Integer = 0 To _display.Count - 1
-                    Dim want As Boolean = Core.Selected.Rows.Contains(_display(i))
-                    If MyBase.Rows(i).Selected <> want Then MyBase.Rows(i).Selected = want
-                Next
+                ShowModelSelection()
                 If first IsNot Nothing AndAlso _display.Contains(first) Then ScrollTo(_display.IndexOf(first))
                 SyncCurrent()
             Finally
@@ -522,19 +519,44 @@ Namespace Infragistics.Win.UltraWinGrid
             RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs())
         End Sub
 
+        Private Function RaiseBeforeSelectChange() As Boolean Implements IGridView.OnBeforeSelectChange
+            Dim be As New BeforeSelectChangeEventArgs()
+            RaiseEvent BeforeSelectChange(Me, be)
+            Return be.Cancel
+        End Function
+
         Private Sub OnSelectionChangedByCode() Implements IGridView.OnSelectionChanged
-            If IsHandleCreated AndAlso Not _pending Then
-                _syncing = True
-                Try
-                    For i As Integer = 0 To _display.Count - 1
-                        Dim want As Boolean = Core.Selected.Rows.Contains(_display(i))
-                        If MyBase.Rows(i).Selected <> want Then MyBase.Rows(i).Selected = want
-                    Next
-                Finally
-                    _syncing = False
-                End Try
-            End If
+            If IsHandleCreated AndAlso Not _pending Then ShowModelSelection()
             RaiseEvent AfterSelectChange(Me, New AfterSelectChangeEventArgs())
+        End Sub
+
+        ''' <summary>Selects in the DataGridView exactly the rows selected in the grid's own selection.</summary>
+        Private Sub ShowModelSelection()
+            Dim wasSyncing As Boolean = _syncing
+            _syncing = True
+            Try
+                For i As Integer = 0 To Math.Min(_display.Count, MyBase.RowCount) - 1
+                    Dim want As Boolean = Core.Selected.Rows.Contains(_display(i))
+                    If MyBase.Rows(i).Selected <> want Then MyBase.Rows(i).Selected = want
+                Next
+            Finally
+                _syncing = wasSyncing
+            End Try
+        End Sub
+
+        ''' <summary>The DataGridView moves to its first cell when it binds: the grid keeps its own active row and selection.</summary>
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+            Dim wasSyncing As Boolean = _syncing
+            _syncing = True
+            Try
+                MyBase.OnBindingContextChanged(e)
+            Finally
+                _syncing = wasSyncing
+            End Try
+            If Not _syncing AndAlso Not _pending Then
+                ShowModelSelection()
+                SyncCurrent()
+            End If
         End Sub
 
         Protected Overrides Sub OnCurrentCellChanged(e As EventArgs)

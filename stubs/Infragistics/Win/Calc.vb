@@ -14,7 +14,7 @@ Namespace Infragistics.Win.UltraWinEditors.UltraWinCalc
         Public Sub New(buttonType As Integer)
         End Sub
 
-        Public Sub New(key As String, text As String)
+        Friend Sub New(key As String, text As String)
             Me.Key = key
             Me.Text = text
         End Sub

@@ -88,10 +88,6 @@ Namespace Infragistics.Win
             Return Size.Empty
         End Function
 
-        Public Sub Dispose()
-            OnDispose()
-        End Sub
-
         Protected Overridable Sub OnDispose()
         End Sub
     End Class

@@ -357,7 +357,7 @@ Namespace Infragistics.Win.Misc
             If _container Is Nothing OrElse _initializing OrElse _layingOut Then Return
             _layingOut = True
             Try
-                Dim laid = _container.Controls.Cast(Of Control)().Where(Function(c) Not _excluded.Contains(c)).Reverse().ToList()
+                Dim laid = _container.Controls.Cast(Of Control)().Where(Function(c) Not _excluded.Contains(c)).ToList()
                 If laid.Count = 0 Then Return
                 Dim area = _container.DisplayRectangle
                 Dim cellWidth = area.Width \ laid.Count

@@ -427,14 +427,6 @@ Namespace Infragistics.Win
 
     ''' <summary>One entry of a value list: the value kept and the text shown.</summary>
     Partial Public Class ValueListItem
-        Public Sub New()
-        End Sub
-
-        Public Sub New(dataValue As Object, displayText As String)
-            Me.DataValue = dataValue
-            Me.DisplayText = displayText
-        End Sub
-
         Public Property DataValue As Object
 
         Private _displayText As String
@@ -459,12 +451,6 @@ Namespace Infragistics.Win
         Inherits System.Collections.ObjectModel.Collection(Of ValueListItem)
 
         Public Event ListChanged As EventHandler
-
-        Public Overloads Function Add(dataValue As Object, displayText As String) As ValueListItem
-            Dim one As New ValueListItem(dataValue, displayText)
-            Add(one)
-            Return one
-        End Function
 
         Public Sub AddRange(newItems As ValueListItem())
             For Each one In newItems
@@ -495,9 +481,6 @@ Namespace Infragistics.Win
 
     ''' <summary>A list of value/text pairs that a combo tool or column offers.</summary>
     Partial Public Class ValueList
-        Public Sub New()
-        End Sub
-
         Public Sub New(contextID As Integer)
         End Sub
 
