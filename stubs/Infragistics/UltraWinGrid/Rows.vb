@@ -40,7 +40,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Property Appearance As AppearanceBase
             Get
-                If _appearance Is Nothing Then Appearance = New Infragistics.Win.Appearance()
+                If _appearance Is Nothing Then Me.Appearance = New Infragistics.Win.Appearance()
                 Return _appearance
             End Get
             Set(value As AppearanceBase)
@@ -243,7 +243,7 @@ Namespace Infragistics.Win.UltraWinGrid
 
         Public Property Appearance As AppearanceBase
             Get
-                If _appearance Is Nothing Then Appearance = New Infragistics.Win.Appearance()
+                If _appearance Is Nothing Then Me.Appearance = New Infragistics.Win.Appearance()
                 Return _appearance
             End Get
             Set(value As AppearanceBase)
@@ -478,8 +478,12 @@ Namespace Infragistics.Win.UltraWinGrid
             Return List.Contains(row)
         End Function
 
-        Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return List.ToArray().GetEnumerator()
+        Public Function GetEnumerator() As RowEnumerator
+            Return New RowEnumerator(List.ToArray())
+        End Function
+
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return GetEnumerator()
         End Function
     End Class
 

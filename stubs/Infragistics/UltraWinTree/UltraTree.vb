@@ -45,7 +45,7 @@ Namespace Infragistics.Win.UltraWinTree
         ''' <summary>The look of the nodes: ForeColor, BackColor and Image (an index into the tree's ImageList) show.</summary>
         Public Property NodeAppearance As AppearanceBase
             Get
-                If _nodeAppearance Is Nothing Then NodeAppearance = New Appearance
+                If _nodeAppearance Is Nothing Then Me.NodeAppearance = New Appearance
                 Return _nodeAppearance
             End Get
             Set(value As AppearanceBase)
