@@ -1,3 +1,4 @@
+' Stand-in for the licence server of the licence web service (a server that is not to be had here): it always refuses.
 Imports System.Net
 Imports System.Xml
 
