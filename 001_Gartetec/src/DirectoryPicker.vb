@@ -152,7 +152,7 @@ Public Class DirectoryPicker
                 projectNode = n.Nodes.Add()
                 projectNode.DataKey = d$
                 ' Shows the last path segment, e.g. "C:\Photos\Lot 2" gives "Lot 2".
-                projectNode.Text = d$.Split("\")(d$.Split("\").Length - 1)
+                projectNode.Text = IO.Path.GetFileName(d$)
                 projectNode.LeftImages.Add(ImageList1.Images(7))
                 ' Each subfolder gets a placeholder without checking for children, so every folder
                 ' shows an expand arrow.

@@ -145,7 +145,7 @@ Public Class OuvertureProjet
                     ' Keeps only the first line of the description and appends the file name that
                     ' follows the last backslash. For example, "St-Michel 2" plus a second line,
                     ' in C:\Projets\StMichel2.bfx, becomes "St-Michel 2 (StMichel2.bfx) ".
-                    descProjet = descProjet.Split(vbCr)(0) + " (" + (cheminFichier.Split("\")(cheminFichier.Split("\").Length - 1)) + ") "
+                    descProjet = descProjet.Split(vbCr)(0) + " (" + IO.Path.GetFileName(cheminFichier) + ") "
 
                     Dim compteurTempsProjet As Long
                     cmd.CommandText = "SELECT CompteurTemps FROM AttributsProjet"
@@ -236,7 +236,7 @@ Public Class OuvertureProjet
             'Supprime le fichier
             Dim NomFichier As String = CStr(TableauProjets.ActiveRow.Cells("Fichier").Value)
             'Enlève le chemin d'accès du fichier
-            NomFichier = NomFichier.Split("\")(NomFichier.Split("\").Length - 1)
+            NomFichier = IO.Path.GetFileName(NomFichier)
             Dim dialogue As New CustomDialog
             dialogue.Xpic.Visible = False
             dialogue.boutonAnnuler.Visible = False

@@ -94,7 +94,7 @@ Partial Public Class MainBase
                     Dim buffer(25) As Char
                     fichierCheck.Read(buffer, 0, 20)
                     fichierCheck.Close()
-                    If System.Convert.ToString(buffer).StartsWith("SQLite format 3") Then
+                    If New String(buffer).StartsWith("SQLite format 3") Then
                         System.IO.Directory.SetCurrentDirectory(currentDirectory)
                         System.IO.File.Copy(fenOuverture.FileName, "db\projet.db", True)
 
@@ -105,7 +105,7 @@ Partial Public Class MainBase
 
                         ' This keeps the last path segment: "C:\Projets\maison.db" gives
                         ' "maison.db".
-                        nomFichierGlob = fenOuverture.FileName.Split("\")(fenOuverture.FileName.Split("\").Length - 1)
+                        nomFichierGlob = IO.Path.GetFileName(fenOuverture.FileName)
                         pathFichierGlob = fenOuverture.FileName
 
                         Me.Text = nomFichierGlob + " - Gartetec"
@@ -119,8 +119,8 @@ Partial Public Class MainBase
 
                         ' Removing "\" + the file name leaves the folder, for example
                         ' "C:\Projets". That folder is remembered for the next dialog.
-                        If IO.Directory.Exists(fenOuverture.FileName.Replace("\" + nomFichierGlob, "")) Then
-                            repertoireRecent = fenOuverture.FileName.Replace("\" + nomFichierGlob, "")
+                        If IO.Directory.Exists(fenOuverture.FileName.Replace(IO.Path.DirectorySeparatorChar + nomFichierGlob, "")) Then
+                            repertoireRecent = fenOuverture.FileName.Replace(IO.Path.DirectorySeparatorChar + nomFichierGlob, "")
                         End If
 
                         ' Recent items are keyed by full path, so the same file is never added
@@ -187,7 +187,7 @@ Partial Public Class MainBase
                 Dim nom_backup As String = "db\projet.db"
                 Me.enleveReadOnly(nom_backup)
 
-                nomFichierGlob = path.Split("\")(path.Split("\").Length - 1)
+                nomFichierGlob = IO.Path.GetFileName(path)
                 pathFichierGlob = path
 
                 Me.Text = nomFichierGlob + " - Gartetec"
@@ -288,7 +288,7 @@ Partial Public Class MainBase
             System.IO.Directory.SetCurrentDirectory(currentDirectory)
             enleveReadOnly(pathFichierGlob)
             System.IO.File.Copy("db\projet.db", SaveFileDialog1.FileName, True)
-            nomFichierGlob = SaveFileDialog1.FileName.Split("\")(SaveFileDialog1.FileName.Split("\").Length - 1)
+            nomFichierGlob = IO.Path.GetFileName(SaveFileDialog1.FileName)
             pathFichierGlob = SaveFileDialog1.FileName
 
             Me.Text = nomFichierGlob + " - Gartetec"
@@ -297,8 +297,8 @@ Partial Public Class MainBase
             End If
             UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled = False
             pb.UltraProgressBar1.Value = 26
-            If IO.Directory.Exists(SaveFileDialog1.FileName.Replace("\" + nomFichierGlob, "")) Then
-                repertoireRecent = SaveFileDialog1.FileName.Replace("\" + nomFichierGlob, "")
+            If IO.Directory.Exists(SaveFileDialog1.FileName.Replace(IO.Path.DirectorySeparatorChar + nomFichierGlob, "")) Then
+                repertoireRecent = SaveFileDialog1.FileName.Replace(IO.Path.DirectorySeparatorChar + nomFichierGlob, "")
             End If
 
             If Not DirectCast(UltraToolbarsManager1.Tools("FichiersRecents"), Infragistics.Win.UltraWinToolbars.ListTool).ListToolItems.Exists(SaveFileDialog1.FileName) Then
