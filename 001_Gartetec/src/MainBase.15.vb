@@ -339,7 +339,7 @@ Partial Public Class MainBase
                     Dim buffer(40) As Char
                     Dim newString As String
                     reader.Read(buffer, 0, 40)
-                    newString = Convert.ToString(buffer)
+                    newString = New String(buffer)
                     reader.Close()
 
                     ' The add-item window is hidden before items.bdi is replaced. Its categories
@@ -433,7 +433,7 @@ Partial Public Class MainBase
                     Dim buffer(25) As Char
                     Dim newString As String
                     reader.Read(buffer, 0, 20)
-                    newString = Convert.ToString(buffer)
+                    newString = New String(buffer)
                     reader.Close()
 
                     If newString.StartsWith("SQLite format 3") And OpenFileDialog1.FileName.EndsWith(".bdc") Then
@@ -496,7 +496,7 @@ Partial Public Class MainBase
                     Dim buffer(25) As Char
                     Dim newString As String
                     reader.Read(buffer, 0, 20)
-                    newString = Convert.ToString(buffer)
+                    newString = New String(buffer)
                     reader.Close()
                     If fenetreAjoutItem.Visible Then
                         fenetreAjoutItem.Hide()

@@ -27,8 +27,15 @@ Namespace Mono.Data.SqliteClient
             End Get
         End Property
 
+        ''' <summary>
+        ''' The older client reads the file only at the first command: a file that is not a database opens, and its first
+        ''' command fails.
+        ''' </summary>
         Public Sub Open()
-            Inner.Open()
+            Try
+                Inner.Open()
+            Catch ex As Global.Mono.Data.Sqlite.SqliteException When ex.ErrorCode = Global.Mono.Data.Sqlite.SQLiteErrorCode.NotADatabase
+            End Try
         End Sub
 
         Public Sub Close()

@@ -32,6 +32,13 @@ Public Class J04_Projets
     End Sub
 
     ''' <summary>
+    ''' A mouse click on a button (PerformClick skips a button that takes no focus).
+    ''' </summary>
+    Private Sub Cliquer(ByVal bouton As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bouton, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
     ''' One value read from a project file by plain SQL.
     ''' </summary>
     Private Function Lire(ByVal fichier As String, ByVal sql As String) As Object
@@ -69,5 +76,146 @@ Public Class J04_Projets
         Assert.Equal(1, listes)
         Assert.Equal("maison.bfx - Gartetec", fen.Text)
         Assert.Equal(fichier, VarGlob.pathFichierGlob)
+    End Sub
+
+    ''' <summary>
+    ''' The main window's MainFCalcul, made as MainProjet's load handler makes it.
+    ''' </summary>
+    Private Sub JoindreFeuilles(ByVal fen As MainBase)
+        Ui.Executer(Sub()
+                        fen.fenetreWiz = New MainFCalcul()
+                        fen.fenetreWiz.vraieFenetrePrin = fen
+                        fen.fenetreWiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
+                        fen.fenetreWiz.Show()
+                        fen.fenetreWiz.Close()
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J05_ouvrir_un_projet_recent()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim fichier As String = EnregistrerSous(fen, "recent.bfx")
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+        Dim recents = CType(fen.UltraToolbarsManager1.Tools("FichiersRecents"), Infragistics.Win.UltraWinToolbars.ListTool)
+        Ui.Executer(Sub() fen.UltraToolbarsManager1_ToolClick(fen.UltraToolbarsManager1, New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(recents, recents.ListToolItems(fichier))))
+        Assert.Equal("recent.bfx - Gartetec", fen.Text)
+        Assert.False(fen.UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub J05_un_fichier_recent_efface_est_signale_et_retire_de_la_liste()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim fichier As String = EnregistrerSous(fen, "efface.bfx")
+        File.Delete(fichier)
+        Dim recents = CType(fen.UltraToolbarsManager1.Tools("FichiersRecents"), Infragistics.Win.UltraWinToolbars.ListTool)
+        Ui.Vus.Clear()
+        Ui.Executer(Sub() fen.UltraToolbarsManager1_ToolClick(fen.UltraToolbarsManager1, New Infragistics.Win.UltraWinToolbars.ToolClickEventArgs(recents, recents.ListToolItems(fichier))))
+        Assert.Equal("Erreur: Impossible de trouver le fichier, vérifiez qu'il n'a pas été effacé", Ui.Vus.Single())
+        Assert.False(recents.ListToolItems.Exists(fichier))
+    End Sub
+
+    <Fact>
+    Public Sub J05_un_fichier_bfx_qui_n_est_pas_un_projet_est_refuse()
+        Dim fen As MainBase = Programme.Demarrer()
+        File.WriteAllText(Path.Combine(Programme.Racine, "faux.bfx"), "pas une base de données SQLite")
+        Dim fichier As String = EnregistrerSous(fen, "vrai.bfx")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 o.FileName = Path.Combine(Programme.Racine, "faux.bfx")
+                                                 o.DialogResult = DialogResult.OK
+                                             End Sub)
+        Assert.Contains("Fichier invalide: Erreur lors de l'ouverture du fichier", Ui.Vus)
+        Assert.Equal("vrai.bfx - Gartetec", fen.Text)
+    End Sub
+
+    <Fact>
+    Public Sub J05_parcourir_choisit_un_autre_dossier_et_supprimer_envoie_le_projet_a_la_corbeille()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim autre As String = Path.Combine(Programme.Racine, "Estimations Gartetec")
+        Directory.CreateDirectory(autre)
+        File.Copy(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), Path.Combine(autre, "garage.bfx"))
+        VarGlob.repertoireRecent = Path.Combine(Programme.Racine, "config")
+        Ui.Vus.Clear()
+        Dim avant, apres As Integer
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 Try
+                                                     avant = o.TableauProjets.Rows.Count
+                                                     o.Parcourir.PerformClick()
+                                                     o.TableauProjets.Rows(0).Activate()
+                                                     Cliquer(o.SupprProjet)
+                                                     apres = o.TableauProjets.Rows.Count
+                                                 Finally
+                                                     o.DialogResult = DialogResult.Cancel
+                                                 End Try
+                                             End Sub,
+                          Sub(f)
+                              Dim d As DirectoryPicker = CType(f, DirectoryPicker)
+                              ' Down from the drive "/" to the folder, each level expanded as the user does.
+                              Dim n = d.ArbreRepertoires.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).First(Function(r) r.Text = "/")
+                              For Each nom As String In autre.Split({"/"c}, StringSplitOptions.RemoveEmptyEntries)
+                                  n.Expanded = True
+                                  n = n.Nodes.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).First(Function(c) c.Text = nom)
+                              Next
+                              n.Selected = True
+                              d.OK.PerformClick()
+                          End Sub,
+                          Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Assert.Equal(0, avant)
+        Assert.Equal(0, apres)
+        Assert.False(File.Exists(Path.Combine(autre, "garage.bfx")))
+    End Sub
+
+    <Fact>
+    Public Sub J28_remettre_le_compteur_de_temps_a_zero()
+        Dim fen As MainBase = Programme.Demarrer()
+        fen.facade.setCompteurTemps(TimeSpan.FromHours(3).Ticks)
+        Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Cancel.PerformClick())
+        Assert.Equal(TimeSpan.FromHours(3).Ticks, fen.facade.getCompteurTemps())
+        Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Assert.Equal(0L, CLng(Lire(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), "SELECT CompteurTemps FROM AttributsProjet")))
+    End Sub
+
+    <Fact>
+    Public Sub J17_exporter_puis_importer_le_carnet_d_adresses()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim carnet As String = Path.Combine(VarGlob.currentDirectory, "db", "contacts.bdc")
+        Dim fichier As String = Path.Combine(Programme.Racine, "carnet.bdc")
+        Programme.Cliquer(fen, "Exporter le carnet d'adresses actuel", Sub(f) Repondre(f, fichier))
+        Assert.Equal(File.ReadAllBytes(carnet), File.ReadAllBytes(fichier))
+        File.WriteAllText(carnet, "")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Importer un carnet d'adresses", Sub(f) CType(f, CustomDialog).Accept.PerformClick(), Sub(f) Repondre(f, fichier))
+        Assert.Equal("Importation terminée: L'importation s'est terminée avec succès", Ui.Vus.Last())
+        Assert.Equal(File.ReadAllBytes(fichier), File.ReadAllBytes(carnet))
+    End Sub
+
+    <Fact>
+    Public Sub J17_exporter_puis_importer_les_feuilles_de_calcul()
+        Dim fen As MainBase = Programme.Demarrer()
+        JoindreFeuilles(fen)
+        Dim feuilles As String = Path.Combine(VarGlob.currentDirectory, "db", "fcalcul.bdf")
+        Dim fichier As String = Path.Combine(Programme.Racine, "feuilles.bdf")
+        Programme.Cliquer(fen, "Exporter la feuille de calcul actuelle", Sub(f) Repondre(f, fichier))
+        Assert.Equal(File.ReadAllBytes(feuilles), File.ReadAllBytes(fichier))
+        File.WriteAllText(feuilles, "")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Importer une feuille de calcul", Sub(f) CType(f, CustomDialog).Accept.PerformClick(), Sub(f) Repondre(f, fichier))
+        Assert.Contains("Importation terminée: L'importation s'est terminée avec succès", Ui.Vus)
+        Assert.Equal(File.ReadAllBytes(fichier), File.ReadAllBytes(feuilles))
+    End Sub
+
+    <Fact>
+    Public Sub J17_un_carnet_qui_n_est_pas_une_base_est_refuse()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim carnet As String = Path.Combine(VarGlob.currentDirectory, "db", "contacts.bdc")
+        Dim avant As Byte() = File.ReadAllBytes(carnet)
+        Dim fichier As String = Path.Combine(Programme.Racine, "faux.bdc")
+        File.WriteAllText(fichier, "Nom,Prénom")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Importer un carnet d'adresses", Sub(f) CType(f, CustomDialog).Accept.PerformClick(), Sub(f) Repondre(f, fichier))
+        Assert.Equal("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas un carnet d'adresses", Ui.Vus.Last())
+        Assert.Equal(avant, File.ReadAllBytes(carnet))
     End Sub
 End Class
