@@ -79,12 +79,13 @@ Public Class J04_Projets
     End Sub
 
     ''' <summary>
-    ''' The main window's MainFCalcul, made as MainProjet's load handler makes it.
+    ''' The main window's MainFCalcul, made as MainProjet's load handler makes it; its main window is a
+    ''' MainProjet whose window is never made (so its licence check never runs), holding fen's item window.
     ''' </summary>
     Private Sub JoindreFeuilles(ByVal fen As MainBase)
         Ui.Executer(Sub()
                         fen.fenetreWiz = New MainFCalcul()
-                        fen.fenetreWiz.vraieFenetrePrin = fen
+                        fen.fenetreWiz.vraieFenetrePrin = New MainProjet() With {.fenetreAjoutItem = fen.fenetreAjoutItem}
                         fen.fenetreWiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
                         fen.fenetreWiz.Show()
                         fen.fenetreWiz.Close()
