@@ -56,4 +56,69 @@ Public Class J08_Arbre
         Assert.Equal("Pièce", Lire("SELECT Type FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'"))
         Assert.Equal(Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Logement 1'"), Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'"))
     End Sub
+
+    ''' <summary>
+    ''' "Renommer": the label's edit box gets the text, then the edit ends as with the Enter key.
+    ''' </summary>
+    Private Sub Renommer(ByVal fen As MainBase, ByVal noeudTexte As String, ByVal nom As String)
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = Noeud(fen, noeudTexte)
+                        fen.ModifieDiv_Click(fen.ModifieDiv, EventArgs.Empty)
+                        Dim vue As TreeView = fen.Pieces
+                        Ui.Tous(vue).OfType(Of TextBox).First(Function(t) t.Visible).Text = nom
+                        vue.SelectedNode.EndEdit(False)
+                    End Sub)
+    End Sub
+
+    Private Function Arbre() As MainBase
+        Dim fen As MainBase = Programme.Demarrer()
+        Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Maison")
+        Ajouter(fen, "Niveau", "Maison", "Rez-de-chaussée")
+        Ajouter(fen, "Pièce", "Rez-de-chaussée", "Cuisine")
+        Ajouter(fen, "Pièce", "Rez-de-chaussée", "Salon")
+        Return fen
+    End Function
+
+    <Fact>
+    Public Sub J08_renommer_refuse_un_nom_vide_ou_deja_pris_au_meme_endroit()
+        Dim fen As MainBase = Arbre()
+        Ui.Vus.Clear()
+        Renommer(fen, "Cuisine", "Salon")
+        Renommer(fen, "Cuisine", "")
+        Renommer(fen, "Cuisine", "Salle à manger")
+        Assert.Equal({"Nom déjà utilisé: Ce nom est déjà utilisé par une salle située au même endroit", "Nom invalide: Ce nom n'est pas valide"}, Ui.Vus)
+        Assert.Equal("Rez-de-chaussée", Noeud(fen, "Salle à manger").Parent.Text)
+        Ui.Executer(Sub() fen.dumpHD())
+        Assert.Equal(1L, CLng(Lire("SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Salle à manger'")))
+    End Sub
+
+    <Fact>
+    Public Sub J08_supprimer_une_division_et_ses_pieces_mais_jamais_le_projet()
+        Dim fen As MainBase = Arbre()
+        Ui.Executer(Sub() fen.dumpHD())
+        Ui.Vus.Clear()
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = fen.Pieces.Nodes(0)
+                        fen.Supprimer_Click(fen.Supprimer, EventArgs.Empty)
+                    End Sub)
+        Assert.Equal("Erreur: Le projet ne peut pas être effacé", Ui.Vus.Single())
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = Noeud(fen, "Rez-de-chaussée")
+                        fen.Supprimer_Click(fen.Supprimer, EventArgs.Empty)
+                    End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Assert.Equal("Maison", fen.Pieces.ActiveNode.Text)
+        Assert.Equal(0, fen.Pieces.ActiveNode.Nodes.Count)
+        Ui.Executer(Sub() fen.dumpHD())
+        Assert.Equal(0L, CLng(Lire("SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom IN ('Rez-de-chaussée', 'Cuisine', 'Salon') AND (deleted IS NULL OR deleted = 0)")))
+    End Sub
+
+    <Fact>
+    Public Sub J08_la_couleur_d_etat_est_gardee_avec_la_piece()
+        Dim fen As MainBase = Arbre()
+        Ui.Executer(Sub() fen.Pieces.ActiveNode = Noeud(fen, "Salon"))
+        Programme.Cliquer(fen, "EtatVert")
+        Assert.Equal(Color.FromArgb(0, 255, 0), Noeud(fen, "Salon").Override.NodeAppearance.BackColor2)
+        Ui.Executer(Sub() fen.dumpHD())
+        Assert.Equal("Vert", Lire("SELECT Couleur FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
+    End Sub
 End Class
