@@ -1,0 +1,103 @@
+Imports Gartetec
+Imports Infragistics.Win.UltraWinGrid
+
+''' <summary>
+''' J9: a room's dimensions in text mode (feet and inches) and the adjustments, then the results.
+''' </summary>
+Public Class J09_Dimensions
+
+    ''' <summary>
+    ''' A room under a level, active, switched to text mode (the switch is confirmed).
+    ''' </summary>
+    Private Function PieceTextuelle() As MainBase
+        Dim fen As MainBase = Programme.Demarrer()
+        J08_Arbre.Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Maison")
+        J08_Arbre.Ajouter(fen, "Niveau", "Maison", "Rez-de-chaussée")
+        J08_Arbre.Ajouter(fen, "Pièce", "Rez-de-chaussée", "Cuisine")
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = J08_Arbre.Noeud(fen, "Cuisine")
+                        Cliquer(fen.ModeGraphique)
+                    End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Return fen
+    End Function
+
+    Private Shared Sub Cliquer(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Types a value in a cell of the dimensions grid and leaves the cell.
+    ''' </summary>
+    Private Sub Saisir(ByVal fen As MainBase, ByVal ligne As Integer, ByVal colonne As String, ByVal texte As String)
+        Ui.Executer(Sub()
+                        Dim grille As DataGridView = fen.DataGridDimensionsPiPo
+                        Dim titre As String = fen.DataGridDimensionsPiPo.DisplayLayout.Bands(0).Columns(colonne).Header.Caption
+                        grille.CurrentCell = grille.Rows(ligne).Cells(grille.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = titre).Index)
+                        grille.BeginEdit(True)
+                        grille.EditingControl.Text = texte
+                        grille.EndEdit()
+                        fen.DataGridDimensionsPiPo.PerformAction(UltraGridAction.CommitRow)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J09_piece_rectangulaire_en_pieds_et_pouces()
+        Dim fen As MainBase = PieceTextuelle()
+        Saisir(fen, 0, "LongueurPi", "10")
+        Saisir(fen, 0, "LongueurPo", "6")
+        Saisir(fen, 0, "LargeurPi", "12")
+        Assert.Equal(126.0, fen.PlancherVal)
+        Assert.Equal(126.0, fen.PlafondVal)
+        Assert.Equal(45.0, fen.PerimetreVal)
+        Assert.Equal(360.0, fen.MursVal)
+        Assert.Equal(1008.0, fen.VolumeVal)
+        Ui.Executer(Sub() fen.dumpHD())
+        Dim no As Object = Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'")
+        Assert.Equal(10.5, CDbl(Lire("SELECT Longueur FROM Dimensions WHERE NoPiece = " & no)))
+        Assert.Equal(360.0, CDbl(Lire("SELECT SurfaceMurs FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+    End Sub
+
+    Private Function Lire(ByVal sql As String) As Object
+        Using cnt As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", "projet.db") & ",version=3")
+            cnt.Open()
+            Using cmd = cnt.CreateCommand()
+                cmd.CommandText = sql
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Clicks in an adjustment's box, types the value and leaves it.
+    ''' </summary>
+    Private Sub Ajuster(ByVal aju As Infragistics.Win.UltraWinEditors.UltraTextEditor, ByVal texte As String)
+        Ui.Executer(Sub()
+                        Dim boite As Control = Ui.Tous(aju).OfType(Of TextBoxBase).First()
+                        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boite, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+                        boite.Text = texte
+                        aju.Editor.ExitEditMode(False, True)
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub J09_ajustements_plus_et_moins_changent_les_resultats()
+        Dim fen As MainBase = PieceTextuelle()
+        Saisir(fen, 0, "LongueurPi", "10")
+        Saisir(fen, 0, "LargeurPi", "12")
+        Ajuster(fen.aju_surfacePlancher, "5")
+        Assert.Equal(125.0, fen.PlancherVal)
+        Ajuster(fen.aju_perimetre, "2")
+        Assert.Equal(46.0, fen.PerimetreVal)
+        Ui.Executer(Sub() Cliquer(fen.MoinsAjuPlancher))
+        Assert.Equal(115.0, fen.PlancherVal)
+        Ui.Executer(Sub() Cliquer(fen.PlusAjuPlancher))
+        Assert.Equal(125.0, fen.PlancherVal)
+        Ui.Executer(Sub() Cliquer(fen.MoinsAjuPlancher))
+        Assert.Equal(Color.Red, fen.UltraTabControl1.Tabs("Ajustements").Appearance.ForeColor)
+        Ui.Executer(Sub() fen.dumpHD())
+        Dim no As Object = Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'")
+        Assert.Equal(-5.0, CDbl(Lire("SELECT AjustementPlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Assert.Equal(115.0, CDbl(Lire("SELECT SurfacePlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Assert.Equal(46.0, CDbl(Lire("SELECT Perimetre FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+    End Sub
+End Class
