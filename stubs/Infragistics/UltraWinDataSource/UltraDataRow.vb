@@ -243,14 +243,14 @@ Namespace Infragistics.Win.UltraWinDataSource
             Next
         End Sub
 
-        ''' <summary>Puts the row at index, gives it the values in column order, then raises RowAdded if asked.</summary>
+        ''' <summary>Puts the row at index, gives it the values in column order (a Nothing keeps the column's default), then raises RowAdded if asked.</summary>
         Private Function InsertRow(index As Integer, row As UltraDataRow, values As Object(), raiseEvents As Boolean) As UltraDataRow
             row.ParentCollection = Me
             _list.Insert(index, row)
             row.Attach()
             If values IsNot Nothing Then
                 For i As Integer = 0 To Math.Min(values.Length, Band.Columns.Count) - 1
-                    row.SetCellValue(Band.Columns(i), values(i), False)
+                    If values(i) IsNot Nothing Then row.SetCellValue(Band.Columns(i), values(i), False)
                 Next
             End If
             Dim src As UltraDataSource = Source

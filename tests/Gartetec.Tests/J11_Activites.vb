@@ -1,0 +1,138 @@
+Imports Gartetec
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinTree
+Imports Mono.Data.SqliteClient
+
+''' <summary>
+''' J11-J13: the activities of a room (from the price list, edited, imported).
+''' </summary>
+Public Class J11_Activites
+
+    ''' <summary>
+    ''' Adds a division through the add-division pane, as the user fills it: type, parent, name, OK.
+    ''' </summary>
+    Friend Shared Function AjouterDivision(ByVal fen As MainBase, ByVal type As String, ByVal nom As String) As UltraTreeNode
+        Dim noeud As UltraTreeNode = Nothing
+        Ui.Executer(Sub()
+                        fen.AjoutDivision_Click(Nothing, Nothing)
+                        Dim rangee As UltraGridRow = fen.ComboType.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells(0).Value) = type)
+                        rangee.Activated = True
+                        fen.ComboType_RowSelected(fen.ComboType, New RowSelectedEventArgs(rangee))
+                        fen.ComboParent.Rows(fen.ComboParent.Rows.Count - 1).Activated = True
+                        fen.ComboNom.Text = nom
+                        fen.ComboGardeRobe.Text = ""
+                        fen.OK_Click(Nothing, Nothing)
+                        noeud = Noeuds(fen.Pieces.Nodes).First(Function(n) n.Text = nom)
+                    End Sub)
+        Return noeud
+    End Function
+
+    Friend Shared Function Noeuds(ByVal liste As TreeNodesCollection) As IEnumerable(Of UltraTreeNode)
+        Return liste.Cast(Of UltraTreeNode).SelectMany(Function(n) {n}.Concat(Noeuds(n.Nodes)))
+    End Function
+
+    ''' <summary>
+    ''' A click on a button, as the mouse gives it (the editor's buttons take no focus).
+    ''' </summary>
+    Friend Shared Sub Clic(ByVal bouton As Control)
+        bouton.GetType().GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bouton, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>
+    ''' Types text in a grid cell and leaves the row, as the user does.
+    ''' </summary>
+    Friend Shared Sub Saisir(ByVal grille As UltraGrid, ByVal rangee As UltraGridRow, ByVal colonne As String, ByVal texte As String)
+        Application.DoEvents()
+        rangee.Cells(colonne).Activate()
+        grille.PerformAction(UltraGridAction.EnterEditMode)
+        grille.EditingControl.Text = texte
+        grille.PerformAction(UltraGridAction.ExitEditMode)
+        grille.PerformAction(UltraGridAction.CommitRow)
+    End Sub
+
+    ''' <summary>
+    ''' A new project with one room (building, level, room) of the given wall surface, the room active.
+    ''' </summary>
+    Friend Shared Function AvecPiece(ByRef piece As UltraTreeNode, Optional ByVal surfaceMurs As Double = 0) As MainBase
+        Dim fen As MainBase = Programme.Demarrer()
+        AjouterDivision(fen, "Bâtiment", "Maison")
+        AjouterDivision(fen, "Niveau", "Rez-de-chaussée")
+        piece = AjouterDivision(fen, "Pièce", "Cuisine")
+        Dim p As UltraTreeNode = piece
+        CType(p.Tag, Node).SurfaceMurs = surfaceMurs
+        Ui.Executer(Sub() fen.Pieces.ActiveNode = p)
+        Return fen
+    End Function
+
+    ''' <summary>
+    ''' A price-list item made in the editor: a category (the editor shows no button for it, so the
+    ''' price list's class adds it), then a sub-category and an item through the editor's buttons,
+    ''' named, with the unit cost of its labour line.
+    ''' </summary>
+    Friend Shared Sub CreerItem(ByVal fen As MainBase, ByVal nom As String, ByVal coutMD As String)
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        Ui.Executer(Sub()
+                        ai.Show()
+                        If ai.CategoriesData.Rows.Count = 0 Then
+                            fen.facade.ajouteItemComplet("Categories", "3", 0)
+                            ai.loadCategories()
+                            Clic(ai.AjoutSCatBouton)
+                        End If
+                        Clic(ai.AjoutItemBouton)
+                        ai.nomItemText.Focus()
+                        ai.nomItemText.Text = nom
+                        ai.NotesText.Focus()
+                        Saisir(ai.TableauCouts, ai.TableauCouts.Rows(1), "Coût unitaire", coutMD)
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The user picks the item named nom in the editor's list and clicks Accept.
+    ''' </summary>
+    Friend Shared Sub Accepter(ByVal fen As MainBase, ByVal nom As String)
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        Ui.Executer(Sub()
+                        Dim rangee As UltraGridRow = ai.ItemsList.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Nom").Value) = nom)
+                        rangee.Activate()
+                        rangee.Selected = True
+                        Clic(ai.Accept)
+                    End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' The rows of a query on the working copy, after the program writes it (dumpHD, as on save).
+    ''' </summary>
+    Friend Shared Function Lire(ByVal fen As MainBase, ByVal sql As String, Optional ByVal fichier As String = "projet.db") As List(Of Object())
+        Ui.Executer(Sub() fen.dumpHD())
+        Dim lignes As New List(Of Object())
+        Using conn As New SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", fichier) & ",version=3")
+            conn.Open()
+            Dim cmd As SqliteCommand = conn.CreateCommand()
+            cmd.CommandText = sql
+            Dim lecteur As SqliteDataReader = cmd.ExecuteReader()
+            While lecteur.Read()
+                Dim valeurs(lecteur.FieldCount - 1) As Object
+                For i As Integer = 0 To lecteur.FieldCount - 1
+                    valeurs(i) = lecteur(i)
+                Next
+                lignes.Add(valeurs)
+            End While
+            lecteur.Close()
+        End Using
+        Return lignes
+    End Function
+
+    <Fact>
+    Public Sub J11_un_item_de_la_liste_de_prix_devient_une_activite_de_la_piece()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        Accepter(fen, "Gypse 1/2")
+        Dim tableau As UltraGrid = fen.fenetreProprietesPiece.TableauActivites
+        Assert.Equal(1, tableau.Rows.Count)
+        Assert.Equal("Gypse 1/2", tableau.Rows(0).Cells("NomItem").Value)
+        Dim lignes = Lire(fen, "SELECT a.NomItem, a.NoItem, c.TypeCout, c.CoutUnitaire FROM Activites a JOIN CoutsActivite c ON c.NoActivite = a.NoActivite ORDER BY c.NoLigne")
+        Assert.Equal(2, lignes.Count)
+        Assert.Equal({"Gypse 1/2", "3.1.1", "Main d'oeuvre", 35.0}, lignes(1))
+    End Sub
+End Class
