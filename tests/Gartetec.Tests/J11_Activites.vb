@@ -9,11 +9,22 @@ Imports Mono.Data.SqliteClient
 Public Class J11_Activites
 
     ''' <summary>
+    ''' Ui.Executer in French Canadian, as MainProjet's load handler sets the forms' thread past the
+    ''' licence check (the culture does not outlive one Invoke here).
+    ''' </summary>
+    Friend Shared Sub Executer(ByVal action As Action, ByVal ParamArray reponses() As Action(Of Form))
+        Ui.Executer(Sub()
+                        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fr-ca")
+                        action()
+                    End Sub, reponses)
+    End Sub
+
+    ''' <summary>
     ''' Adds a division through the add-division pane, as the user fills it: type, parent, name, OK.
     ''' </summary>
     Friend Shared Function AjouterDivision(ByVal fen As MainBase, ByVal type As String, ByVal nom As String) As UltraTreeNode
         Dim noeud As UltraTreeNode = Nothing
-        Ui.Executer(Sub()
+        Executer(Sub()
                         fen.AjoutDivision_Click(Nothing, Nothing)
                         Dim rangee As UltraGridRow = fen.ComboType.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells(0).Value) = type)
                         rangee.Activated = True
@@ -60,7 +71,7 @@ Public Class J11_Activites
         piece = AjouterDivision(fen, "Pièce", "Cuisine")
         Dim p As UltraTreeNode = piece
         CType(p.Tag, Node).SurfaceMurs = surfaceMurs
-        Ui.Executer(Sub() fen.Pieces.ActiveNode = p)
+        Executer(Sub() fen.Pieces.ActiveNode = p)
         Return fen
     End Function
 
@@ -71,7 +82,7 @@ Public Class J11_Activites
     ''' </summary>
     Friend Shared Sub CreerItem(ByVal fen As MainBase, ByVal nom As String, ByVal coutMD As String)
         Dim ai As AjoutItem2 = fen.fenetreAjoutItem
-        Ui.Executer(Sub()
+        Executer(Sub()
                         ai.Show()
                         If ai.CategoriesData.Rows.Count = 0 Then
                             fen.facade.ajouteItemComplet("Categories", "3", 0)
@@ -91,7 +102,7 @@ Public Class J11_Activites
     ''' </summary>
     Friend Shared Sub Accepter(ByVal fen As MainBase, ByVal nom As String)
         Dim ai As AjoutItem2 = fen.fenetreAjoutItem
-        Ui.Executer(Sub()
+        Executer(Sub()
                         Dim rangee As UltraGridRow = ai.ItemsList.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Nom").Value) = nom)
                         rangee.Activate()
                         rangee.Selected = True
@@ -103,7 +114,7 @@ Public Class J11_Activites
     ''' The rows of a query on the working copy, after the program writes it (dumpHD, as on save).
     ''' </summary>
     Friend Shared Function Lire(ByVal fen As MainBase, ByVal sql As String, Optional ByVal fichier As String = "projet.db") As List(Of Object())
-        Ui.Executer(Sub() fen.dumpHD())
+        Executer(Sub() fen.dumpHD())
         Dim lignes As New List(Of Object())
         Using conn As New SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", fichier) & ",version=3")
             conn.Open()
@@ -134,5 +145,34 @@ Public Class J11_Activites
         Dim lignes = Lire(fen, "SELECT a.NomItem, a.NoItem, c.TypeCout, c.CoutUnitaire FROM Activites a JOIN CoutsActivite c ON c.NoActivite = a.NoActivite ORDER BY c.NoLigne")
         Assert.Equal(2, lignes.Count)
         Assert.Equal({"Gypse 1/2", "3.1.1", "Main d'oeuvre", 35.0}, lignes(1))
+    End Sub
+
+    <Fact>
+    Public Sub J12_les_couts_et_la_formule_donnent_les_totaux_de_l_activite()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece, 40)
+        CreerItem(fen, "Peinture", "2")
+        Accepter(fen, "Peinture")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                        Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Quantité", "10")
+                        Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Coût unitaire", "2,5")
+                    End Sub)
+        Dim activite As UltraGridRow = pp.TableauActivites.Rows(0)
+        Assert.Equal(25.0, CDbl(activite.Cells("Matériel").Value))
+        ' The labour line, still at 0, takes the material quantity: 10 x 2.
+        Assert.Equal(20.0, CDbl(activite.Cells("Main d'oeuvre").Value))
+        Assert.Equal(45.0, CDbl(activite.Cells("Total").Value))
+        ' The expert formula: the room's wall surface through its named reference.
+        Executer(Sub() Clic(Ui.Tous(pp.FormuleText).OfType(Of Button).First()),
+                    Sub(f)
+                        Ui.Tous(f).OfType(Of TextBox).First(Function(t) t.Multiline).Text = "[//_Surface murs]"
+                        f.DialogResult = DialogResult.OK
+                    End Sub)
+        Assert.Equal("[//_Surface murs]", activite.Cells("Formule").Value)
+        Assert.Equal(40.0, CDbl(activite.Cells("FormuleResultat").Value))
+        Assert.Equal(80.0, CDbl(activite.Cells("Main d'oeuvre").Value))
+        Dim lignes = Lire(fen, "SELECT Formule, TotalMainDOeuvre, TotalTotal FROM Activites")
+        Assert.Equal({"[//_Surface murs]", 80.0, CDbl(activite.Cells("Total").Value)}, lignes(0))
     End Sub
 End Class
