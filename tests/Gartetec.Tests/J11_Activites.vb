@@ -175,4 +175,30 @@ Public Class J11_Activites
         Dim lignes = Lire(fen, "SELECT Formule, TotalMainDOeuvre, TotalTotal FROM Activites")
         Assert.Equal({"[//_Surface murs]", 80.0, CDbl(activite.Cells("Total").Value)}, lignes(0))
     End Sub
+
+    <Fact>
+    Public Sub J13_les_activites_cochees_d_une_autre_piece_sont_importees()
+        Dim cuisine As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(cuisine)
+        CreerItem(fen, "Gypse 1/2", "35")
+        CreerItem(fen, "Peinture", "2")
+        Accepter(fen, "Gypse 1/2")
+        Accepter(fen, "Peinture")
+        Dim salon As UltraTreeNode = AjouterDivision(fen, "Pièce", "Salon")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     fen.Pieces.ActiveNode = salon
+                     Clic(pp.TransferButton)
+                 End Sub,
+                 Sub(f)
+                     Dim imp As ImporterActivites = CType(f, ImporterActivites)
+                     imp.Pieces.ActiveNode = Noeuds(imp.Pieces.Nodes).First(Function(n) n.Text = "Cuisine")
+                     ' Activities come checked; the user unchecks the one to leave.
+                     imp.DataActivites.Rows.Cast(Of Infragistics.Win.UltraWinDataSource.UltraDataRow).First(Function(r) CStr(r.GetCellValue("NomItem")) = "Gypse 1/2").SetCellValue("Transferer", False)
+                     Clic(imp.GoButton)
+                 End Sub)
+        Assert.Equal({"Peinture"}, pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
+        Dim lignes = Lire(fen, "SELECT p.Nom, a.NomItem FROM Activites a JOIN PiecesEtNiveaux p ON p.NoPiece = a.NoPiece ORDER BY p.Nom, a.Ordre")
+        Assert.Equal({"Cuisine|Gypse 1/2", "Cuisine|Peinture", "Salon|Peinture"}, lignes.Select(Function(l) l(0) & "|" & l(1)))
+    End Sub
 End Class
