@@ -209,6 +209,10 @@ Public Class AccesItems
             Case "Items"
                 dbcmd.CommandText = "DELETE FROM Items WHERE noItem = " + numero + " And noSousCategorie = " + noParent + " And noCategorie = " + noGrandParent
                 dbcmd.ExecuteNonQuery()
+                ' Its cost and time lines go too: the next item added takes its number again.
+                dbcmd.CommandText = "DELETE FROM CoutsItems WHERE NoItem = @noComplet; DELETE FROM TempsItems WHERE NoItem = @noComplet"
+                dbcmd.Parameters.Add("@noComplet", noGrandParent + "." + noParent + "." + numero)
+                dbcmd.ExecuteNonQuery()
         End Select
 
         conn.Close()
