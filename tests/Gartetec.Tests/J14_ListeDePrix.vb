@@ -65,4 +65,56 @@ Public Class J14_ListeDePrix
         J11_Activites.Executer(Sub() ai.SearchTextBox.Text = "Gyp")
         Assert.Equal("Gypse 1/2", ai.ItemsList.Rows.GetFilteredInNonGroupByRows().Single().Cells("Nom").Value)
     End Sub
+    Private Const EnTeteCsv As String = "Categorie;NoCategorie;SousCategorie;Nom;Notes;MaterielUnites;MaterielCoutUnitaire;MainDOeuvreUnites;MainDOeuvreCoutUnitaire;MatMDUnites;MatMDCoutUnitaire;TempsRequis;TempsUnites;FournitQuantite;FournitType;PrixUnitaireReference;Code;CodeMarchand;DateModification;DescriptionImage1;Image1;DescriptionImage2;Image2"
+
+    ''' <summary>
+    ''' Answers a file dialog with the given file, as the user types it and clicks Open/Save.
+    ''' </summary>
+    Private Function Fichier(ByVal dialogue As FileDialog, ByVal chemin As String) As Action(Of Form)
+        ' Mono's file dialog: its file name box and its Open/Save button.
+        Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogue)
+        Return Sub(f)
+                   CType(champ("fileNameComboBox"), Control).Text = chemin
+                   CType(champ("openSaveButton"), Button).PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub J16_un_csv_d_items_remplace_la_liste_de_prix_puis_s_exporte_en_csv_et_en_bdi()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim csv As String = Path.Combine(Programme.Racine, "items.csv")
+        File.WriteAllText(csv, EnTeteCsv & vbCrLf &
+                          "Finition;3;Murs;Gypse 1/2;Pose vissée;P.C.;0,45;P.C.;1,10;;;0,02;P.C.;;;;G12;;2024-1-15;;;;" & vbCrLf &
+                          "Finition;3;Murs;Plâtre;;;;Heures;55;;;;;;;;;;;;;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Dim oui As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+        Programme.Cliquer(fen, "Importer une base de données d'items", oui, Fichier(fen.OpenFileDialog1, csv))
+        Assert.Contains("Importation terminée: L'importation s'est terminée avec succès", Ui.Vus)
+        Dim items As String = Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
+        Assert.Equal({"3|1|Finition|Murs"}, Lire(items, "SELECT c.NoCategorie, s.NoSousCategorie, c.NomCategorie, s.NomSousCategorie FROM Categories c JOIN SousCategories s ON s.NoCategorie = c.NoCategorie"))
+        Assert.Equal({"3.1.1|Gypse 1/2|G12|Matériel|0.45", "3.1.1|Gypse 1/2|G12|Main d'oeuvre|1.1", "3.1.2|Plâtre||Main d'oeuvre|55"},
+                     Lire(items, "SELECT i.NoComplet, i.NomItem, i.Code, c.TypeCout, c.CoutUnitaire FROM Items i JOIN CoutsItems c ON c.NoItem = i.NoComplet ORDER BY i.NoComplet, c.NoLigne"))
+        Assert.Equal("Gypse 1/2", fen.fenetreAjoutItem.ItemsList.Rows(0).Cells("Nom").Value)
+        ' Back out: to CSV (read back the way it is imported) and to .bdi (a copy).
+        Dim sortie As String = Path.Combine(Programme.Racine, "sortie.csv")
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, sortie))
+        Dim lignes As String() = File.ReadAllLines(sortie, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Assert.Equal(EnTeteCsv, lignes(0))
+        Assert.StartsWith("Finition;3;Murs;Gypse 1/2;Pose vissée;P.C.;0.45;P.C.;1.1;", lignes(1))
+        Assert.Equal(3, lignes.Length)
+        Dim bdi As String = Path.Combine(Programme.Racine, "sortie.bdi")
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, bdi))
+        Assert.Equal(File.ReadAllBytes(items), File.ReadAllBytes(bdi))
+    End Sub
+
+    <Fact>
+    Public Sub J16_un_csv_sans_l_en_tete_est_refuse_et_la_liste_reste()
+        Dim fen As MainBase = Programme.Demarrer()
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        Dim csv As String = Path.Combine(Programme.Racine, "autre.csv")
+        File.WriteAllText(csv, "Nom;Prix" & vbCrLf & "Gypse;12" & vbCrLf)
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, Fichier(fen.OpenFileDialog1, csv))
+        Assert.Contains("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas une base de données d'items", Ui.Vus)
+        Assert.Equal({"Gypse 1/2"}, Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "SELECT NomItem FROM Items"))
+    End Sub
 End Class
