@@ -171,7 +171,7 @@ Public Class MainFCalcul
     ''' Adds a sheet under the "Feuilles Usager" child of the first root. That node must exist, or
     ''' Add is called on Nothing.
     ''' </summary>
-    Friend Overloads Sub AjoutDivision_Click1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Overrides Sub AjoutDivision_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         Dim uneNode As UltraTreeNode
 

@@ -117,4 +117,67 @@ Public Class J14_ListeDePrix
         Assert.Contains("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas une base de données d'items", Ui.Vus)
         Assert.Equal({"Gypse 1/2"}, Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "SELECT NomItem FROM Items"))
     End Sub
+    ''' <summary>
+    ''' The calculation-sheet window as MainProjet's load handler joins it (fenetreWiz). Its
+    ''' vraieFenetrePrin is typed MainProjet, whose handle creation is the licence check: here it is
+    ''' a MainProjet never shown, that only lends the price-list window.
+    ''' </summary>
+    Private Function FeuilleDeCalcul(ByVal fen As MainBase) As MainFCalcul
+        Dim wiz As MainFCalcul = Nothing
+        J11_Activites.Executer(Sub()
+                                   wiz = New MainFCalcul()
+                                   wiz.vraieFenetrePrin = New MainProjet() With {.fenetreAjoutItem = fen.fenetreAjoutItem}
+                                   wiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
+                                   fen.fenetreWiz = wiz
+                                   wiz.Show()
+                               End Sub)
+        Return wiz
+    End Function
+
+    ''' <summary>
+    ''' Types text in the add-row at the bottom of a grid, as the user starts a new row.
+    ''' </summary>
+    Private Sub SaisirNouvelleLigne(ByVal grille As UltraGrid, ByVal colonne As String, ByVal texte As String)
+        Dim dgv As DataGridView = grille
+        Application.DoEvents()
+        Dim c As Integer = dgv.Columns.Cast(Of DataGridViewColumn).First(Function(x) CType(x.Tag, UltraGridColumn).Key = colonne).Index
+        dgv.CurrentCell = dgv.Rows(dgv.Rows.Count - 1).Cells(c)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = texte
+        grille.PerformAction(UltraGridAction.ExitEditMode)
+        grille.PerformAction(UltraGridAction.CommitRow)
+    End Sub
+
+    <Fact>
+    Public Sub J14_une_feuille_de_calcul_avec_variable_et_formule_s_enregistre_dans_fcalcul()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = J11_Activites.AvecPiece(piece)
+        J11_Activites.CreerItem(fen, "Plinthe", "3")
+        Dim wiz As MainFCalcul = FeuilleDeCalcul(fen)
+        Dim pf As ProprietesBase = wiz.fenetreProprietesPiece
+        ' A new sheet, with a variable and an activity whose formula uses it.
+        J11_Activites.Executer(Sub()
+                                   J11_Activites.Clic(wiz.AjoutDivision)
+                                   SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
+                                   J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
+                               End Sub)
+        Assert.Equal("Nouvelle feuille", wiz.Pieces.ActiveNode.Text)
+        Assert.Equal("Feuilles Usager", wiz.Pieces.ActiveNode.Parent.Text)
+        J11_Activites.Accepter(fen, "Plinthe")
+        J11_Activites.Executer(Sub() J11_Activites.Clic(Ui.Tous(pf.FormuleText).OfType(Of Button).First()),
+                               Sub(f)
+                                   Ui.Tous(f).OfType(Of TextBox).First(Function(t) t.Multiline).Text = "[//Longueur] * 2"
+                                   f.DialogResult = DialogResult.OK
+                               End Sub)
+        Assert.Equal(24.0, CDbl(pf.TableauActivites.Rows(0).Cells("FormuleResultat").Value))
+        Assert.Equal(72.0, CDbl(pf.TableauActivites.Rows(0).Cells("Total").Value))
+        ' Closing hides the window and keeps the sheet; saving writes db\fcalcul.bdf.
+        J11_Activites.Executer(Sub()
+                                   wiz.Close()
+                                   wiz.dumpHD()
+                               End Sub)
+        Dim fcalcul As String = Path.Combine(VarGlob.currentDirectory, "db", "fcalcul.bdf")
+        Assert.Equal({"Nouvelle feuille|Longueur|12"}, Lire(fcalcul, "SELECT p.Nom, v.Description, v.Valeur FROM Variables v JOIN PiecesEtNiveaux p ON p.NoPiece = v.NoPiece"))
+        Assert.Equal({"Plinthe|[//Longueur] * 2|24|72"}, Lire(fcalcul, "SELECT NomItem, Formule, FormuleResultat, TotalTotal FROM Activites"))
+    End Sub
 End Class
