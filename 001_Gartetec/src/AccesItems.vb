@@ -908,7 +908,7 @@ Public Class AccesItems
             dbcmd.CommandText = "SELECT i.NoComplet, i.NomItem, i.FournitQte, i.FournitUnites, c.TypeActivite, ca.NomCategorie, s.NomSousCategorie " +
                                 "FROM Items i INNER JOIN CoutsItems c ON i.NoComplet = c.NoItem " +
                                 "INNER JOIN Categories ca ON ca.NoCategorie = i.NoCategorie " +
-                                "INNER JOIN SousCategories s ON s.NoSousCategorie = i.NoSousCategorie WHERE i.Code = '" + EntreeCodeText.Replace("'", "''") + "'"
+                                "INNER JOIN SousCategories s ON s.NoSousCategorie = i.NoSousCategorie AND s.NoCategorie = i.NoCategorie WHERE i.Code = '" + EntreeCodeText.Replace("'", "''") + "'"
             Dim reader As SqliteDataReader = dbcmd.ExecuteReader()
 
             If reader.Read Then

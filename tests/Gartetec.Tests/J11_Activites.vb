@@ -201,4 +201,61 @@ Public Class J11_Activites
         Dim lignes = Lire(fen, "SELECT p.Nom, a.NomItem FROM Activites a JOIN PiecesEtNiveaux p ON p.NoPiece = a.NoPiece ORDER BY p.Nom, a.Ordre")
         Assert.Equal({"Cuisine|Gypse 1/2", "Cuisine|Peinture", "Salon|Peinture"}, lignes.Select(Function(l) l(0) & "|" & l(1)))
     End Sub
+    <Fact>
+    Public Sub J11_la_barre_des_favoris_ajoute_l_item_a_la_piece_et_le_retire_en_mode_suppression()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        Executer(Sub()
+                     ai.ItemsList.Rows(0).Activate()
+                     Clic(ai.AjoutBarreItems)
+                 End Sub)
+        Dim favori As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = fen.ListeItems.Groups("3").Items("3.1.1")
+        Assert.Equal("Gypse 1/2", favori.Text)
+        Executer(Sub() fen.ListeItems_ItemClick(fen.ListeItems, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(favori)))
+        Dim activite As UltraGridRow = fen.fenetreProprietesPiece.TableauActivites.Rows.Cast(Of UltraGridRow).Single()
+        Assert.Equal({"3.1.1", "Gypse 1/2", "35"}, {CStr(activite.Cells("NoItem").Value), CStr(activite.Cells("NomItem").Value), CStr(activite.Cells("coutUniMD").Value)})
+        Assert.Equal(1, Lire(fen, "SELECT NoItem FROM BarreItems WHERE NoCategItem = 3").Count)
+        ' Delete mode: a click takes the item off the bar instead.
+        Executer(Sub()
+                     fen.SupprimerItem_Click(Nothing, Nothing)
+                     fen.ListeItems_ItemClick(fen.ListeItems, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(favori))
+                 End Sub)
+        Assert.Equal(1, fen.fenetreProprietesPiece.TableauActivites.Rows.Count)
+        Assert.False(fen.ListeItems.Groups.Exists("3") AndAlso fen.ListeItems.Groups("3").Items.Exists("3.1.1"))
+        Assert.Empty(Lire(fen, "SELECT NoItem FROM BarreItems"))
+    End Sub
+    <Fact>
+    Public Sub J11_une_activite_par_son_code_porte_la_sous_categorie_de_sa_categorie_et_sans_code_elle_est_vierge()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        ' A second category whose sub-category has the same number (1) as the first one's.
+        Executer(Sub()
+                     fen.facade.ajouteItemComplet("Categories", "4", 1)
+                     ai.loadCategories()
+                     ai.CategoriesList.Rows(1).Selected = True
+                     Clic(ai.AjoutSCatBouton)
+                     Application.DoEvents()
+                     Clic(ai.ModifSCatBouton)
+                     ai.SousCategList.EditingControl.Text = "Planchers"
+                     ai.SousCategList.PerformAction(UltraGridAction.ExitEditMode)
+                     Clic(ai.AjoutItemBouton)
+                     ai.nomItemText.Text = "Tuile"
+                     ai.CodeText.Focus()
+                     ai.CodeText.Text = "T1"
+                     ai.NotesText.Focus()
+                 End Sub)
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     pp.EntreeCodeText.Text = "T1"
+                     Clic(pp.AjoutActiviteVierge)
+                     Clic(pp.AjoutActiviteVierge)
+                 End Sub)
+        Dim lignes = pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) String.Join("|", {"NoItem", "NomItem", "categItem", "SousCategItem"}.Select(Function(c) CStr(r.Cells(c).Value))))
+        Assert.Equal({"4.1.1|Tuile|Nouvelle catégorie|Planchers", "-1||Accessoires Divers|Autre"}, lignes)
+        Assert.Equal("", pp.EntreeCodeText.Text)
+    End Sub
 End Class
