@@ -258,4 +258,37 @@ Public Class J11_Activites
         Assert.Equal({"4.1.1|Tuile|Nouvelle catégorie|Planchers", "-1||Accessoires Divers|Autre"}, lignes)
         Assert.Equal("", pp.EntreeCodeText.Text)
     End Sub
+    <Fact>
+    Public Sub J12_fusionner_remplacer_l_item_puis_supprimer_l_activite()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        CreerItem(fen, "Plâtre", "12")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        ' The same item twice, 10 then 5 sheets: merged into one activity of 15.
+        For Each qte As String In {"10", "5"}
+            Accepter(fen, "Gypse 1/2")
+            Executer(Sub() Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Quantité", qte))
+        Next
+        Executer(Sub() Clic(pp.FusionActivites))
+        Dim activite As UltraGridRow = pp.TableauActivites.Rows.Cast(Of UltraGridRow).Single()
+        Assert.Equal(15.0, CDbl(activite.Cells("qteMat").Value))
+        Assert.Equal(525.0, CDbl(activite.Cells("Total").Value))
+        ' The item replaced by another of the price list: its costs come along.
+        Executer(Sub() Clic(pp.ModifierItem),
+                 Sub(f)
+                     Dim ai As AjoutItem2 = CType(f, AjoutItem2)
+                     Dim rangee As UltraGridRow = ai.ItemsList.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Nom").Value) = "Plâtre")
+                     rangee.Activate()
+                     rangee.Selected = True
+                     Clic(ai.ChoisirPorteFen)
+                 End Sub)
+        activite = pp.TableauActivites.Rows(0)
+        Assert.Equal({"3.1.2", "Plâtre", "12"}, {CStr(activite.Cells("NoItem").Value), CStr(activite.Cells("NomItem").Value), CStr(activite.Cells("coutUniMD").Value)})
+        Assert.Equal({"Plâtre"}, Lire(fen, "SELECT NomItem FROM Activites").Select(Function(l) CStr(l(0))))
+        ' Deleted after the warning: the room and the working copy have none left.
+        Executer(Sub() Clic(pp.SupprActivite), Sub(f) f.DialogResult = DialogResult.Yes)
+        Assert.Equal(0, pp.TableauActivites.Rows.Count)
+        Assert.Empty(Lire(fen, "SELECT NomItem FROM Activites"))
+    End Sub
 End Class
