@@ -291,4 +291,20 @@ Public Class J11_Activites
         Assert.Equal(0, pp.TableauActivites.Rows.Count)
         Assert.Empty(Lire(fen, "SELECT NomItem FROM Activites"))
     End Sub
+    <Fact>
+    Public Sub J12_cocher_les_murs_donne_la_quantite_de_la_surface_des_murs()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece, 40)
+        CreerItem(fen, "Peinture", "2")
+        Accepter(fen, "Peinture")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     pp.CheckMurs.Focus()
+                     pp.CheckMurs.Checked = True
+                 End Sub)
+        Dim activite As UltraGridRow = pp.TableauActivites.Rows(0)
+        Assert.True(CBool(activite.Cells("Murs").Value))
+        Assert.Equal({40.0, 80.0}, {CDbl(activite.Cells("qteMD").Value), CDbl(activite.Cells("Total").Value)})
+        Assert.Contains("murs", CStr(activite.Cells("Description").Value).ToLower())
+    End Sub
 End Class
