@@ -307,4 +307,42 @@ Public Class J11_Activites
         Assert.Equal({40.0, 80.0}, {CDbl(activite.Cells("qteMD").Value), CDbl(activite.Cells("Total").Value)})
         Assert.Contains("murs", CStr(activite.Cells("Description").Value).ToLower())
     End Sub
+    <Fact>
+    Public Sub J13_les_activites_d_une_piece_d_un_autre_projet_bfx_sont_importees()
+        Dim cuisine As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(cuisine)
+        CreerItem(fen, "Gypse 1/2", "35")
+        Accepter(fen, "Gypse 1/2")
+        Dim autre As String = Path.Combine(Programme.Racine, "autre.bfx")
+        Executer(Sub() fen.enregistrerProjetSous(), Sub(f)
+                                                      Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fen.SaveFileDialog1)
+                                                      CType(champ("fileNameComboBox"), Control).Text = autre
+                                                      CType(champ("openSaveButton"), Button).PerformClick()
+                                                  End Sub)
+        Assert.True(File.Exists(autre))
+        ' A new project, its own room, and the other project's room as the source.
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+        AjouterDivision(fen, "Bâtiment", "Chalet")
+        AjouterDivision(fen, "Niveau", "Étage")
+        Dim salon As UltraTreeNode = AjouterDivision(fen, "Pièce", "Salon")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     fen.Pieces.ActiveNode = salon
+                     Clic(pp.TransferButton)
+                 End Sub,
+                 Sub(f)
+                     Dim imp As ImporterActivites = CType(f, ImporterActivites)
+                     imp.SourceOption.CheckedIndex = 1
+                     Clic(imp.ChoisirBouton)
+                     imp.Pieces.ActiveNode = Noeuds(imp.Pieces.Nodes).First(Function(n) n.Text = "Cuisine")
+                     Clic(imp.GoButton)
+                 End Sub,
+                 Sub(f)
+                     Dim ouv As OuvertureProjet = CType(f, OuvertureProjet)
+                     ouv.TableauProjets.Rows(0).Activate()
+                     Clic(ouv.OK)
+                 End Sub)
+        Assert.Equal({"Gypse 1/2"}, pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
+        Assert.Equal({"Salon|Gypse 1/2|35"}, Lire(fen, "SELECT p.Nom, a.NomItem, a.CoutUniMD FROM Activites a JOIN PiecesEtNiveaux p ON p.NoPiece = a.NoPiece").Select(Function(l) String.Join("|", l)))
+    End Sub
 End Class
