@@ -243,7 +243,7 @@ Namespace Infragistics.Win.UltraWinDataSource
             Next
         End Sub
 
-        ''' <summary>Puts the row at index, gives it the values in column order (a Nothing keeps the column's default), then raises RowAdded if asked.</summary>
+        ''' <summary>Puts the row at index, gives it the values in column order (a Nothing value leaves the column's default), then raises RowAdded if asked.</summary>
         Private Function InsertRow(index As Integer, row As UltraDataRow, values As Object(), raiseEvents As Boolean) As UltraDataRow
             row.ParentCollection = Me
             _list.Insert(index, row)
