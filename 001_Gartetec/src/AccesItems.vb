@@ -205,6 +205,10 @@ Public Class AccesItems
             Case "SousCategories"
                 dbcmd.CommandText = "DELETE FROM SousCategories WHERE noSousCategorie = " + numero + " And noCategorie = " + noParent
                 dbcmd.ExecuteNonQuery()
+                ' Its items and their lines go too: the next sub-category added takes its number again.
+                dbcmd.CommandText = "DELETE FROM CoutsItems WHERE NoItem LIKE @prefixe; DELETE FROM TempsItems WHERE NoItem LIKE @prefixe; DELETE FROM Items WHERE NoComplet LIKE @prefixe"
+                dbcmd.Parameters.Add("@prefixe", noParent + "." + numero + ".%")
+                dbcmd.ExecuteNonQuery()
 
             Case "Items"
                 dbcmd.CommandText = "DELETE FROM Items WHERE noItem = " + numero + " And noSousCategorie = " + noParent + " And noCategorie = " + noGrandParent

@@ -180,4 +180,15 @@ Public Class J14_ListeDePrix
         Assert.Equal({"Nouvelle feuille|Longueur|12"}, Lire(fcalcul, "SELECT p.Nom, v.Description, v.Valeur FROM Variables v JOIN PiecesEtNiveaux p ON p.NoPiece = v.NoPiece"))
         Assert.Equal({"Plinthe|[//Longueur] * 2|24|72"}, Lire(fcalcul, "SELECT NomItem, Formule, FormuleResultat, TotalTotal FROM Activites"))
     End Sub
+    <Fact>
+    Public Sub J15_une_sous_categorie_supprimee_ne_rend_pas_ses_items_a_la_suivante()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.SupprSCatBouton), Sub(f) f.DialogResult = DialogResult.Yes)
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.AjoutSCatBouton))
+        Assert.Equal(1, ai.SousCategList.Rows.Count)
+        Assert.Equal(0, ai.ItemsList.Rows.Count)
+        Assert.Empty(Lire(Items(), "SELECT NomItem FROM Items UNION ALL SELECT NoItem FROM CoutsItems"))
+    End Sub
 End Class
