@@ -1380,8 +1380,8 @@ sauteItem:
             Directory.SetCurrentDirectory(System.IO.Path.GetDirectoryName(filenameExcel))
 
             If escapeCSVToDB(csvReader.Item("Image1"), False) <> "" Then
-                If System.IO.File.Exists(csvReader.Item("Image1")) Then
-                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image1"))
+                If System.IO.File.Exists(csvReader.Item("Image1").Replace("\", Path.DirectorySeparatorChar)) Then
+                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image1").Replace("\", Path.DirectorySeparatorChar))
                     Dim imagepetiteout As Image
                     Dim imagegrande As Image
                     Images.resizeImages(imagepetite, imagepetiteout, imagegrande)
@@ -1430,8 +1430,8 @@ sauteItem:
             End If
 
             If escapeCSVToDB(csvReader.Item("Image2"), False) <> "" Then
-                If System.IO.File.Exists(csvReader.Item("Image2")) Then
-                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image2"))
+                If System.IO.File.Exists(csvReader.Item("Image2").Replace("\", Path.DirectorySeparatorChar)) Then
+                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image2").Replace("\", Path.DirectorySeparatorChar))
                     Dim imagepetiteout As Image
                     Dim imagegrande As Image
                     Images.resizeImages(imagepetite, imagepetiteout, imagegrande)

@@ -191,4 +191,27 @@ Public Class J14_ListeDePrix
         Assert.Equal(0, ai.ItemsList.Rows.Count)
         Assert.Empty(Lire(Items(), "SELECT NomItem FROM Items UNION ALL SELECT NoItem FROM CoutsItems"))
     End Sub
+    <Fact>
+    Public Sub J16_l_image_d_un_item_du_csv_s_affiche_et_revient_a_l_export()
+        Dim fen As MainBase = Programme.Demarrer()
+        Directory.CreateDirectory(Path.Combine(Programme.Racine, "items_images"))
+        Using photo As New Bitmap(40, 30)
+            Graphics.FromImage(photo).Clear(Color.Red)
+            photo.Save(Path.Combine(Programme.Racine, "items_images", "gypse.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim csv As String = Path.Combine(Programme.Racine, "items.csv")
+        File.WriteAllText(csv, EnTeteCsv & vbCrLf &
+                          "Finition;3;Murs;Gypse 1/2;;P.C.;0,45;;;;;;;;;;;;;Panneau;items_images\gypse.jpg;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, Fichier(fen.OpenFileDialog1, csv))
+        Dim items As String = Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
+        Assert.Equal({"3.1.1|Panneau"}, Lire(items, "SELECT IDProprietaire, Description FROM Images"))
+        J11_Activites.Executer(Sub() fen.fenetreAjoutItem.Show())
+        Assert.NotNull(fen.fenetreAjoutItem.PictureBox1.Image)
+        Dim sortie As String = Path.Combine(Programme.Racine, "export", "sortie.csv")
+        Directory.CreateDirectory(Path.GetDirectoryName(sortie))
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, sortie))
+        Dim ligne As String = File.ReadAllLines(sortie, Text.Encoding.GetEncoding("ISO-8859-1"))(1)
+        Assert.EndsWith(";Panneau;items_images\Gypse----1.jpg;;", ligne)
+        Assert.True(File.Exists(Path.Combine(Programme.Racine, "export", "items_images", "Gypse----1.jpg")))
+    End Sub
 End Class
