@@ -214,4 +214,25 @@ Public Class J14_ListeDePrix
         Assert.EndsWith(";Panneau;items_images\Gypse----1.jpg;;", ligne)
         Assert.True(File.Exists(Path.Combine(Programme.Racine, "export", "items_images", "Gypse----1.jpg")))
     End Sub
+    <Fact>
+    Public Sub J15_un_code_deja_pris_par_un_autre_item_est_refuse()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        Dim donnerCode = Sub(code As String)
+                             J11_Activites.Executer(Sub()
+                                                        ai.CodeText.Focus()
+                                                        ai.CodeText.Text = code
+                                                        ai.NotesText.Focus()
+                                                    End Sub)
+                         End Sub
+        donnerCode("G12")
+        J11_Activites.CreerItem(fen, "Plâtre", "12")
+        Ui.Vus.Clear()
+        donnerCode("G12")
+        Assert.Equal({"Erreur: Ce code est déjà utilisé par un autre item"}, Ui.Vus)
+        Assert.Equal("", ai.CodeText.Text)
+        donnerCode("P1")
+        Assert.Equal({"Gypse 1/2|G12", "Plâtre|P1"}, Lire(Items(), "SELECT NomItem, Code FROM Items ORDER BY NoItem"))
+    End Sub
 End Class
