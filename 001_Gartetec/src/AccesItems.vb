@@ -205,9 +205,17 @@ Public Class AccesItems
             Case "SousCategories"
                 dbcmd.CommandText = "DELETE FROM SousCategories WHERE noSousCategorie = " + numero + " And noCategorie = " + noParent
                 dbcmd.ExecuteNonQuery()
+                ' Its items and their lines go too: the next sub-category added takes its number again.
+                dbcmd.CommandText = "DELETE FROM CoutsItems WHERE NoItem LIKE @prefixe; DELETE FROM TempsItems WHERE NoItem LIKE @prefixe; DELETE FROM Items WHERE NoComplet LIKE @prefixe"
+                dbcmd.Parameters.Add("@prefixe", noParent + "." + numero + ".%")
+                dbcmd.ExecuteNonQuery()
 
             Case "Items"
                 dbcmd.CommandText = "DELETE FROM Items WHERE noItem = " + numero + " And noSousCategorie = " + noParent + " And noCategorie = " + noGrandParent
+                dbcmd.ExecuteNonQuery()
+                ' Its cost and time lines go too: the next item added takes its number again.
+                dbcmd.CommandText = "DELETE FROM CoutsItems WHERE NoItem = @noComplet; DELETE FROM TempsItems WHERE NoItem = @noComplet"
+                dbcmd.Parameters.Add("@noComplet", noGrandParent + "." + noParent + "." + numero)
                 dbcmd.ExecuteNonQuery()
         End Select
 
@@ -904,7 +912,7 @@ Public Class AccesItems
             dbcmd.CommandText = "SELECT i.NoComplet, i.NomItem, i.FournitQte, i.FournitUnites, c.TypeActivite, ca.NomCategorie, s.NomSousCategorie " +
                                 "FROM Items i INNER JOIN CoutsItems c ON i.NoComplet = c.NoItem " +
                                 "INNER JOIN Categories ca ON ca.NoCategorie = i.NoCategorie " +
-                                "INNER JOIN SousCategories s ON s.NoSousCategorie = i.NoSousCategorie WHERE i.Code = '" + EntreeCodeText.Replace("'", "''") + "'"
+                                "INNER JOIN SousCategories s ON s.NoSousCategorie = i.NoSousCategorie AND s.NoCategorie = i.NoCategorie WHERE i.Code = '" + EntreeCodeText.Replace("'", "''") + "'"
             Dim reader As SqliteDataReader = dbcmd.ExecuteReader()
 
             If reader.Read Then
@@ -1372,8 +1380,8 @@ sauteItem:
             Directory.SetCurrentDirectory(System.IO.Path.GetDirectoryName(filenameExcel))
 
             If escapeCSVToDB(csvReader.Item("Image1"), False) <> "" Then
-                If System.IO.File.Exists(csvReader.Item("Image1")) Then
-                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image1"))
+                If System.IO.File.Exists(csvReader.Item("Image1").Replace("\", Path.DirectorySeparatorChar)) Then
+                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image1").Replace("\", Path.DirectorySeparatorChar))
                     Dim imagepetiteout As Image
                     Dim imagegrande As Image
                     Images.resizeImages(imagepetite, imagepetiteout, imagegrande)
@@ -1422,8 +1430,8 @@ sauteItem:
             End If
 
             If escapeCSVToDB(csvReader.Item("Image2"), False) <> "" Then
-                If System.IO.File.Exists(csvReader.Item("Image2")) Then
-                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image2"))
+                If System.IO.File.Exists(csvReader.Item("Image2").Replace("\", Path.DirectorySeparatorChar)) Then
+                    Dim imagepetite As Image = Image.FromFile(csvReader.Item("Image2").Replace("\", Path.DirectorySeparatorChar))
                     Dim imagepetiteout As Image
                     Dim imagegrande As Image
                     Images.resizeImages(imagepetite, imagepetiteout, imagegrande)

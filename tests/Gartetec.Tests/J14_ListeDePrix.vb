@@ -1,0 +1,238 @@
+Imports Gartetec
+Imports Infragistics.Win.UltraWinGrid
+Imports Infragistics.Win.UltraWinTree
+Imports Mono.Data.SqliteClient
+
+''' <summary>
+''' J14-J16: calculation sheets and the price list (its editor, its CSV and .bdi files).
+''' </summary>
+Public Class J14_ListeDePrix
+
+    ''' <summary>
+    ''' The rows of a query on a data file of the user's folder (db\items.bdi...).
+    ''' </summary>
+    Private Function Lire(ByVal fichier As String, ByVal sql As String) As List(Of String)
+        Dim lignes As New List(Of String)
+        Using conn As New SqliteConnection("URI=file:" & fichier & ",version=3")
+            conn.Open()
+            Dim cmd As SqliteCommand = conn.CreateCommand()
+            cmd.CommandText = sql
+            Dim lecteur As SqliteDataReader = cmd.ExecuteReader()
+            While lecteur.Read()
+                Dim valeurs As New List(Of String)
+                For i As Integer = 0 To lecteur.FieldCount - 1
+                    valeurs.Add(Convert.ToString(lecteur(i), Globalization.CultureInfo.InvariantCulture))
+                Next
+                lignes.Add(String.Join("|", valeurs))
+            End While
+            lecteur.Close()
+        End Using
+        Return lignes
+    End Function
+
+    Private Function Items() As String
+        Return Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
+    End Function
+
+    <Fact>
+    Public Sub J15_l_editeur_de_la_liste_de_prix_ajoute_renomme_supprime_et_cherche()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        J11_Activites.CreerItem(fen, "Plâtre", "12")
+        J11_Activites.Executer(Sub()
+                                   ' The sub-category renamed in its list.
+                                   J11_Activites.Clic(ai.ModifSCatBouton)
+                                   ai.SousCategList.EditingControl.Text = "Murs"
+                                   ai.SousCategList.PerformAction(UltraGridAction.ExitEditMode)
+                                   ' The second item deleted, after the warning.
+                                   ai.ItemsList.Rows(1).Activate()
+                                   ai.ItemsList.Rows(1).Selected = True
+                               End Sub)
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.SupprItemBouton), Sub(f) f.DialogResult = DialogResult.Yes)
+        Assert.Equal({"3|1|Murs"}, Lire(Items(), "SELECT NoCategorie, NoSousCategorie, NomSousCategorie FROM SousCategories"))
+        Assert.Equal({"3.1.1|Gypse 1/2"}, Lire(Items(), "SELECT NoComplet, NomItem FROM Items"))
+        Assert.Equal({"3.1.1"}, Lire(Items(), "SELECT DISTINCT NoItem FROM CoutsItems"))
+        ' A new item takes the deleted one's number, and none of its costs.
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.AjoutItemBouton))
+        Assert.Equal({"3.1.1|Main d'oeuvre|35", "3.1.2|Main d'oeuvre|0"}, Lire(Items(), "SELECT NoItem, TypeCout, CoutUnitaire FROM CoutsItems WHERE NoLigne = 1 ORDER BY NoItem"))
+        ' The search keeps the lists to what holds the text.
+        J11_Activites.Executer(Sub()
+                                   ai.SearchTextBox.Focus()
+                                   ai.SearchTextBox.Text = "Plâtre"
+                               End Sub)
+        Assert.Empty(ai.ItemsList.Rows.GetFilteredInNonGroupByRows())
+        J11_Activites.Executer(Sub() ai.SearchTextBox.Text = "Gyp")
+        Assert.Equal("Gypse 1/2", ai.ItemsList.Rows.GetFilteredInNonGroupByRows().Single().Cells("Nom").Value)
+    End Sub
+    Private Const EnTeteCsv As String = "Categorie;NoCategorie;SousCategorie;Nom;Notes;MaterielUnites;MaterielCoutUnitaire;MainDOeuvreUnites;MainDOeuvreCoutUnitaire;MatMDUnites;MatMDCoutUnitaire;TempsRequis;TempsUnites;FournitQuantite;FournitType;PrixUnitaireReference;Code;CodeMarchand;DateModification;DescriptionImage1;Image1;DescriptionImage2;Image2"
+
+    ''' <summary>
+    ''' Answers a file dialog with the given file, as the user types it and clicks Open/Save.
+    ''' </summary>
+    Private Function Fichier(ByVal dialogue As FileDialog, ByVal chemin As String) As Action(Of Form)
+        ' Mono's file dialog: its file name box and its Open/Save button.
+        Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogue)
+        Return Sub(f)
+                   CType(champ("fileNameComboBox"), Control).Text = chemin
+                   CType(champ("openSaveButton"), Button).PerformClick()
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub J16_un_csv_d_items_remplace_la_liste_de_prix_puis_s_exporte_en_csv_et_en_bdi()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim csv As String = Path.Combine(Programme.Racine, "items.csv")
+        File.WriteAllText(csv, EnTeteCsv & vbCrLf &
+                          "Finition;3;Murs;Gypse 1/2;Pose vissée;P.C.;0,45;P.C.;1,10;;;0,02;P.C.;;;;G12;;2024-1-15;;;;" & vbCrLf &
+                          "Finition;3;Murs;Plâtre;;;;Heures;55;;;;;;;;;;;;;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Dim oui As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
+        Programme.Cliquer(fen, "Importer une base de données d'items", oui, Fichier(fen.OpenFileDialog1, csv))
+        Assert.Contains("Importation terminée: L'importation s'est terminée avec succès", Ui.Vus)
+        Dim items As String = Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
+        Assert.Equal({"3|1|Finition|Murs"}, Lire(items, "SELECT c.NoCategorie, s.NoSousCategorie, c.NomCategorie, s.NomSousCategorie FROM Categories c JOIN SousCategories s ON s.NoCategorie = c.NoCategorie"))
+        Assert.Equal({"3.1.1|Gypse 1/2|G12|Matériel|0.45", "3.1.1|Gypse 1/2|G12|Main d'oeuvre|1.1", "3.1.2|Plâtre||Main d'oeuvre|55"},
+                     Lire(items, "SELECT i.NoComplet, i.NomItem, i.Code, c.TypeCout, c.CoutUnitaire FROM Items i JOIN CoutsItems c ON c.NoItem = i.NoComplet ORDER BY i.NoComplet, c.NoLigne"))
+        Assert.Equal("Gypse 1/2", fen.fenetreAjoutItem.ItemsList.Rows(0).Cells("Nom").Value)
+        ' Back out: to CSV (read back the way it is imported) and to .bdi (a copy).
+        Dim sortie As String = Path.Combine(Programme.Racine, "sortie.csv")
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, sortie))
+        Dim lignes As String() = File.ReadAllLines(sortie, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Assert.Equal(EnTeteCsv, lignes(0))
+        Assert.StartsWith("Finition;3;Murs;Gypse 1/2;Pose vissée;P.C.;0.45;P.C.;1.1;", lignes(1))
+        Assert.Equal(3, lignes.Length)
+        Dim bdi As String = Path.Combine(Programme.Racine, "sortie.bdi")
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, bdi))
+        Assert.Equal(File.ReadAllBytes(items), File.ReadAllBytes(bdi))
+    End Sub
+
+    <Fact>
+    Public Sub J16_un_csv_sans_l_en_tete_est_refuse_et_la_liste_reste()
+        Dim fen As MainBase = Programme.Demarrer()
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        Dim csv As String = Path.Combine(Programme.Racine, "autre.csv")
+        File.WriteAllText(csv, "Nom;Prix" & vbCrLf & "Gypse;12" & vbCrLf)
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, Fichier(fen.OpenFileDialog1, csv))
+        Assert.Contains("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas une base de données d'items", Ui.Vus)
+        Assert.Equal({"Gypse 1/2"}, Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "SELECT NomItem FROM Items"))
+    End Sub
+    ''' <summary>
+    ''' The calculation-sheet window as MainProjet's load handler joins it (fenetreWiz). Its
+    ''' vraieFenetrePrin is typed MainProjet, whose handle creation is the licence check: here it is
+    ''' a MainProjet never shown, that only lends the price-list window.
+    ''' </summary>
+    Private Function FeuilleDeCalcul(ByVal fen As MainBase) As MainFCalcul
+        Dim wiz As MainFCalcul = Nothing
+        J11_Activites.Executer(Sub()
+                                   wiz = New MainFCalcul()
+                                   wiz.vraieFenetrePrin = New MainProjet() With {.fenetreAjoutItem = fen.fenetreAjoutItem}
+                                   wiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
+                                   fen.fenetreWiz = wiz
+                                   wiz.Show()
+                               End Sub)
+        Return wiz
+    End Function
+
+    ''' <summary>
+    ''' Types text in the add-row at the bottom of a grid, as the user starts a new row.
+    ''' </summary>
+    Private Sub SaisirNouvelleLigne(ByVal grille As UltraGrid, ByVal colonne As String, ByVal texte As String)
+        Dim dgv As DataGridView = grille
+        Application.DoEvents()
+        Dim c As Integer = dgv.Columns.Cast(Of DataGridViewColumn).First(Function(x) CType(x.Tag, UltraGridColumn).Key = colonne).Index
+        dgv.CurrentCell = dgv.Rows(dgv.Rows.Count - 1).Cells(c)
+        dgv.BeginEdit(True)
+        dgv.EditingControl.Text = texte
+        grille.PerformAction(UltraGridAction.ExitEditMode)
+        grille.PerformAction(UltraGridAction.CommitRow)
+    End Sub
+
+    <Fact>
+    Public Sub J14_une_feuille_de_calcul_avec_variable_et_formule_s_enregistre_dans_fcalcul()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = J11_Activites.AvecPiece(piece)
+        J11_Activites.CreerItem(fen, "Plinthe", "3")
+        Dim wiz As MainFCalcul = FeuilleDeCalcul(fen)
+        Dim pf As ProprietesBase = wiz.fenetreProprietesPiece
+        ' A new sheet, with a variable and an activity whose formula uses it.
+        J11_Activites.Executer(Sub()
+                                   J11_Activites.Clic(wiz.AjoutDivision)
+                                   SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
+                                   J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
+                               End Sub)
+        Assert.Equal("Nouvelle feuille", wiz.Pieces.ActiveNode.Text)
+        Assert.Equal("Feuilles Usager", wiz.Pieces.ActiveNode.Parent.Text)
+        J11_Activites.Accepter(fen, "Plinthe")
+        J11_Activites.Executer(Sub() J11_Activites.Clic(Ui.Tous(pf.FormuleText).OfType(Of Button).First()),
+                               Sub(f)
+                                   Ui.Tous(f).OfType(Of TextBox).First(Function(t) t.Multiline).Text = "[//Longueur] * 2"
+                                   f.DialogResult = DialogResult.OK
+                               End Sub)
+        Assert.Equal(24.0, CDbl(pf.TableauActivites.Rows(0).Cells("FormuleResultat").Value))
+        Assert.Equal(72.0, CDbl(pf.TableauActivites.Rows(0).Cells("Total").Value))
+        ' Closing hides the window and keeps the sheet; saving writes db\fcalcul.bdf.
+        J11_Activites.Executer(Sub()
+                                   wiz.Close()
+                                   wiz.dumpHD()
+                               End Sub)
+        Dim fcalcul As String = Path.Combine(VarGlob.currentDirectory, "db", "fcalcul.bdf")
+        Assert.Equal({"Nouvelle feuille|Longueur|12"}, Lire(fcalcul, "SELECT p.Nom, v.Description, v.Valeur FROM Variables v JOIN PiecesEtNiveaux p ON p.NoPiece = v.NoPiece"))
+        Assert.Equal({"Plinthe|[//Longueur] * 2|24|72"}, Lire(fcalcul, "SELECT NomItem, Formule, FormuleResultat, TotalTotal FROM Activites"))
+    End Sub
+    <Fact>
+    Public Sub J15_une_sous_categorie_supprimee_ne_rend_pas_ses_items_a_la_suivante()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.SupprSCatBouton), Sub(f) f.DialogResult = DialogResult.Yes)
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.AjoutSCatBouton))
+        Assert.Equal(1, ai.SousCategList.Rows.Count)
+        Assert.Equal(0, ai.ItemsList.Rows.Count)
+        Assert.Empty(Lire(Items(), "SELECT NomItem FROM Items UNION ALL SELECT NoItem FROM CoutsItems"))
+    End Sub
+    <Fact>
+    Public Sub J16_l_image_d_un_item_du_csv_s_affiche_et_revient_a_l_export()
+        Dim fen As MainBase = Programme.Demarrer()
+        Directory.CreateDirectory(Path.Combine(Programme.Racine, "items_images"))
+        Using photo As New Bitmap(40, 30)
+            Graphics.FromImage(photo).Clear(Color.Red)
+            photo.Save(Path.Combine(Programme.Racine, "items_images", "gypse.jpg"), Imaging.ImageFormat.Jpeg)
+        End Using
+        Dim csv As String = Path.Combine(Programme.Racine, "items.csv")
+        File.WriteAllText(csv, EnTeteCsv & vbCrLf &
+                          "Finition;3;Murs;Gypse 1/2;;P.C.;0,45;;;;;;;;;;;;;Panneau;items_images\gypse.jpg;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, Fichier(fen.OpenFileDialog1, csv))
+        Dim items As String = Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
+        Assert.Equal({"3.1.1|Panneau"}, Lire(items, "SELECT IDProprietaire, Description FROM Images"))
+        J11_Activites.Executer(Sub() fen.fenetreAjoutItem.Show())
+        Assert.NotNull(fen.fenetreAjoutItem.PictureBox1.Image)
+        Dim sortie As String = Path.Combine(Programme.Racine, "export", "sortie.csv")
+        Directory.CreateDirectory(Path.GetDirectoryName(sortie))
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, sortie))
+        Dim ligne As String = File.ReadAllLines(sortie, Text.Encoding.GetEncoding("ISO-8859-1"))(1)
+        Assert.EndsWith(";Panneau;items_images\Gypse----1.jpg;;", ligne)
+        Assert.True(File.Exists(Path.Combine(Programme.Racine, "export", "items_images", "Gypse----1.jpg")))
+    End Sub
+    <Fact>
+    Public Sub J15_un_code_deja_pris_par_un_autre_item_est_refuse()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        Dim donnerCode = Sub(code As String)
+                             J11_Activites.Executer(Sub()
+                                                        ai.CodeText.Focus()
+                                                        ai.CodeText.Text = code
+                                                        ai.NotesText.Focus()
+                                                    End Sub)
+                         End Sub
+        donnerCode("G12")
+        J11_Activites.CreerItem(fen, "Plâtre", "12")
+        Ui.Vus.Clear()
+        donnerCode("G12")
+        Assert.Equal({"Erreur: Ce code est déjà utilisé par un autre item"}, Ui.Vus)
+        Assert.Equal("", ai.CodeText.Text)
+        donnerCode("P1")
+        Assert.Equal({"Gypse 1/2|G12", "Plâtre|P1"}, Lire(Items(), "SELECT NomItem, Code FROM Items ORDER BY NoItem"))
+    End Sub
+End Class
