@@ -1,4 +1,4 @@
-Imports Infragistics.Win.UltraWinGrid
+﻿Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinGrid.ColumnStyle
 Imports Mono.Data.SqliteClient.SqliteConnection
 Imports Mono.Data.SqliteClient.SqliteCommand
@@ -19,7 +19,8 @@ Partial Public Class InfosProjet
         ' It is Nothing on the first selection, when there is nothing to save.
         Dim CurrentTab As Infragistics.Win.UltraWinTabControl.UltraTab = CType(CType(sender, Infragistics.Win.UltraWinTabControl.UltraTabControl).SelectedTab, Infragistics.Win.UltraWinTabControl.UltraTab)
         ' This is the tab about to be shown. Its Index must be below the card count of the list.
-        Dim newTab As Infragistics.Win.UltraWinTabControl.UltraTab = CType(e, Infragistics.Win.UltraWinTabControl.CancelableTabEventArgs).Tab
+        ' BoutonOK_Click passes no event args: then there is no tab to show, only the current one to save.
+        Dim newTab As Infragistics.Win.UltraWinTabControl.UltraTab = If(e Is Nothing, Nothing, CType(e, Infragistics.Win.UltraWinTabControl.CancelableTabEventArgs).Tab)
         ' The sender's name must be one of the six below. Any other name leaves this list Nothing,
         ' and the first card access fails.
         Dim myCardOggetRef As ArrayList

@@ -155,6 +155,18 @@ Namespace Infragistics.Win.UltraWinTabControl
             If hit IsNot Nothing AndAlso hit.Item1.Enabled Then SelectedTab = hit.Item1
         End Sub
 
+        ''' <summary>
+        ''' A tab control shown with tabs but none selected (its tabs were remade in code) selects its first visible
+        ''' tab, raising the events as a click does.
+        ''' </summary>
+        Protected Overrides Sub OnVisibleChanged(e As EventArgs)
+            MyBase.OnVisibleChanged(e)
+            If Visible AndAlso _selected Is Nothing Then
+                Dim premier = Tabs.FirstOrDefault(Function(t) t.Visible)
+                If premier IsNot Nothing Then SelectTab(premier, False)
+            End If
+        End Sub
+
         Public Sub BeginInit() Implements ISupportInitialize.BeginInit
         End Sub
 
