@@ -1,0 +1,84 @@
+Imports Gartetec
+Imports Infragistics.Win.UltraWinTree
+
+''' <summary>
+''' J19, J20, J31, J33, J35: search and replace, the project check, filters and mode, the SQL window, About.
+''' </summary>
+Public Class J20_Outils
+
+    ''' <summary>
+    ''' A new project whose root holds blank activities with the given descriptions, added as the user adds them
+    ''' (the "blank activity" button of the room's properties).
+    ''' </summary>
+    Private Function ProjetAvecActivites(ByVal ParamArray descriptions() As String) As MainBase
+        Dim fen As MainBase = Programme.Demarrer()
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = fen.Pieces.Nodes(0)
+                        For i As Integer = 0 To descriptions.Length - 1
+                            J18_InfosProjet.Geste(fen.fenetreProprietesPiece.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                            fen.fenetreProprietesPiece.TableauActivites.Rows(i).Cells("Description").Value = descriptions(i)
+                        Next
+                    End Sub)
+        Return fen
+    End Function
+
+    <Fact>
+    Public Sub J19_remplacer_tout_change_le_texte_des_activites_trouvees()
+        Dim fen As MainBase = ProjetAvecActivites("Peinture murs", "Plâtre", "Peinture plafond")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Rechercher/remplacer")
+        Dim descriptions As String = Nothing
+        Ui.Executer(Sub()
+                        fen.ChampRechercheCombo.Text = "Description d'une activité"
+                        fen.ValeurRecherchee.Text = "peinture"
+                        fen.ValeurRemplacement.Text = "Teinture"
+                        J18_InfosProjet.Geste(fen.BoutonRemplacerTout, "OnClick", EventArgs.Empty)
+                        descriptions = String.Join(", ", fen.fenetreProprietesPiece.TableauActivites.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("Description").Value)))
+                    End Sub)
+        Assert.Equal({"Recherche terminée: Recherche terminée à travers le projet" & vbCrLf & "2 remplacements"}, Ui.Vus)
+        Assert.Equal("Teinture murs, Plâtre, Teinture plafond", descriptions)
+    End Sub
+
+    <Fact>
+    Public Sub J19_remplacer_tout_change_la_quantite_des_lignes_de_cout_trouvees()
+        Dim fen As MainBase = ProjetAvecActivites("Plâtre", "Peinture")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "RechercherQteCout")
+        Dim quantites As String = Nothing
+        Ui.Executer(Sub()
+                        fen.DescriptionActivite.Text = "plâtre"
+                        fen.QteRecherchee.Text = "0"
+                        fen.QteRecherchee_BeforeExitEditMode(fen.QteRecherchee, Nothing)
+                        fen.QteRemplacee.Text = "12,5"
+                        fen.QteRemplacee_BeforeExitEditMode(fen.QteRemplacee, Nothing)
+                        J18_InfosProjet.Geste(fen.BoutonRemplacerToutQte, "OnClick", EventArgs.Empty)
+                        Dim p = fen.fenetreProprietesPiece
+                        quantites = ""
+                        fen.facade.setListeActivites(CType(fen.Pieces.ActiveNode.Tag, Node).Activites, p.TableauActivites)
+                        For Each a As activiteSimple In CType(fen.Pieces.ActiveNode.Tag, Node).Activites
+                            quantites &= a.description & ":" & String.Join(" ", a.dataCouts.Cast(Of StructCouts).Select(Function(c) c.typeCout & "=" & c.quantite)) & "; "
+                        Next
+                    End Sub)
+        Assert.Equal("Plâtre:Matériel=12.5 Main d'oeuvre=0; Peinture:Matériel=0 Main d'oeuvre=0; ", quantites)
+        Assert.Contains(vbCrLf & "1 remplacements", Ui.Vus.Last())
+    End Sub
+
+    <Fact>
+    Public Sub J20_la_verification_signale_les_erreurs_et_un_clic_mene_a_l_activite()
+        Dim fen As MainBase = ProjetAvecActivites("Plâtre", "Peinture", "Peinture")
+        Programme.Cliquer(fen, "Verifier")
+        Dim erreurs As New List(Of String)
+        Dim activeApres As Integer
+        Ui.Executer(Sub()
+                        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In fen.TableauVerification.Rows
+                            erreurs.Add(r.Cells("IndexActivite").Value & ": " & r.Cells("Erreur").Value)
+                        Next
+                        fen.fenetreProprietesPiece.TableauActivites.Rows(0).Activate()
+                        fen.TableauVerification.Rows(fen.TableauVerification.Rows.Count - 1).Selected = True
+                        activeApres = fen.fenetreProprietesPiece.TableauActivites.ActiveRow.Index
+                    End Sub)
+        Assert.Equal(7, erreurs.Count)
+        Assert.Equal("2: Deux activités du même nom dans une même division", erreurs.Last())
+        Assert.Equal(2, activeApres)
+    End Sub
+End Class
