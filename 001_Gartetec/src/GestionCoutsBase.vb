@@ -17,7 +17,7 @@ Public Class GestionCoutsBase
     ''' </summary>
     Protected pourcentTaxes As Double
     Public facade As FacadeControleur
-    Public fenetrePrin As MainProjet
+    Public fenetrePrin As MainBase
 
     Sub New()
         MyBase.New()

@@ -124,9 +124,11 @@ Namespace Infragistics.Win.UltraWinDataSource
             SetCellValue(Band.Columns(index), value, raiseEvents)
         End Sub
 
-        ''' <summary>Stores the value converted to the column's type; with raiseEvents, CellDataUpdating comes before, CellDataUpdated after.</summary>
+        ''' <summary>Stores the value converted to the column's type; with raiseEvents, CellDataUpdating comes before, CellDataUpdated after (none when the value stays the same).</summary>
         Public Sub SetCellValue(column As UltraDataColumn, value As Object, raiseEvents As Boolean)
             Dim src As UltraDataSource = Source
+            Dim ancienne As Object = Nothing
+            If raiseEvents AndAlso _values.TryGetValue(column.Key, ancienne) AndAlso Object.Equals(ancienne, column.Convert(value)) Then raiseEvents = False
             If raiseEvents AndAlso src IsNot Nothing Then value = src.OnCellDataUpdating(Me, column, value)
             value = column.Convert(value)
             _values(column.Key) = value
@@ -243,14 +245,14 @@ Namespace Infragistics.Win.UltraWinDataSource
             Next
         End Sub
 
-        ''' <summary>Puts the row at index, gives it the values in column order, then raises RowAdded if asked.</summary>
+        ''' <summary>Puts the row at index, gives it the values in column order (a Nothing value leaves the column's default), then raises RowAdded if asked.</summary>
         Private Function InsertRow(index As Integer, row As UltraDataRow, values As Object(), raiseEvents As Boolean) As UltraDataRow
             row.ParentCollection = Me
             _list.Insert(index, row)
             row.Attach()
             If values IsNot Nothing Then
                 For i As Integer = 0 To Math.Min(values.Length, Band.Columns.Count) - 1
-                    row.SetCellValue(Band.Columns(i), values(i), False)
+                    If values(i) IsNot Nothing Then row.SetCellValue(Band.Columns(i), values(i), False)
                 Next
             End If
             Dim src As UltraDataSource = Source
