@@ -80,12 +80,14 @@ Partial Public Class Images
         Dim iDatOb As IDataObject = Clipboard.GetDataObject()  ' Get data object from clipboard
 
         Dim newimage As System.Drawing.Image
-        If iDatOb.GetDataPresent(DataFormats.Bitmap) Then
+        ' Off Windows an empty clipboard gives no data object.
+        If iDatOb IsNot Nothing AndAlso iDatOb.GetDataPresent(DataFormats.Bitmap) Then
             Dim dialog As New GerImage 'Collage du contenu du presse-papier
             If dialog.ShowDialog() = DialogResult.OK Then
                 ' A row with placeholder pictures is added first so AddImage can target the last
                 ' grid row. If loading fails, that row keeps the placeholders.
-                listeImages.Rows.Add(New Object() {New Drawing.Bitmap(currentDirectory & "\templates\aucunephotosmall.jpg"), New Drawing.Bitmap(currentDirectory & "\templates\aucunephotobig.jpg"), description})
+                ' A picture's file is opened by libgdiplus, past MONO_IOMAP: its path takes this system's separator.
+                listeImages.Rows.Add(New Object() {New Drawing.Bitmap((currentDirectory & "\templates\aucunephotosmall.jpg").Replace("\", IO.Path.DirectorySeparatorChar)), New Drawing.Bitmap((currentDirectory & "\templates\aucunephotobig.jpg").Replace("\", IO.Path.DirectorySeparatorChar)), description})
                 Try
                     newimage = Clipboard.GetImage
                     AddImage(newimage, thumbsImages.Rows(thumbsImages.Rows.Count - 1))
@@ -143,7 +145,7 @@ Partial Public Class Images
         premierSendMessage = True
         If ajoutImageCar.ShowDialog() = Windows.Forms.DialogResult.OK Then
             For Each selectedFile As String In ajoutImageCar.FileNames
-                listeImages.Rows.Add(New Object() {New Drawing.Bitmap(currentDirectory & "\templates\aucunephotosmall.jpg"), New Drawing.Bitmap(currentDirectory & "\templates\aucunephotobig.jpg"), description})
+                listeImages.Rows.Add(New Object() {New Drawing.Bitmap((currentDirectory & "\templates\aucunephotosmall.jpg").Replace("\", IO.Path.DirectorySeparatorChar)), New Drawing.Bitmap((currentDirectory & "\templates\aucunephotobig.jpg").Replace("\", IO.Path.DirectorySeparatorChar)), description})
                 Try
                     newimage = Drawing.Image.FromFile(selectedFile)
                     AddImage(newimage, thumbsImages.Rows(thumbsImages.Rows.Count - 1))

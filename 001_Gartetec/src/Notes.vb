@@ -99,7 +99,8 @@ ByVal dwRop As Integer) As Boolean
         End If
 
         ' The values follow the column order NoteSmall, NoteBig, Description, TextNote.
-        listeImages.Rows.Add(New Object() {New Bitmap(currentDirectory & "\templates\aucunenotesmall.gif"), inkBlank, "Description", "Nouvelle note"})
+        ' A picture's file is opened by libgdiplus, past MONO_IOMAP: its path takes this system's separator.
+        listeImages.Rows.Add(New Object() {New Bitmap((currentDirectory & "\templates\aucunenotesmall.gif").Replace("\", IO.Path.DirectorySeparatorChar)), inkBlank, "Description", "Nouvelle note"})
         thumbsImages.DataBind()
         If thumbsImages.Rows.Count > 0 Then
             ' Activating the new row raises AfterRowActivate, which loads its empty ink and text.
@@ -290,7 +291,7 @@ ByVal dwRop As Integer) As Boolean
             Dim imageNoteBig As Bitmap
             'if Inkblank : 
             If oInk.Ink.Save(Microsoft.Ink.PersistenceFormat.InkSerializedFormat).Length = 2 Then
-                imageNoteBig = New Bitmap(currentDirectory + "\templates\aucunenotesmall.gif")
+                imageNoteBig = New Bitmap((currentDirectory + "\templates\aucunenotesmall.gif").Replace("\", IO.Path.DirectorySeparatorChar))
             Else
 
             'il faut passer le ink en image:

@@ -127,6 +127,13 @@ Namespace Infragistics.Win.Misc
             End Set
         End Property
 
+        ''' <summary>
+        ''' Clicks the button; a button that takes no focus (AcceptsFocus False) is clicked too.
+        ''' </summary>
+        Public Shadows Sub PerformClick()
+            If Enabled AndAlso Visible Then OnClick(EventArgs.Empty)
+        End Sub
+
         Public Property BackColorInternal As Color
             Get
                 Return BackColor
