@@ -87,4 +87,73 @@ Public Class J29_Photos
         Assert.Equal("Visionner les Images (Division: Cuisine): Mur nord", revue)
         Assert.True(CType(fen.Pieces.GetNodeByKey("1").Tag, Node).aPhotos)
     End Sub
+
+    <Fact>
+    Public Sub J29_la_suppression_annulee_garde_les_photos_et_confirmee_les_enleve()
+        Dim fen As MainBase = AvecBatiments("Cuisine")
+        Dim img As Images = fen.fenImages
+        Dim apresAnnulation As Integer
+        Ui.Executer(Sub()
+                        fen.Photos_Click(fen.Photos, EventArgs.Empty)
+                        GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(img.TransfererPhotos, {New LinkLabelLinkClickedEventArgs(img.TransfererPhotos.Links(0))})
+                        img.thumbsImages.Rows(0).Selected = True
+                        img.SupprImage.PerformClick()
+                        apresAnnulation = img.thumbsImages.Rows.Count
+                        img.SupprImage.PerformClick()
+                        img.Close()
+                    End Sub, Choisir(Photo("a.jpg", 40, 30), Photo("b.jpg", 30, 40)),
+                    Sub(f) f.DialogResult = DialogResult.Cancel,
+                    Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Assert.Equal(2, apresAnnulation)
+        ' The cancelled question leaves the last photo selected, and that one goes.
+        Assert.Equal({"1|Description|512x384"}, ImagesEnregistrees())
+    End Sub
+
+    <Fact>
+    Public Sub J29_les_photos_suivent_la_piece_active_de_l_arbre()
+        Dim fen As MainBase = AvecBatiments("Cuisine", "Salon")
+        Dim img As Images = fen.fenImages
+        Dim apres As String = Nothing
+        Ui.Executer(Sub()
+                        fen.Photos_Click(fen.Photos, EventArgs.Empty)
+                        img.AjoutImage.PerformClick()
+                        fen.Pieces.ActiveNode = fen.Pieces.GetNodeByKey("1")
+                        apres = img.Text & " " & img.thumbsImages.Rows.Count
+                    End Sub, Choisir(Photo("salon.jpg", 40, 30)))
+        Assert.Equal("Visionner les Images (Division: Cuisine) 0", apres)
+        Assert.Equal({"2|Salon|512x384"}, ImagesEnregistrees())
+    End Sub
+
+    <Fact>
+    Public Sub J29_un_fichier_qui_n_est_pas_une_image_est_signale()
+        Dim fen As MainBase = AvecBatiments("Cuisine")
+        Dim faux As String = Path.Combine(Programme.Racine, "faux.jpg")
+        File.WriteAllText(faux, "pas une image")
+        Ui.Vus.Clear()
+        Ui.Executer(Sub()
+                        fen.Photos_Click(fen.Photos, EventArgs.Empty)
+                        fen.fenImages.AjoutImage.PerformClick()
+                    End Sub, Choisir(faux), Sub(f) f.Close())
+        Assert.Equal(": Erreur lors de l'ouverture de l'image. Le format n'est probablement pas supporté.", Ui.Vus(1))
+    End Sub
+
+    <Fact>
+    Public Sub J29_la_pancarte_montre_le_chemin_de_la_piece_et_se_ferme_par_echap()
+        Dim fen As MainBase = AvecBatiments("Bloc A")
+        Dim texte As String = Nothing
+        Dim fermee As Boolean
+        Ui.Executer(Sub()
+                        fen.ComboType.SelectedRow = fen.ComboType.Rows(1)
+                        fen.ComboNom.Text = "Salon"
+                        fen.OK_Click(fen.OK, EventArgs.Empty)
+                        fen.Pieces.ActiveNode = fen.Pieces.GetNodeByKey("2")
+                        fen.DescriptionPhotos_Click(fen.DescriptionPhotos, EventArgs.Empty)
+                    End Sub, Sub(f)
+                                 texte = CType(f, PancartePhotos).Texte.Text
+                                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Escape)})
+                                 fermee = Not f.Visible
+                             End Sub)
+        Assert.Equal(" Bloc A " & vbCrLf & "/ SALON", texte)
+        Assert.True(fermee)
+    End Sub
 End Class
