@@ -280,7 +280,11 @@ ByVal dwRop As Integer) As Boolean
             Dim srcDeviceContext As IntPtr = G2.GetHdc()
             ' &HCC0020 is SRCCOPY. This copies the editor's pixels as they are on screen, so the
             ' thumbnail shows whatever is drawn over the editor at that moment.
-            BitBlt(srcDeviceContext, 0, 0, TextNote.ClientRectangle.Width, TextNote.ClientRectangle.Height, destDeviceContext, 0, 0, &HCC0020)
+            Try
+                BitBlt(srcDeviceContext, 0, 0, TextNote.ClientRectangle.Width, TextNote.ClientRectangle.Height, destDeviceContext, 0, 0, &HCC0020)
+            Catch ex As TypeLoadException
+                ' No gdi32 off Windows: the thumbnail stays blank.
+            End Try
             Graphic.ReleaseHdc(destDeviceContext)
             G2.ReleaseHdc(srcDeviceContext)
             ' The fixed 134 x 128 size does not keep the editor's aspect ratio.
