@@ -245,15 +245,23 @@ Partial Public Class MainBase
             ModeSuppressionPorte.Text = "Mode suppression actif"
         End If
     End Sub
+    ''' <summary>
+    ''' The running address books. Off Windows Mono runs a managed program under its own name, so the
+    ''' processes whose command line names GartetecTask.exe are taken.
+    ''' </summary>
+    Private Function processusContacts() As System.Diagnostics.Process()
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Return System.Diagnostics.Process.GetProcessesByName("GartetecTask")
+        Return System.Diagnostics.Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("GartetecTask.exe")).ToArray()
+    End Function
     Public Sub ouvrirFenetreContact()
         ' Starts the companion program from this assembly's folder when none is running.
-        If (System.Diagnostics.Process.GetProcessesByName("GartetecTask").Length = 0) Then
-            System.Diagnostics.Process.Start(Path.GetDirectoryName([Assembly].GetExecutingAssembly().Location) + "\GartetecTask.exe")
+        If (processusContacts().Length = 0) Then
+            System.Diagnostics.Process.Start(Path.Combine(Path.GetDirectoryName([Assembly].GetExecutingAssembly().Location), "GartetecTask.exe"))
         End If
         ' Only a single running instance gets the restore command. With several instances, nothing
         ' is sent.
-        If (System.Diagnostics.Process.GetProcessesByName("GartetecTask").Length = 1) Then
-            System.Diagnostics.Process.GetProcessesByName("GartetecTask")(0).WaitForInputIdle()
+        If (processusContacts().Length = 1) Then
+            processusContacts()(0).WaitForInputIdle()
             Dim ownClient As TcpClient = New TcpClient
             Dim connected As Boolean = False
             ' Retries every 2 seconds until something on local port 8000 accepts the connection.
@@ -420,7 +428,7 @@ Partial Public Class MainBase
 
                 'kill le processus GartetecTask
 
-                Dim localByName As Process() = System.Diagnostics.Process.GetProcessesByName("GartetecTask")
+                Dim localByName As Process() = processusContacts()
                 ' The companion process is killed before the copy, even if the file turns out
                 ' invalid. ouvrirFenetreContact starts it again on next use.
                 If (localByName.Length = 1) Then
