@@ -71,6 +71,10 @@ Partial Public Class FormePiece
                 End If
                 ajusteCamera()
 
+            Case "Aide"
+                Dim fenAide As New Aide
+                fenAide.ShowDialog()
+
         End Select
 
     End Sub

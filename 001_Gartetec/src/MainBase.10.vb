@@ -259,6 +259,9 @@ Partial Public Class MainBase
                 winSplash.Status.Text = "www.estimation.example"
                 winSplash.Show()
 
+            Case "Aide sur les fonctions de base"
+                Aide_Click(Aide, EventArgs.Empty)
+
             Case "Support technique..."
                 System.Diagnostics.Process.Start("http://www.estimation.example/rejoindre.aspx")
 
@@ -572,6 +575,14 @@ Partial Public Class MainBase
         End Select
     End Sub
 #End Region
+
+    ''' <summary>
+    ''' The help on the basic functions (readme.rtf), from its tool and from the Aide button.
+    ''' </summary>
+    Friend Sub Aide_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Aide.Click
+        Dim fenAide As New Gartetec.Aide
+        fenAide.ShowDialog()
+    End Sub
 
     ''' <summary>
     ''' ChangeCoutGen is a WPF window, built in Gartetec.Wpf.dll beside the program, and opened by
