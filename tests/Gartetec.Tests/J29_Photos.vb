@@ -95,6 +95,7 @@ Public Class J29_Photos
         Dim apresAnnulation As Integer
         Ui.Executer(Sub()
                         fen.Photos_Click(fen.Photos, EventArgs.Empty)
+                        ' The camera link: two photos picked in the file dialog.
                         GetType(LinkLabel).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(img.TransfererPhotos, {New LinkLabelLinkClickedEventArgs(img.TransfererPhotos.Links(0))})
                         img.thumbsImages.Rows(0).Selected = True
                         img.SupprImage.PerformClick()
@@ -117,6 +118,7 @@ Public Class J29_Photos
         Ui.Executer(Sub()
                         fen.Photos_Click(fen.Photos, EventArgs.Empty)
                         img.AjoutImage.PerformClick()
+                        ' The user picks Cuisine in the tree while the window shows Salon's photos.
                         fen.Pieces.ActiveNode = fen.Pieces.GetNodeByKey("1")
                         apres = img.Text & " " & img.thumbsImages.Rows.Count
                     End Sub, Choisir(Photo("salon.jpg", 40, 30)))
@@ -143,6 +145,7 @@ Public Class J29_Photos
         Dim texte As String = Nothing
         Dim fermee As Boolean
         Ui.Executer(Sub()
+                        ' A level "Salon" in the building.
                         fen.ComboType.SelectedRow = fen.ComboType.Rows(1)
                         fen.ComboNom.Text = "Salon"
                         fen.OK_Click(fen.OK, EventArgs.Empty)
