@@ -99,7 +99,8 @@ ByVal dwRop As Integer) As Boolean
         End If
 
         ' The values follow the column order NoteSmall, NoteBig, Description, TextNote.
-        listeImages.Rows.Add(New Object() {New Bitmap(currentDirectory & "\templates\aucunenotesmall.gif"), inkBlank, "Description", "Nouvelle note"})
+        ' A picture's file is opened by libgdiplus, past MONO_IOMAP: its path takes this system's separator.
+        listeImages.Rows.Add(New Object() {New Bitmap((currentDirectory & "\templates\aucunenotesmall.gif").Replace("\", IO.Path.DirectorySeparatorChar)), inkBlank, "Description", "Nouvelle note"})
         thumbsImages.DataBind()
         If thumbsImages.Rows.Count > 0 Then
             ' Activating the new row raises AfterRowActivate, which loads its empty ink and text.
@@ -279,7 +280,11 @@ ByVal dwRop As Integer) As Boolean
             Dim srcDeviceContext As IntPtr = G2.GetHdc()
             ' &HCC0020 is SRCCOPY. This copies the editor's pixels as they are on screen, so the
             ' thumbnail shows whatever is drawn over the editor at that moment.
-            BitBlt(srcDeviceContext, 0, 0, TextNote.ClientRectangle.Width, TextNote.ClientRectangle.Height, destDeviceContext, 0, 0, &HCC0020)
+            Try
+                BitBlt(srcDeviceContext, 0, 0, TextNote.ClientRectangle.Width, TextNote.ClientRectangle.Height, destDeviceContext, 0, 0, &HCC0020)
+            Catch ex As TypeLoadException
+                ' No gdi32 off Windows: the thumbnail stays blank.
+            End Try
             Graphic.ReleaseHdc(destDeviceContext)
             G2.ReleaseHdc(srcDeviceContext)
             ' The fixed 134 x 128 size does not keep the editor's aspect ratio.
@@ -290,7 +295,7 @@ ByVal dwRop As Integer) As Boolean
             Dim imageNoteBig As Bitmap
             'if Inkblank : 
             If oInk.Ink.Save(Microsoft.Ink.PersistenceFormat.InkSerializedFormat).Length = 2 Then
-                imageNoteBig = New Bitmap(currentDirectory + "\templates\aucunenotesmall.gif")
+                imageNoteBig = New Bitmap((currentDirectory + "\templates\aucunenotesmall.gif").Replace("\", IO.Path.DirectorySeparatorChar))
             Else
 
             'il faut passer le ink en image:
