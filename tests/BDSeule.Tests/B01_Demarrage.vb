@@ -84,6 +84,39 @@ Friend Class Carnet
                     End Sub)
     End Sub
 
+    ''' <summary>Outils > Modifier la structure: the modeless ModifierCateg, opened by its tool if none is open.</summary>
+    Public Shared Function [Structure](ByVal fen As Contacts) As ModifierCateg
+        If Not fen.OwnedForms.OfType(Of ModifierCateg)().Any() Then Cliquer(fen, "ModifierCateg")
+        Return fen.OwnedForms.OfType(Of ModifierCateg)().Last()
+    End Function
+
+    ''' <summary>
+    ''' Adds a category of the combo's type, then a sub-category under it, in ModifierCateg as a user does; gives
+    ''' the sub-category's key ("NoCategorie.NoSousCategorie").
+    ''' </summary>
+    Public Shared Function AjouterSousCategorie(ByVal fen As Contacts, ByVal categorie As String, ByVal sousCategorie As String) As String
+        Dim m As ModifierCateg = [Structure](fen)
+        Ui.Executer(Sub()
+                        m.OptionCategSCateg.CheckedIndex = 0
+                        m.NomAjoutText.Text = categorie
+                        m.AjouterBouton.PerformClick()
+                        m.OptionCategSCateg.CheckedIndex = 1
+                        m.NomAjoutText.Text = sousCategorie
+                        m.AjouterBouton.PerformClick()
+                    End Sub)
+        Return fen.Arbre.ActiveNode.Key
+    End Function
+
+    ''' <summary>Renames a node by editing its label in the tree, as a user does (F2, new text, Enter).</summary>
+    Public Shared Sub Renommer(ByVal fen As Contacts, ByVal cle As String, ByVal nom As String)
+        Ui.Executer(Sub()
+                        fen.Arbre.ActiveNode = fen.Arbre.GetNodeByKey(cle)
+                        fen.Arbre.ActiveNode.BeginEdit()
+                        Ui.Tous(fen.Arbre).OfType(Of TextBox)().First(Function(t) t.Visible).Text = nom
+                        CType(fen.Arbre, TreeView).SelectedNode.EndEdit(False)
+                    End Sub)
+    End Sub
+
     ''' <summary>The first column of each row that a query gives from contacts.bdc, as text.</summary>
     Public Shared Function Lire(ByVal sql As String) As List(Of String)
         Dim resultat As New List(Of String)

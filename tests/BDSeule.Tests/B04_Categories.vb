@@ -1,0 +1,35 @@
+Imports BDSeule
+
+''' <summary>
+''' B4: categories and sub-categories made, renamed in the tree and deleted through Outils > Modifier la structure.
+''' </summary>
+Public Class B04_Categories
+
+    <Fact>
+    Public Sub B04_une_categorie_et_sa_sous_categorie_sont_ajoutees_renommees_et_supprimees()
+        Dim fen As Contacts = Carnet.Ouvrir()
+        Try
+            Dim cle As String = Carnet.AjouterSousCategorie(fen, "Fournisseurs", "Électriciens")
+            Assert.Equal({"Fournisseurs|Travail"}, Carnet.Lire("SELECT NomCategorie || '|' || Type FROM Categories"))
+            Assert.Equal({"Électriciens"}, Carnet.Lire("SELECT NomSousCategorie FROM SousCategories WHERE NoCategorie = " & cle.Split("."c)(0)))
+            Assert.Equal("Fournisseurs", fen.Arbre.GetNodeByKey(cle).Parent.Text)
+
+            ' The tree's label edit renames the sub-category.
+            Carnet.Renommer(fen, cle, "Plombiers")
+            Assert.Equal({"Plombiers"}, Carnet.Lire("SELECT NomSousCategorie FROM SousCategories"))
+
+            ' Deleting the category (after the confirmation) takes it out of the tree and of contacts.bdc.
+            Dim m As ModifierCateg = Carnet.Structure(fen)
+            Ui.Executer(Sub()
+                            fen.Arbre.ActiveNode = fen.Arbre.GetNodeByKey(cle.Split("."c)(0))
+                            m.SupprimerBouton.PerformClick()
+                        End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+            Assert.StartsWith("Confirmer la suppression ?", Ui.Vus(0))
+            Assert.Contains("Désirez-vous vraiment supprimer 'Fournisseurs'? Des adresses seront peut-être perdues.", Ui.Vus(0))
+            Assert.Empty(Carnet.Lire("SELECT NomCategorie FROM Categories"))
+            Assert.Equal(0, fen.Arbre.Nodes.Count)
+        Finally
+            Carnet.Quitter(fen)
+        End Try
+    End Sub
+End Class
