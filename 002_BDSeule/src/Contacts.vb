@@ -239,9 +239,9 @@ Public Class Contacts
     End Sub
 
     ''' <summary>
-    ''' Builds the card from the contact.rtf template. Each Find selects one placeholder, and
+    ''' Builds the card from the contact.rtf template. Each Trouver selects one placeholder, and
     ''' assigning SelectedText replaces it. The template must hold each placeholder, because when
-    ''' Find finds nothing the selection stays where it was.
+    ''' Trouver finds nothing the selection stays where it was.
     ''' </summary>
     Private Sub TableauPersonnes_AfterSelectChange(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs) Handles TableauPersonnes.AfterSelectChange
 
@@ -253,34 +253,34 @@ Public Class Contacts
             Dim ligneCourante As Infragistics.Win.UltraWinGrid.UltraGridRow = TableauPersonnes.Selected.Rows(0)
 
             If Convert.ToString(ligneCourante.Cells("NomFiche").Value) = "" Then
-                Colonne1.Find("<NomFiche>")
+                Trouver("<NomFiche>")
                 If Convert.ToString(ligneCourante.Cells("PrenomPersonne").Value) & " " & Convert.ToString(ligneCourante.Cells("NomPersonne").Value) <> "" Then
                     Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("PrenomPersonne").Value) & " " & Convert.ToString(ligneCourante.Cells("NomPersonne").Value)
                 Else
                     Colonne1.SelectedText = " "
                 End If
             Else
-                Colonne1.Find("<NomFiche>")
+                Trouver("<NomFiche>")
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("NomFiche").Value)
             End If
 
             If Convert.ToString(ligneCourante.Cells("NomCompagnie").Value) = "" Then
                 ' An empty company removes its label along with the placeholder, so no bare
                 ' "Compagnie:" line is left.
-                Colonne1.Find("Compagnie: <NomCompagnie>")
+                Trouver("Compagnie: <NomCompagnie>")
                 Colonne1.SelectedText = " "
             Else
-                Colonne1.Find("<NomCompagnie>")
+                Trouver("<NomCompagnie>")
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("NomCompagnie").Value)
             End If
 
             If Convert.ToString(ligneCourante.Cells("PrenomPersonne").Value) = "" And Convert.ToString(ligneCourante.Cells("NomPersonne").Value) = "" Then
                 ' The same rule applies to the contact line when both first and last name are
                 ' empty.
-                Colonne1.Find("Contact: <NomPersonne>")
+                Trouver("Contact: <NomPersonne>")
                 Colonne1.SelectedText = " "
             Else
-                Colonne1.Find("<NomPersonne>")
+                Trouver("<NomPersonne>")
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("PrenomPersonne").Value) & " " & Convert.ToString(ligneCourante.Cells("NomPersonne").Value)
             End If
 
@@ -297,13 +297,13 @@ Public Class Contacts
             placeHolders(5) = "<www>"
 
             'First, search the string in the RichTextBox
-            Colonne1.Find(placeHolders(pas))
+            Trouver(placeHolders(pas))
 
             'Then, paste the address in the RichTextBox at SelectionStart
             If Convert.ToString(ligneCourante.Cells("NoRue").Value) <> "" Then
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("NoRue").Value)
                 pas = pas + 1
-                Colonne1.Find(placeHolders(pas))
+                Trouver(placeHolders(pas))
 
             End If
 
@@ -317,19 +317,19 @@ Public Class Contacts
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("Ville").Value) & ville
 
                 pas = pas + 1
-                Colonne1.Find(placeHolders(pas))
+                Trouver(placeHolders(pas))
             End If
 
             If Convert.ToString(ligneCourante.Cells("CodePostal").Value) <> "" Then
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("CodePostal").Value)
                 pas = pas + 1
-                Colonne1.Find(placeHolders(pas))
+                Trouver(placeHolders(pas))
             End If
 
             If Convert.ToString(ligneCourante.Cells("Pays").Value) <> "" Then
                 Colonne1.SelectedText = Convert.ToString(ligneCourante.Cells("Pays").Value)
                 pas = pas + 1
-                Colonne1.Find(placeHolders(pas))
+                Trouver(placeHolders(pas))
             End If
 
             If Convert.ToString(ligneCourante.Cells("www").Value) <> "" And Convert.ToString(ligneCourante.Cells("www").Value) <> "www." Then
@@ -341,7 +341,7 @@ Public Class Contacts
             ' The bounds are fixed at loop entry, and pas moves with i. Every slot from the next
             ' free one up to 5 gets a space.
             For i = pas To 5
-                Colonne1.Find(placeHolders(pas))
+                Trouver(placeHolders(pas))
                 Colonne1.SelectedText = " "
                 pas = pas + 1
             Next
@@ -357,7 +357,7 @@ Public Class Contacts
             infosPlaceHolders(6) = "<Infos6>"
 
             'First, search the string in the RichTextBox
-            Colonne1.Find(infosPlaceHolders(pas))
+            Trouver(infosPlaceHolders(pas))
 
             If ligneCourante.Cells("TelTravail").Value <> "" Then
                 Colonne1.SelectedText = "Tel. travail: " + ligneCourante.Cells("TelTravail").Value
@@ -368,7 +368,7 @@ Public Class Contacts
                     Colonne1.SelectedText = Colonne1.SelectedText & " ext. " & Convert.ToString(ligneCourante.Cells("PosteTravail").Value)
                 End If
                 pas = pas + 1
-                Colonne1.Find(infosPlaceHolders(pas))
+                Trouver(infosPlaceHolders(pas))
             End If
             If ligneCourante.Cells("TelTravail2").Value <> "" Then
                 Colonne1.SelectedText = "Tel. travail 2: " + ligneCourante.Cells("TelTravail2").Value
@@ -376,22 +376,22 @@ Public Class Contacts
                     Colonne1.SelectedText = Colonne1.SelectedText & " ext. " & Convert.ToString(ligneCourante.Cells("PosteTravail2").Value)
                 End If
                 pas = pas + 1
-                Colonne1.Find(infosPlaceHolders(pas))
+                Trouver(infosPlaceHolders(pas))
             End If
             If ligneCourante.Cells("TelMaison").Value <> "" Then
                 Colonne1.SelectedText = "Tel. maison: " + ligneCourante.Cells("TelMaison").Value
                 pas = pas + 1
-                Colonne1.Find(infosPlaceHolders(pas))
+                Trouver(infosPlaceHolders(pas))
             End If
             If ligneCourante.Cells("Cell").Value <> "" Then
                 Colonne1.SelectedText = "Cellulaire: " + ligneCourante.Cells("Cell").Value
                 pas = pas + 1
-                Colonne1.Find(infosPlaceHolders(pas))
+                Trouver(infosPlaceHolders(pas))
             End If
             If ligneCourante.Cells("Fax").Value <> "" Then
                 Colonne1.SelectedText = "Fax: " + ligneCourante.Cells("Fax").Value
                 pas = pas + 1
-                Colonne1.Find(infosPlaceHolders(pas))
+                Trouver(infosPlaceHolders(pas))
             End If
             If ligneCourante.Cells("Courriel").Value <> "" Then
                 Colonne1.SelectedText = "Courriel: " + ligneCourante.Cells("Courriel").Value
@@ -399,15 +399,15 @@ Public Class Contacts
             End If
 
             For i = pas To 6
-                Colonne1.Find(infosPlaceHolders(pas))
+                Trouver(infosPlaceHolders(pas))
                 Colonne1.SelectedText = " "
                 pas = pas + 1
             Next
 
-            Colonne1.Find("<Notes>")
+            Trouver("<Notes>")
             Colonne1.SelectedText = " " & Convert.ToString(ligneCourante.Cells("Notes").Value)
 
-            Colonne1.Find("<NotesTitre>")
+            Trouver("<NotesTitre>")
             If ligneCourante.Cells("Notes").Value = "" Then
                 Colonne1.SelectedText = " "
             Else
@@ -431,6 +431,15 @@ Public Class Contacts
         Else
             ImprimerBouton.Visible = False
         End If
+    End Sub
+
+    ''' <summary>
+    ''' Colonne1.Find that also selects what it finds, as Find does on Windows (Mono's Find only
+    ''' gives the position). When nothing is found the selection stays where it was.
+    ''' </summary>
+    Private Sub Trouver(ByVal texte As String)
+        Dim debut As Integer = Colonne1.Find(texte)
+        If debut >= 0 Then Colonne1.Select(debut, texte.Length)
     End Sub
 
     Private Sub Arbre_AfterSelect(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTree.SelectEventArgs) Handles Arbre.AfterSelect

@@ -36,6 +36,8 @@ Friend Class Carnet
                         fen = New Contacts()
                         fen.Show()
                     End Sub, reponses)
+        ' Lets the load's one-shot timer (300 ms) clear the card before anything is shown on it.
+        Ui.Attendre(500)
         Return fen
     End Function
 
@@ -106,6 +108,23 @@ Friend Class Carnet
                     End Sub)
         Return fen.Arbre.ActiveNode.Key
     End Function
+
+    ''' <summary>Adds a contact to the selected sub-category through the toolbar's AddContact, filled by remplir.</summary>
+    Public Shared Sub AjouterContact(ByVal fen As Contacts, ByVal remplir As Action(Of ContactAdd))
+        Cliquer(fen, "AddContact", Sub(f)
+                                       remplir(CType(f, ContactAdd))
+                                       CType(f, ContactAdd).Accept.PerformClick()
+                                   End Sub)
+    End Sub
+
+    ''' <summary>Chooses Travail or Personnel in the combo above the tree, as the user does.</summary>
+    Public Shared Sub ChoisirType(ByVal fen As Contacts, ByVal type As String)
+        Ui.Executer(Sub()
+                        fen.TypeAgendaCombo.DroppedDown = True
+                        fen.TypeAgendaCombo.SelectedIndex = fen.TypeAgendaCombo.Items.IndexOf(type)
+                        fen.TypeAgendaCombo.DroppedDown = False
+                    End Sub)
+    End Sub
 
     ''' <summary>Renames a node by editing its label in the tree, as a user does (F2, new text, Enter).</summary>
     Public Shared Sub Renommer(ByVal fen As Contacts, ByVal cle As String, ByVal nom As String)

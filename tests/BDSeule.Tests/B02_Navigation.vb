@@ -1,0 +1,46 @@
+Imports BDSeule
+
+''' <summary>
+''' B2: browsing the address book: Travail / Personnel, the category tree, the contacts list and the contact's card
+''' made from db\contact.rtf.
+''' </summary>
+Public Class B02_Navigation
+
+    <Fact>
+    Public Sub B02_la_fiche_du_contact_choisi_s_affiche_et_chaque_type_a_son_arbre()
+        Dim fen As Contacts = Carnet.Ouvrir()
+        Try
+            Dim cle As String = Carnet.AjouterSousCategorie(fen, "Fournisseurs", "Électriciens")
+            Carnet.AjouterContact(fen, Sub(c)
+                                           c.NomFiche.Text = "Électro Laval"
+                                           c.NomCompagnie.Text = "Électro Laval inc."
+                                           c.PrenomPersonne.Text = "Luc"
+                                           c.NomPersonne.Text = "Gagnon"
+                                           c.NoRue.Text = "12, rue Principale"
+                                           c.Ville.Text = "Laval"
+                                           c.CodePostal.Text = "H7N 1A1"
+                                           c.TelTravail.Text = "450-555-1234"
+                                           c.PosteTravail.Text = "12"
+                                           c.Courriel.Text = "luc@electrolaval.ca"
+                                           c.www.Text = "www.electrolaval.ca"
+                                           c.Notes.Text = "Urgences le soir"
+                                       End Sub)
+            Dim fiche As String = fen.Colonne1.Text
+            Assert.Equal({"Électro Laval", "Compagnie: Électro Laval inc.", "Contact: Luc Gagnon", "", "12, rue Principale" & vbTab & "Tel. travail: 450-555-1234 ext. 12", "Laval (Québec)" & vbTab & "Courriel: luc@electrolaval.ca", "H7N 1A1" & vbTab & " ", "www.electrolaval.ca" & vbTab & " "}, fiche.Split(CChar(vbLf)).Take(8))
+            Assert.Contains("Notes" & vbLf & " Urgences le soir", fiche)
+            Assert.DoesNotContain("<", fiche)
+            Assert.True(fen.ImprimerBouton.Visible)
+
+            ' The category itself holds no contacts; Personnel has its own (empty) tree.
+            Carnet.Choisir(fen, cle.Split("."c)(0))
+            Assert.Equal(0, fen.TableauPersonnes.Rows.Count)
+            Carnet.ChoisirType(fen, "Personnel")
+            Assert.Equal(0, fen.Arbre.Nodes.Count)
+            Carnet.ChoisirType(fen, "Travail")
+            Carnet.Choisir(fen, cle)
+            Assert.Equal("Électro Laval", fen.TableauPersonnes.Rows(0).Cells("NomFiche").Value)
+        Finally
+            Carnet.Quitter(fen)
+        End Try
+    End Sub
+End Class
