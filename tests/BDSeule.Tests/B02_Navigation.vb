@@ -43,4 +43,24 @@ Public Class B02_Navigation
             Carnet.Quitter(fen)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub la_fiche_retire_les_lignes_vides_et_garde_la_province_hors_Quebec()
+        Dim fen As Contacts = Carnet.Ouvrir()
+        Try
+            Carnet.AjouterSousCategorie(fen, "Fournisseurs", "Électriciens")
+            Carnet.AjouterContact(fen, Sub(c)
+                                           c.NomFiche.Text = "Électro Ottawa"
+                                           c.Ville.Text = "Ottawa"
+                                           c.Province.Text = "Ontario"
+                                           c.Cell.Text = "613-555-0000"
+                                       End Sub)
+            ' No company, contact person, address or web site: their lines are blanked, the city line and the cell
+            ' phone move up to the first slots, and the default "www." is not shown.
+            Assert.Equal({"Électro Ottawa", " ", " ", "", "Ottawa (Ontario)" & vbTab & "Cellulaire: 613-555-0000", " " & vbTab & " "}, fen.Colonne1.Text.Split(CChar(vbLf)).Take(6))
+            Assert.DoesNotContain("www.", fen.Colonne1.Text)
+        Finally
+            Carnet.Quitter(fen)
+        End Try
+    End Sub
 End Class

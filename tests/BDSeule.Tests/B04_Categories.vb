@@ -32,4 +32,25 @@ Public Class B04_Categories
             Carnet.Quitter(fen)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub un_nom_vide_est_refuse_et_les_noms_a_apostrophe_vont_au_type_choisi()
+        Dim fen As Contacts = Carnet.Ouvrir()
+        Try
+            Carnet.ChoisirType(fen, "Personnel")
+            Dim m As ModifierCateg = Carnet.Structure(fen)
+            Ui.Executer(Sub() m.AjouterBouton.PerformClick())
+            Assert.Equal({"Erreur: Vous devez entrer un nom avant d'ajouter"}, Ui.Vus)
+            Assert.Empty(Carnet.Lire("SELECT NomCategorie FROM Categories"))
+
+            Dim cle As String = Carnet.AjouterSousCategorie(fen, "L'été", "Chalet d'Anne")
+            Carnet.Renommer(fen, cle.Split("."c)(0), "L'hiver")
+            Assert.Equal({"L'hiver|Personnel"}, Carnet.Lire("SELECT NomCategorie || '|' || Type FROM Categories"))
+            Assert.Equal({"Chalet d'Anne"}, Carnet.Lire("SELECT NomSousCategorie FROM SousCategories"))
+            Carnet.ChoisirType(fen, "Travail")
+            Assert.Equal(0, fen.Arbre.Nodes.Count)
+        Finally
+            Carnet.Quitter(fen)
+        End Try
+    End Sub
 End Class
