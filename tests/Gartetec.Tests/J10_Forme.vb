@@ -76,4 +76,37 @@ Public Class J10_Forme
         Assert.Equal(4L, CLng(Lire("SELECT COUNT(*) FROM Murs WHERE NoPiece = " & no)))
         Assert.Equal(512.0, CDbl(Lire("SELECT Volume FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
     End Sub
+
+    <Fact>
+    Public Sub J10_piece_en_L_donne_deux_rectangles()
+        Dim fen As MainBase = Piece()
+        Dessiner(fen, Sub(f) Choisir(f, "ExtHaut"))
+        Assert.Equal(48.0, fen.PlancherVal)
+        Assert.Equal(48.0, fen.PlafondVal)
+        Assert.Equal(32.0, fen.PerimetreVal)
+        Assert.Equal(256.0, fen.MursVal)
+        Dim dimensions = CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).Dimensions.Cast(Of longLargHaut)
+        Assert.Equal({"8x4", "4x4"}, dimensions.Select(Function(d) d.longueur & "x" & d.largeur))
+    End Sub
+
+    ''' <summary>
+    ''' A wall's length typed in feet in the walls' table: the next walls follow, the room stays
+    ''' square-cornered.
+    ''' </summary>
+    <Fact>
+    Public Sub J10_allonger_un_mur_dans_le_tableau_allonge_la_piece()
+        Dim fen As MainBase = Piece()
+        Dessiner(fen, Sub(f)
+                          Choisir(f, "Carré")
+                          Application.DoEvents()
+                          f.MursTableau.ActiveCell = f.MursTableau.Rows(0).Cells("LongueurPi")
+                          f.MursTableau.PerformAction(UltraGridAction.EnterEditMode)
+                          CType(f.MursTableau, DataGridView).EditingControl.Text = "12"
+                          f.MursTableau.PerformAction(UltraGridAction.ExitEditMode)
+                      End Sub)
+        Assert.Equal(96.0, fen.PlancherVal)
+        Assert.Equal(40.0, fen.PerimetreVal)
+        Dim dimensions = CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).Dimensions.Cast(Of longLargHaut)
+        Assert.Equal("12x8", dimensions.Single().longueur & "x" & dimensions.Single().largeur)
+    End Sub
 End Class
