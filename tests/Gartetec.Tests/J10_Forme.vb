@@ -19,7 +19,7 @@ Public Class J10_Forme
     ''' Clicks the room's shape picture (the shape window stays open while the click handler runs),
     ''' does the work in the shape window, then closes it, which writes the shape back.
     ''' </summary>
-    Private Sub Dessiner(ByVal fen As MainBase, ByVal travail As Action(Of FormePiece))
+    Private Sub Dessiner(ByVal fen As MainBase, ByVal travail As Action(Of FormePiece), ByVal ParamArray reponses() As Action(Of Form))
         Ui.Executer(Sub()
                         Dim minuterie As New Windows.Forms.Timer With {.Interval = 100}
                         AddHandler minuterie.Tick, Sub()
@@ -35,7 +35,7 @@ Public Class J10_Forme
                         minuterie.Start()
                         fen.ScreenShotShape_MouseDown(fen.ScreenShotShape, New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
                         minuterie.Dispose()
-                    End Sub)
+                    End Sub, reponses)
     End Sub
 
     ''' <summary>
@@ -108,5 +108,26 @@ Public Class J10_Forme
         Assert.Equal(40.0, fen.PerimetreVal)
         Dim dimensions = CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).Dimensions.Cast(Of longLargHaut)
         Assert.Equal("12x8", dimensions.Single().longueur & "x" & dimensions.Single().largeur)
+    End Sub
+<Fact>
+    Public Sub J10_importer_la_forme_d_une_autre_piece()
+        Dim fen As MainBase = Piece()
+        Dessiner(fen, Sub(f) Choisir(f, "ExtHaut"))
+        J08_Arbre.Ajouter(fen, "Pièce", "Rez-de-chaussée", "Cuisine")
+        Ui.Executer(Sub() fen.Pieces.ActiveNode = J08_Arbre.Noeud(fen, "Cuisine"))
+        Dessiner(fen, Sub(f)
+                          Dim barre = f.UltraToolbarsManager1
+                          barre.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barre, {barre.Tools("ImporterShape"), Nothing})
+                      End Sub,
+                      Sub(f)
+                          Dim i As ImporterShape = CType(f, ImporterShape)
+                          Dim liste As New ArrayList
+                          fen.toutesLesNodes(i.Pieces.Nodes(0), liste)
+                          i.Pieces.ActiveNode = liste.Cast(Of Infragistics.Win.UltraWinTree.UltraTreeNode).First(Function(n) n.Text = "Salon")
+                          i.GoButton.PerformClick()
+                      End Sub)
+        Assert.Equal(48.0, fen.PlancherVal)
+        Assert.Equal(6, CType(J08_Arbre.Noeud(fen, "Cuisine").Tag, Node).listeMurs.Count)
+        Assert.NotSame(CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).listeMurs(0), CType(J08_Arbre.Noeud(fen, "Cuisine").Tag, Node).listeMurs(0))
     End Sub
 End Class
