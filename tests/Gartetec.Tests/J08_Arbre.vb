@@ -121,4 +121,22 @@ Public Class J08_Arbre
         Ui.Executer(Sub() fen.dumpHD())
         Assert.Equal("Vert", Lire("SELECT Couleur FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
     End Sub
+
+    <Fact>
+    Public Sub J08_glisser_une_piece_sur_un_autre_niveau_la_deplace()
+        Dim fen As MainBase = Arbre()
+        Ajouter(fen, "Niveau", "Maison", "Étage")
+        Ui.Executer(Sub()
+                        Dim salon = Noeud(fen, "Salon")
+                        fen.Pieces.ActiveNode = salon
+                        salon.Selected = True
+                        fen.UltraTree_DropHightLight_DrawFilter.DropHightLightNode = Noeud(fen, "Étage")
+                        fen.UltraTree_DropHightLight_DrawFilter.DropLinePosition = DropLinePositionEnum.OnNode
+                        fen.Pieces_DragDrop(fen.Pieces, New DragEventArgs(New DataObject(fen.Pieces.SelectedNodes), 0, 0, 0, DragDropEffects.Move, DragDropEffects.Move))
+                    End Sub)
+        Assert.Equal("Étage", Noeud(fen, "Salon").Parent.Text)
+        Assert.Equal("Cuisine", Noeud(fen, "Rez-de-chaussée").Nodes.Cast(Of UltraTreeNode).Single().Text)
+        Ui.Executer(Sub() fen.dumpHD())
+        Assert.Equal(Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Étage'"), Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
+    End Sub
 End Class
