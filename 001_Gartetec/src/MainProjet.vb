@@ -46,12 +46,12 @@ Partial Public Class MainProjet
 
             ' Faire du ménage si les sauvegardes sont trop vieilles
             Dim d As DirectoryInfo = New DirectoryInfo(autosaveFolderGlob)
-            Dim files() As FileInfo = d.GetFiles()
+            Dim files() As FileInfo = d.GetFiles("*", SearchOption.AllDirectories)
             Dim orderedFiles As IOrderedEnumerable(Of FileInfo) = files.OrderBy(Function(f)
                                                                                     Return f.CreationTime
                                                                                 End Function)
             If orderedFiles.Count > 10 Then
-                For Each f In orderedFiles.Reverse
+                For Each f In orderedFiles
                     f.Delete()
                     Exit For
                 Next
