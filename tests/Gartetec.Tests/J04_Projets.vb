@@ -219,4 +219,20 @@ Public Class J04_Projets
         Assert.Equal("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas un carnet d'adresses", Ui.Vus.Last())
         Assert.Equal(avant, File.ReadAllBytes(carnet))
     End Sub
+<Fact>
+    Public Sub J06_enregistrer_ecrit_les_changements_dans_le_fichier_qui_se_rouvre_avec_eux()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim fichier As String = EnregistrerSous(fen, "chalet.bfx")
+        J08_Arbre.Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Chalet")
+        Programme.Cliquer(fen, "Enregistrer")
+        Assert.False(fen.UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled)
+        Assert.Equal(1L, CLng(Lire(fichier, "SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Chalet'")))
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 o.TableauProjets.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Fichier").Value) = fichier).Activate()
+                                                 o.OK.PerformClick()
+                                             End Sub)
+        Assert.Equal("Chalet", J08_Arbre.Noeud(fen, "Chalet").Text)
+    End Sub
 End Class
