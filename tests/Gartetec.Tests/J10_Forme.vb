@@ -130,4 +130,49 @@ Public Class J10_Forme
         Assert.Equal(6, CType(J08_Arbre.Noeud(fen, "Cuisine").Tag, Node).listeMurs.Count)
         Assert.NotSame(CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).listeMurs(0), CType(J08_Arbre.Noeud(fen, "Cuisine").Tag, Node).listeMurs(0))
     End Sub
+
+    ''' <summary>
+    ''' A tool of the shape window's toolbar, clicked.
+    ''' </summary>
+    Private Sub Outil(ByVal forme As FormePiece, ByVal cle As String)
+        Dim barre = forme.UltraToolbarsManager1
+        barre.GetType().GetMethod("OnToolClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(barre, {barre.Tools(cle), Nothing})
+    End Sub
+
+    ''' <summary>
+    ''' A click in the drawing at the plan's point (x, y) in feet: the mouse is put there, then
+    ''' released.
+    ''' </summary>
+    Private Sub Clic(ByVal forme As FormePiece, ByVal x As Double, ByVal y As Double)
+        Dim champ = Function(nom As String) CSng(GetType(FormePiece).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(forme))
+        Dim client As New Point(CInt((x - champ("Xmin")) / (champ("Xmax") - champ("Xmin")) * (champ("XmaxScr") - champ("XminScr"))),
+                                CInt(champ("YmaxScr") - (y - champ("Ymin")) / (champ("Ymax") - champ("Ymin")) * (champ("YmaxScr") - champ("YminScr"))))
+        Cursor.Position = forme.PanelD3D.PointToScreen(client)
+        GetType(FormePiece).GetMethod("PanelD3D_MouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme, {forme.PanelD3D, New MouseEventArgs(MouseButtons.Left, 1, client.X, client.Y, 0)})
+    End Sub
+
+    <Fact>
+    Public Sub J10_murs_supprime_et_exterieur_choisis_a_la_souris()
+        Dim fen As MainBase = Piece()
+        Dim perimetre, murs, exterieurs As Double
+        Dessiner(fen, Sub(f)
+                          Choisir(f, "Carré")
+                          Application.DoEvents()
+                          Outil(f, "SupprimerMur")
+                          Clic(f, 4, 0)
+                          perimetre = f.PerimetreVal
+                          murs = f.MursVal
+                          Outil(f, "MursExt")
+                          Clic(f, 8, 4)
+                          exterieurs = CDbl(f.MursIsol.Tag)
+                      End Sub)
+        Assert.Equal(24.0, perimetre)
+        Assert.Equal(192.0, murs)
+        Assert.Equal(8.0, exterieurs)
+        Dim salon As Node = J08_Arbre.Noeud(fen, "Salon").Tag
+        Assert.True(CType(salon.listeMurs(0), Mur).supprime)
+        Assert.Equal(8.0, salon.MursIsol)
+        Assert.Equal(8.0, CType(J08_Arbre.Noeud(fen, "Rez-de-chaussée").Tag, Node).MursIsol)
+        Assert.Equal(64.0, fen.PlancherVal)
+    End Sub
 End Class
