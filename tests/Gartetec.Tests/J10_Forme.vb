@@ -140,7 +140,7 @@ Public Class J10_Forme
     End Sub
 
     ''' <summary>
-    ''' A click in the drawing at the plan's point (x, y) in feet: the mouse is put there, then
+    ''' A click in the drawing at the plan's point (x, y) in feet: the mouse is moved there, then
     ''' released.
     ''' </summary>
     Private Sub Clic(ByVal forme As FormePiece, ByVal x As Double, ByVal y As Double)
@@ -148,6 +148,7 @@ Public Class J10_Forme
         Dim client As New Point(CInt((x - champ("Xmin")) / (champ("Xmax") - champ("Xmin")) * (champ("XmaxScr") - champ("XminScr"))),
                                 CInt(champ("YmaxScr") - (y - champ("Ymin")) / (champ("Ymax") - champ("Ymin")) * (champ("YmaxScr") - champ("YminScr"))))
         Cursor.Position = forme.PanelD3D.PointToScreen(client)
+        GetType(FormePiece).GetMethod("PanelD3D_MouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme, {forme.PanelD3D, New MouseEventArgs(MouseButtons.None, 0, client.X, client.Y, 0)})
         GetType(FormePiece).GetMethod("PanelD3D_MouseUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme, {forme.PanelD3D, New MouseEventArgs(MouseButtons.Left, 1, client.X, client.Y, 0)})
     End Sub
 
@@ -174,5 +175,39 @@ Public Class J10_Forme
         Assert.Equal(8.0, salon.MursIsol)
         Assert.Equal(8.0, CType(J08_Arbre.Noeud(fen, "Rez-de-chaussée").Tag, Node).MursIsol)
         Assert.Equal(64.0, fen.PlancherVal)
+    End Sub
+
+    ''' <summary>
+    ''' A wall's length (and angle after "&lt;") typed in the length box, then Enter.
+    ''' </summary>
+    Private Sub Taper(ByVal forme As FormePiece, ByVal texte As String)
+        forme.LongueurConstruction.Text = texte
+        GetType(FormePiece).GetMethod("LongueurConstruction_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme, {forme.LongueurConstruction, New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    <Fact>
+    Public Sub J10_piece_en_L_tracee_avec_les_longueurs_tapees_et_une_annulation()
+        Dim fen As MainBase = Piece()
+        Dim mursAvantFermeture As Integer
+        Dessiner(fen, Sub(f)
+                          Application.DoEvents()
+                          Outil(f, "FormePiece")
+                          Clic(f, 0, 0)
+                          Taper(f, "12<0")
+                          Taper(f, "4<90")
+                          Taper(f, "3<180")
+                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.CancelDernierMur, {EventArgs.Empty})
+                          Taper(f, "6<180")
+                          Taper(f, "6<90")
+                          Taper(f, "6<180")
+                          Clic(f, 0.3, 0.2)
+                          mursAvantFermeture = f.MursTableau.Rows.Count
+                      End Sub)
+        Assert.Equal(6, mursAvantFermeture)
+        Assert.Equal(84.0, Math.Round(fen.PlancherVal, 3))
+        Assert.Equal(44.0, Math.Round(fen.PerimetreVal, 3))
+        Assert.Equal(352.0, Math.Round(fen.MursVal, 3))
+        Dim dimensions = CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).Dimensions.Cast(Of longLargHaut)
+        Assert.Equal({"10x6", "6x4"}, dimensions.Select(Function(d) Math.Round(d.longueur, 3) & "x" & Math.Round(d.largeur, 3)))
     End Sub
 End Class
