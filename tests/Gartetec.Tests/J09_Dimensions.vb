@@ -100,4 +100,24 @@ Public Class J09_Dimensions
         Assert.Equal(115.0, CDbl(Lire("SELECT SurfacePlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
         Assert.Equal(46.0, CDbl(Lire("SELECT Perimetre FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
     End Sub
+
+    <Fact>
+    Public Sub J09_la_calculatrice_du_bouton_d_ajustement_donne_la_valeur()
+        Dim fen As MainBase = PieceTextuelle()
+        Saisir(fen, 0, "LongueurPi", "10")
+        Saisir(fen, 0, "LargeurPi", "12")
+        Ui.Executer(Sub()
+                        Dim aju = fen.aju_surfacePlancher
+                        Dim boite As Control = Ui.Tous(aju).OfType(Of TextBoxBase).First()
+                        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(boite, {New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+                        aju.GetType().GetMethod("PerformEditorButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(aju, {aju.ButtonsRight(0), aju})
+                        For Each touche In {"3", "*", "4", "="}
+                            VarGlob.calcuGlob.UltraCalculator1.PushButton(touche)
+                        Next
+                        aju.Editor.ExitEditMode(False, True)
+                    End Sub)
+        Assert.Equal(132.0, fen.PlancherVal)
+        Assert.Equal(12.0, CDbl(fen.aju_surfacePlancher.Tag))
+        Assert.False(VarGlob.calcuGlob.Visible)
+    End Sub
 End Class
