@@ -120,4 +120,25 @@ Public Class J09_Dimensions
         Assert.Equal(12.0, CDbl(fen.aju_surfacePlancher.Tag))
         Assert.False(VarGlob.calcuGlob.Visible)
     End Sub
+
+    <Fact>
+    Public Sub J09_une_dimension_invalide_est_refusee_et_la_valeur_reste()
+        Dim fen As MainBase = PieceTextuelle()
+        Saisir(fen, 0, "LongueurPi", "10")
+        Saisir(fen, 0, "LargeurPi", "12")
+        Ui.Vus.Clear()
+        Ui.Executer(Sub()
+                        Dim grille As DataGridView = fen.DataGridDimensionsPiPo
+                        Dim titre As String = fen.DataGridDimensionsPiPo.DisplayLayout.Bands(0).Columns("LargeurPi").Header.Caption
+                        grille.CurrentCell = grille.Rows(0).Cells(grille.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = titre).Index)
+                        grille.BeginEdit(True)
+                        grille.EditingControl.Text = "douze"
+                        grille.EndEdit()
+                        grille.CancelEdit()
+                        grille.EndEdit()
+                    End Sub)
+        Assert.Equal("Erreur: Ce n'est pas une dimension valide", Ui.Vus.First())
+        Assert.Equal(120.0, fen.PlancherVal)
+        Assert.Equal(12.0, CDbl(fen.DimensionsPiPo.Rows(0).GetCellValue("LargeurPi")))
+    End Sub
 End Class
