@@ -139,4 +139,19 @@ Public Class J08_Arbre
         Ui.Executer(Sub() fen.dumpHD())
         Assert.Equal(Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Étage'"), Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
     End Sub
+
+    <Fact>
+    Public Sub J08_un_niveau_reprend_la_forme_de_son_batiment()
+        Dim fen As MainBase = Programme.Demarrer()
+        Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Maison")
+        J10_Forme.Dessiner(fen, Sub(f) J10_Forme.Choisir(f, "ExtHaut"))
+        Ajouter(fen, "Niveau", "Maison", "Rez-de-chaussée")
+        Dim maison As Node = Noeud(fen, "Maison").Tag
+        Dim niveau As Node = Noeud(fen, "Rez-de-chaussée").Tag
+        Assert.Equal(6, niveau.listeMurs.Count)
+        Assert.NotSame(maison.listeMurs(2), niveau.listeMurs(2))
+        Assert.Equal(CType(maison.listeMurs(2), Mur).fin.x, CType(niveau.listeMurs(2), Mur).fin.x)
+        Assert.Equal(48.0, niveau.SurfacePlancher)
+        Assert.Equal(32.0, niveau.Perimetre)
+    End Sub
 End Class

@@ -19,7 +19,7 @@ Public Class J10_Forme
     ''' Clicks the room's shape picture (the shape window stays open while the click handler runs),
     ''' does the work in the shape window, then closes it, which writes the shape back.
     ''' </summary>
-    Private Sub Dessiner(ByVal fen As MainBase, ByVal travail As Action(Of FormePiece), ByVal ParamArray reponses() As Action(Of Form))
+    Friend Shared Sub Dessiner(ByVal fen As MainBase, ByVal travail As Action(Of FormePiece), ByVal ParamArray reponses() As Action(Of Form))
         Ui.Executer(Sub()
                         Dim minuterie As New Windows.Forms.Timer With {.Interval = 100}
                         AddHandler minuterie.Tick, Sub()
@@ -41,7 +41,7 @@ Public Class J10_Forme
     ''' <summary>
     ''' Picks a ready-made shape in the shape list, as its drop-down closes.
     ''' </summary>
-    Private Sub Choisir(ByVal forme As FormePiece, ByVal nom As String)
+    Friend Shared Sub Choisir(ByVal forme As FormePiece, ByVal nom As String)
         forme.TypeFormeCombo.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("nom").Value) = nom).Activate()
         GetType(ComboBox).GetMethod("OnDropDownClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme.TypeFormeCombo, {EventArgs.Empty})
     End Sub
@@ -153,12 +153,14 @@ Public Class J10_Forme
     End Sub
 
     <Fact>
-    Public Sub J10_murs_supprime_et_exterieur_choisis_a_la_souris()
+    Public Sub J10_apres_zoom_et_deplacement_les_murs_supprime_et_exterieur_choisis_a_la_souris()
         Dim fen As MainBase = Piece()
         Dim perimetre, murs, exterieurs As Double
         Dessiner(fen, Sub(f)
                           Choisir(f, "Carré")
                           Application.DoEvents()
+                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ZoomInBouton, {EventArgs.Empty})
+                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.PanRightBouton, {EventArgs.Empty})
                           Outil(f, "SupprimerMur")
                           Clic(f, 4, 0)
                           perimetre = f.PerimetreVal
