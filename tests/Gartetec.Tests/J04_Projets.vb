@@ -64,16 +64,20 @@ Public Class J04_Projets
     <Fact>
     Public Sub J05_ouvrir_liste_les_projets_du_dossier_et_ouvre_le_choisi()
         Dim fen As MainBase = Programme.Demarrer()
+        VarGlob.heureOuverture = Date.Now.Ticks - TimeSpan.FromMinutes(75.5).Ticks
         Dim fichier As String = EnregistrerSous(fen, "maison.bfx")
         Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
         Dim listes As Integer
+        Dim temps As String = Nothing
         Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
                                                  Dim o As OuvertureProjet = CType(f, OuvertureProjet)
                                                  listes = o.TableauProjets.Rows.Count
                                                  o.TableauProjets.Rows(0).Activate()
+                                                 temps = o.CompteurTempsText.Text
                                                  o.OK.PerformClick()
                                              End Sub)
         Assert.Equal(1, listes)
+        Assert.Equal("1 h 15 min", temps)
         Assert.Equal("maison.bfx - Gartetec", fen.Text)
         Assert.Equal(fichier, VarGlob.pathFichierGlob)
     End Sub
