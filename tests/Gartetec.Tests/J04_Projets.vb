@@ -64,16 +64,20 @@ Public Class J04_Projets
     <Fact>
     Public Sub J05_ouvrir_liste_les_projets_du_dossier_et_ouvre_le_choisi()
         Dim fen As MainBase = Programme.Demarrer()
+        VarGlob.heureOuverture = Date.Now.Ticks - TimeSpan.FromMinutes(75.5).Ticks
         Dim fichier As String = EnregistrerSous(fen, "maison.bfx")
         Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
         Dim listes As Integer
+        Dim temps As String = Nothing
         Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
                                                  Dim o As OuvertureProjet = CType(f, OuvertureProjet)
                                                  listes = o.TableauProjets.Rows.Count
                                                  o.TableauProjets.Rows(0).Activate()
+                                                 temps = o.CompteurTempsText.Text
                                                  o.OK.PerformClick()
                                              End Sub)
         Assert.Equal(1, listes)
+        Assert.Equal("1 h 15 min", temps)
         Assert.Equal("maison.bfx - Gartetec", fen.Text)
         Assert.Equal(fichier, VarGlob.pathFichierGlob)
     End Sub
@@ -218,5 +222,21 @@ Public Class J04_Projets
         Programme.Cliquer(fen, "Importer un carnet d'adresses", Sub(f) CType(f, CustomDialog).Accept.PerformClick(), Sub(f) Repondre(f, fichier))
         Assert.Equal("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas un carnet d'adresses", Ui.Vus.Last())
         Assert.Equal(avant, File.ReadAllBytes(carnet))
+    End Sub
+<Fact>
+    Public Sub J06_enregistrer_ecrit_les_changements_dans_le_fichier_qui_se_rouvre_avec_eux()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim fichier As String = EnregistrerSous(fen, "chalet.bfx")
+        J08_Arbre.Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Chalet")
+        Programme.Cliquer(fen, "Enregistrer")
+        Assert.False(fen.UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled)
+        Assert.Equal(1L, CLng(Lire(fichier, "SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Chalet'")))
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 o.TableauProjets.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Fichier").Value) = fichier).Activate()
+                                                 o.OK.PerformClick()
+                                             End Sub)
+        Assert.Equal("Chalet", J08_Arbre.Noeud(fen, "Chalet").Text)
     End Sub
 End Class
