@@ -38,6 +38,17 @@ Public Class J11_Activites
         Return noeud
     End Function
 
+    ''' <summary>
+    ''' Answers a file dialog with the given file, as the user types it and clicks Open/Save.
+    ''' </summary>
+    Friend Shared Function Fichier(ByVal chemin As String) As Action(Of Form)
+        ' Mono's file dialog: its file name box and its Open/Save button.
+        Return Sub(f)
+                   Ui.Tous(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = chemin
+                   Ui.Tous(f).OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
     Friend Shared Function Noeuds(ByVal liste As TreeNodesCollection) As IEnumerable(Of UltraTreeNode)
         Return liste.Cast(Of UltraTreeNode).SelectMany(Function(n) {n}.Concat(Noeuds(n.Nodes)))
     End Function
@@ -314,11 +325,7 @@ Public Class J11_Activites
         CreerItem(fen, "Gypse 1/2", "35")
         Accepter(fen, "Gypse 1/2")
         Dim autre As String = Path.Combine(Programme.Racine, "autre.bfx")
-        Executer(Sub() fen.enregistrerProjetSous(), Sub(f)
-                                                      Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fen.SaveFileDialog1)
-                                                      CType(champ("fileNameComboBox"), Control).Text = autre
-                                                      CType(champ("openSaveButton"), Button).PerformClick()
-                                                  End Sub)
+        Executer(Sub() fen.enregistrerProjetSous(), Fichier(autre))
         Assert.True(File.Exists(autre))
         ' A new project, its own room, and the other project's room as the source.
         Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())

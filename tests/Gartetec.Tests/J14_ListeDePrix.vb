@@ -67,17 +67,6 @@ Public Class J14_ListeDePrix
     End Sub
     Private Const EnTeteCsv As String = "Categorie;NoCategorie;SousCategorie;Nom;Notes;MaterielUnites;MaterielCoutUnitaire;MainDOeuvreUnites;MainDOeuvreCoutUnitaire;MatMDUnites;MatMDCoutUnitaire;TempsRequis;TempsUnites;FournitQuantite;FournitType;PrixUnitaireReference;Code;CodeMarchand;DateModification;DescriptionImage1;Image1;DescriptionImage2;Image2"
 
-    ''' <summary>
-    ''' Answers a file dialog with the given file, as the user types it and clicks Open/Save.
-    ''' </summary>
-    Private Function Fichier(ByVal dialogue As FileDialog, ByVal chemin As String) As Action(Of Form)
-        ' Mono's file dialog: its file name box and its Open/Save button.
-        Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(dialogue)
-        Return Sub(f)
-                   CType(champ("fileNameComboBox"), Control).Text = chemin
-                   CType(champ("openSaveButton"), Button).PerformClick()
-               End Sub
-    End Function
 
     <Fact>
     Public Sub J16_un_csv_d_items_remplace_la_liste_de_prix_puis_s_exporte_en_csv_et_en_bdi()
@@ -87,7 +76,7 @@ Public Class J14_ListeDePrix
                           "Finition;3;Murs;Gypse 1/2;Pose vissée;P.C.;0,45;P.C.;1,10;;;0,02;P.C.;;;;G12;;2024-1-15;;;;" & vbCrLf &
                           "Finition;3;Murs;Plâtre;;;;Heures;55;;;;;;;;;;;;;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
         Dim oui As Action(Of Form) = Sub(f) f.DialogResult = DialogResult.Yes
-        Programme.Cliquer(fen, "Importer une base de données d'items", oui, Fichier(fen.OpenFileDialog1, csv))
+        Programme.Cliquer(fen, "Importer une base de données d'items", oui, J11_Activites.Fichier(csv))
         Assert.Contains("Importation terminée: L'importation s'est terminée avec succès", Ui.Vus)
         Dim items As String = Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
         Assert.Equal({"3|1|Finition|Murs"}, Lire(items, "SELECT c.NoCategorie, s.NoSousCategorie, c.NomCategorie, s.NomSousCategorie FROM Categories c JOIN SousCategories s ON s.NoCategorie = c.NoCategorie"))
@@ -96,13 +85,13 @@ Public Class J14_ListeDePrix
         Assert.Equal("Gypse 1/2", fen.fenetreAjoutItem.ItemsList.Rows(0).Cells("Nom").Value)
         ' Back out: to CSV (read back the way it is imported) and to .bdi (a copy).
         Dim sortie As String = Path.Combine(Programme.Racine, "sortie.csv")
-        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, sortie))
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", J11_Activites.Fichier(sortie))
         Dim lignes As String() = File.ReadAllLines(sortie, Text.Encoding.GetEncoding("ISO-8859-1"))
         Assert.Equal(EnTeteCsv, lignes(0))
         Assert.StartsWith("Finition;3;Murs;Gypse 1/2;Pose vissée;P.C.;0.45;P.C.;1.1;", lignes(1))
         Assert.Equal(3, lignes.Length)
         Dim bdi As String = Path.Combine(Programme.Racine, "sortie.bdi")
-        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, bdi))
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", J11_Activites.Fichier(bdi))
         Assert.Equal(File.ReadAllBytes(items), File.ReadAllBytes(bdi))
     End Sub
 
@@ -113,7 +102,7 @@ Public Class J14_ListeDePrix
         Dim csv As String = Path.Combine(Programme.Racine, "autre.csv")
         File.WriteAllText(csv, "Nom;Prix" & vbCrLf & "Gypse;12" & vbCrLf)
         Ui.Vus.Clear()
-        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, Fichier(fen.OpenFileDialog1, csv))
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, J11_Activites.Fichier(csv))
         Assert.Contains("Erreur: Erreur lors de l'ouverture du fichier - Ce fichier n'est pas une base de données d'items", Ui.Vus)
         Assert.Equal({"Gypse 1/2"}, Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "SELECT NomItem FROM Items"))
     End Sub
@@ -202,14 +191,14 @@ Public Class J14_ListeDePrix
         Dim csv As String = Path.Combine(Programme.Racine, "items.csv")
         File.WriteAllText(csv, EnTeteCsv & vbCrLf &
                           "Finition;3;Murs;Gypse 1/2;;P.C.;0,45;;;;;;;;;;;;;Panneau;items_images\gypse.jpg;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
-        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, Fichier(fen.OpenFileDialog1, csv))
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, J11_Activites.Fichier(csv))
         Dim items As String = Path.Combine(VarGlob.currentDirectory, "db", "items.bdi")
         Assert.Equal({"3.1.1|Panneau"}, Lire(items, "SELECT IDProprietaire, Description FROM Images"))
         J11_Activites.Executer(Sub() fen.fenetreAjoutItem.Show())
         Assert.NotNull(fen.fenetreAjoutItem.PictureBox1.Image)
         Dim sortie As String = Path.Combine(Programme.Racine, "export", "sortie.csv")
         Directory.CreateDirectory(Path.GetDirectoryName(sortie))
-        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", Fichier(fen.SaveFileDialog1, sortie))
+        Programme.Cliquer(fen, "Exporter la base de données d'items actuelle", J11_Activites.Fichier(sortie))
         Dim ligne As String = File.ReadAllLines(sortie, Text.Encoding.GetEncoding("ISO-8859-1"))(1)
         Assert.EndsWith(";Panneau;items_images\Gypse----1.jpg;;", ligne)
         Assert.True(File.Exists(Path.Combine(Programme.Racine, "export", "items_images", "Gypse----1.jpg")))
@@ -234,5 +223,38 @@ Public Class J14_ListeDePrix
         Assert.Equal("", ai.CodeText.Text)
         donnerCode("P1")
         Assert.Equal({"Gypse 1/2|G12", "Plâtre|P1"}, Lire(Items(), "SELECT NomItem, Code FROM Items ORDER BY NoItem"))
+    End Sub
+    <Fact>
+    Public Sub J13_les_activites_d_une_feuille_d_un_autre_bdf_sont_importees_dans_la_feuille()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = J11_Activites.AvecPiece(piece)
+        J11_Activites.CreerItem(fen, "Plinthe", "3")
+        Dim wiz As MainFCalcul = FeuilleDeCalcul(fen)
+        Dim pf As ProprietesBase = wiz.fenetreProprietesPiece
+        J11_Activites.Executer(Sub() J11_Activites.Clic(wiz.AjoutDivision))
+        J11_Activites.Accepter(fen, "Plinthe")
+        J11_Activites.Executer(Sub()
+                                   wiz.Close()
+                                   wiz.dumpHD()
+                               End Sub)
+        Dim autre As String = Path.Combine(Programme.Racine, "autre.bdf")
+        File.Copy(Path.Combine(VarGlob.currentDirectory, "db", "fcalcul.bdf"), autre)
+        ' A second sheet takes the first one's activity from the other file.
+        J11_Activites.Executer(Sub()
+                                   wiz.Show()
+                                   J11_Activites.Clic(wiz.AjoutDivision)
+                                   wiz.Pieces.ActiveNode.Text = "Escalier"
+                                   J11_Activites.Clic(pf.TransferButton)
+                               End Sub,
+                               Sub(f)
+                                   Dim imp As ImporterActivites = CType(f, ImporterActivites)
+                                   imp.SourceOption.CheckedIndex = 1
+                                   J11_Activites.Clic(imp.ChoisirBouton)
+                                   imp.Pieces.ActiveNode = J11_Activites.Noeuds(imp.Pieces.Nodes).First(Function(n) n.Text = "Nouvelle feuille")
+                                   J11_Activites.Clic(imp.GoButton)
+                               End Sub,
+                               J11_Activites.Fichier(autre))
+        Assert.Equal("Escalier", wiz.Pieces.ActiveNode.Text)
+        Assert.Equal({"Plinthe"}, pf.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
     End Sub
 End Class
