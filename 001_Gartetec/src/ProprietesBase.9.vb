@@ -339,7 +339,7 @@ Partial Public Class ProprietesBase
                 Dim unefois As TimeSpan = New TimeSpan(CLng(CDbl(TempsNbHeures.Tag) * 60 * 60 * 10000000)) ' convertir le nombre d'heures en timespan
                 ' Durations under one minute are shown in seconds only.
                 If unefois.Minutes = 0 And unefois.Days = 0 And unefois.Hours = 0 And unefois.Seconds <> 0 Then
-                    TempsNbHeures.Text = TempsNbHeures.Text & unefois.Seconds.ToString("N0") & " sec"
+                    TempsNbHeures.Text = unefois.Seconds.ToString("N0") & " sec"
                 Else
                     ' Seconds above 30 round up to the next minute, and seconds up to 30 are
                     ' dropped. For example, 2 h 10 min 45 s shows as "2 h 11 min".

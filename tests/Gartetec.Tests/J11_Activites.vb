@@ -352,4 +352,26 @@ Public Class J11_Activites
         Assert.Equal({"Gypse 1/2"}, pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
         Assert.Equal({"Salon|Gypse 1/2|35"}, Lire(fen, "SELECT p.Nom, a.NomItem, a.CoutUniMD FROM Activites a JOIN PiecesEtNiveaux p ON p.NoPiece = a.NoPiece").Select(Function(l) String.Join("|", l)))
     End Sub
+    <Fact>
+    Public Sub J12_le_temps_de_l_activite_suit_la_quantite_et_les_heures_par_unite()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Vis", "1")
+        Accepter(fen, "Vis")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Dim saisirChamp = Sub(champ As Control, texte As String)
+                              Executer(Sub()
+                                           champ.Focus()
+                                           champ.Text = texte
+                                           pp.DescriptionText.Focus()
+                                       End Sub)
+                          End Sub
+        saisirChamp(pp.TempsQuantite, "3")
+        saisirChamp(pp.TempsNbHeuresParUni, "0,5")
+        Assert.Equal("1 h 30 min", pp.TempsNbHeures.Text.Trim())
+        Assert.Equal(1.5, CDbl(pp.TableauActivites.Rows(0).Cells("TempsNbHeures").Value))
+        ' Under a minute, the seconds alone.
+        saisirChamp(pp.TempsNbHeuresParUni, "0,004")
+        Assert.Equal("43 sec", pp.TempsNbHeures.Text.Trim())
+    End Sub
 End Class
