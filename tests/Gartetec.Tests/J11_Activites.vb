@@ -374,4 +374,20 @@ Public Class J11_Activites
         saisirChamp(pp.TempsNbHeuresParUni, "0,004")
         Assert.Equal("43 sec", pp.TempsNbHeures.Text.Trim())
     End Sub
+    <Fact>
+    Public Sub J12_une_activite_devenue_separateur_n_a_plus_de_couts()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        Accepter(fen, "Gypse 1/2")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     Saisir(pp.TableauCouts, pp.TableauCouts.Rows(1), "Quantité", "2")
+                     pp.Separateur.Checked = True
+                 End Sub)
+        Assert.Equal(0, pp.TableauCouts.Rows.Count)
+        Assert.Equal(0.0, CDbl(pp.TableauActivites.Rows(0).Cells("Total").Value))
+        Assert.Equal({"-1|0"}, Lire(fen, "SELECT Separateur, TotalTotal FROM Activites").Select(Function(l) String.Join("|", l)))
+        Assert.Empty(Lire(fen, "SELECT * FROM CoutsActivite"))
+    End Sub
 End Class
