@@ -38,6 +38,17 @@ Public Class J11_Activites
         Return noeud
     End Function
 
+    ''' <summary>
+    ''' Answers a file dialog with the given file, as the user types it and clicks Open/Save.
+    ''' </summary>
+    Friend Shared Function Fichier(ByVal chemin As String) As Action(Of Form)
+        ' Mono's file dialog: its file name box and its Open/Save button.
+        Return Sub(f)
+                   Ui.Tous(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = chemin
+                   Ui.Tous(f).OfType(Of Button).First(Function(b) b.Text = "Open" OrElse b.Text = "Save").PerformClick()
+               End Sub
+    End Function
+
     Friend Shared Function Noeuds(ByVal liste As TreeNodesCollection) As IEnumerable(Of UltraTreeNode)
         Return liste.Cast(Of UltraTreeNode).SelectMany(Function(n) {n}.Concat(Noeuds(n.Nodes)))
     End Function
@@ -314,11 +325,7 @@ Public Class J11_Activites
         CreerItem(fen, "Gypse 1/2", "35")
         Accepter(fen, "Gypse 1/2")
         Dim autre As String = Path.Combine(Programme.Racine, "autre.bfx")
-        Executer(Sub() fen.enregistrerProjetSous(), Sub(f)
-                                                      Dim champ = Function(nom As String) GetType(FileDialog).GetField(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fen.SaveFileDialog1)
-                                                      CType(champ("fileNameComboBox"), Control).Text = autre
-                                                      CType(champ("openSaveButton"), Button).PerformClick()
-                                                  End Sub)
+        Executer(Sub() fen.enregistrerProjetSous(), Fichier(autre))
         Assert.True(File.Exists(autre))
         ' A new project, its own room, and the other project's room as the source.
         Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
@@ -344,5 +351,43 @@ Public Class J11_Activites
                  End Sub)
         Assert.Equal({"Gypse 1/2"}, pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
         Assert.Equal({"Salon|Gypse 1/2|35"}, Lire(fen, "SELECT p.Nom, a.NomItem, a.CoutUniMD FROM Activites a JOIN PiecesEtNiveaux p ON p.NoPiece = a.NoPiece").Select(Function(l) String.Join("|", l)))
+    End Sub
+    <Fact>
+    Public Sub J12_le_temps_de_l_activite_suit_la_quantite_et_les_heures_par_unite()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Vis", "1")
+        Accepter(fen, "Vis")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Dim saisirChamp = Sub(champ As Control, texte As String)
+                              Executer(Sub()
+                                           champ.Focus()
+                                           champ.Text = texte
+                                           pp.DescriptionText.Focus()
+                                       End Sub)
+                          End Sub
+        saisirChamp(pp.TempsQuantite, "3")
+        saisirChamp(pp.TempsNbHeuresParUni, "0,5")
+        Assert.Equal("1 h 30 min", pp.TempsNbHeures.Text.Trim())
+        Assert.Equal(1.5, CDbl(pp.TableauActivites.Rows(0).Cells("TempsNbHeures").Value))
+        ' Under a minute, the seconds alone.
+        saisirChamp(pp.TempsNbHeuresParUni, "0,004")
+        Assert.Equal("43 sec", pp.TempsNbHeures.Text.Trim())
+    End Sub
+    <Fact>
+    Public Sub J12_une_activite_devenue_separateur_n_a_plus_de_couts()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        Accepter(fen, "Gypse 1/2")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     Saisir(pp.TableauCouts, pp.TableauCouts.Rows(1), "Quantité", "2")
+                     pp.Separateur.Checked = True
+                 End Sub)
+        Assert.Equal(0, pp.TableauCouts.Rows.Count)
+        Assert.Equal(0.0, CDbl(pp.TableauActivites.Rows(0).Cells("Total").Value))
+        Assert.Equal({"-1|0"}, Lire(fen, "SELECT Separateur, TotalTotal FROM Activites").Select(Function(l) String.Join("|", l)))
+        Assert.Empty(Lire(fen, "SELECT * FROM CoutsActivite"))
     End Sub
 End Class
