@@ -81,4 +81,45 @@ Public Class J20_Outils
         Assert.Equal("2: Deux activités du même nom dans une même division", erreurs.Last())
         Assert.Equal(2, activeApres)
     End Sub
+
+    <Fact>
+    Public Sub J31_filtre_par_categorie_mode_et_barre_d_etat()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim visibles As Integer, hautArbre As Integer, hautArbreNeuf As Integer
+        Ui.Executer(Sub()
+                        ' A price list with one category, listed in the filter as the program's start lists them.
+                        Using conn As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\db\items.bdi,version=3")
+                            conn.Open()
+                            Using cmd = conn.CreateCommand()
+                                cmd.CommandText = "INSERT INTO Categories VALUES (3, 'Plomberie', 1)"
+                                cmd.ExecuteNonQuery()
+                            End Using
+                        End Using
+                        Dim cats = fen.fenetreProprietesPiece.DataCategories
+                        fen.facade.getCategories(cats)
+                        For r As Integer = 0 To cats.Rows.Count - 1
+                            fen.FiltreData.Rows.Add(cats.Rows(r).GetCellValue("Nom"), cats.Rows(r).GetCellValue("Numero"), Nothing)
+                        Next
+                        fen.Pieces.ActiveNode = fen.Pieces.Nodes(0)
+                        Dim p = fen.fenetreProprietesPiece
+                        For Each categorie As Integer In {1, 0}
+                            fen.FiltreCombo.Rows(categorie).Activate()
+                            fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
+                            J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                        Next
+                        fen.FiltreCombo.Rows(1).Activate()
+                        fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
+                        visibles = p.TableauActivites.Rows.GetFilteredInNonGroupByRows.Length
+                        hautArbre = fen.Pieces.Top
+                        fen.ModeCombo.Rows(1).Activate()
+                        fen.ModeCombo_AfterCloseUp(fen.ModeCombo, EventArgs.Empty)
+                        hautArbreNeuf = fen.Pieces.Top
+                    End Sub)
+        Programme.Cliquer(fen, "MontrerCacherStatusBar")
+        Assert.Equal(1, visibles)
+        Assert.Equal("Construction neuve", fen.ModeCombo.Text)
+        Assert.Equal(26, hautArbreNeuf - hautArbre)
+        Assert.False(fen.UltraStatusBar1.Visible)
+        Assert.Equal("Montrer la barre d'état", fen.UltraToolbarsManager1.Tools("MontrerCacherStatusBar").SharedProps.Caption)
+    End Sub
 End Class
