@@ -122,4 +122,32 @@ Public Class J20_Outils
         Assert.False(fen.UltraStatusBar1.Visible)
         Assert.Equal("Montrer la barre d'état", fen.UltraToolbarsManager1.Tools("MontrerCacherStatusBar").SharedProps.Caption)
     End Sub
+
+    <Fact>
+    Public Sub J33_ctrl_maj_r_execute_la_requete_sur_la_copie_de_travail()
+        Dim fen As MainBase = Programme.Demarrer()
+        Ui.Executer(Sub() fen.frmPrin_KeyDown(fen, New KeyEventArgs(Keys.R Or Keys.Control Or Keys.Shift)),
+                    Sub(f)
+                        Dim bloc As BlocNote = CType(f, BlocNote)
+                        bloc.NotesText.Text = "UPDATE InfosGenerales SET NoProjet = 'SQL-1'"
+                        bloc.Accept.PerformClick()
+                    End Sub)
+        Assert.Equal("SQL-1", J18_InfosProjet.Sql("projet.db", "SELECT NoProjet FROM InfosGenerales"))
+    End Sub
+
+    <Fact>
+    Public Sub J35_a_propos_montre_la_licence_de_cet_ordinateur()
+        Dim fen As MainBase = Programme.Demarrer()
+        ' The start's own licence check (refused here) gives the computer's ID, as on a real start.
+        Dim lic As New Licence
+        Assert.False(lic.verifieValide("", False))
+        Dim texte As String = Nothing
+        Programme.Cliquer(fen, "À propos de Gartetec")
+        Ui.Executer(Sub()
+                        Dim apropos As Splash = Application.OpenForms.OfType(Of Splash).Single()
+                        texte = apropos.IDOrdi.Text & "|" & apropos.DateExpiration.Text & "|" & apropos.Status.Text
+                        apropos.Close()
+                    End Sub)
+        Assert.Equal("IDCM: " & VarGlob.IDOrdiGlob.Replace("-", "") & "||www.estimation.example", texte)
+    End Sub
 End Class
