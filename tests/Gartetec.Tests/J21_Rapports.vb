@@ -31,4 +31,26 @@ Public Class J21_Rapports
         Next
         Assert.Empty(Application.OpenForms.OfType(Of Form1)().Where(Function(v) v.Visible))
     End Sub
+
+    <Fact>
+    Public Sub J22_combiner_exporte_chaque_rapport_choisi_puis_appelle_pdftk()
+        Dim fen As MainBase = Programme.Demarrer()
+        Ui.Vus.Clear()
+        Dim choisis As String = Nothing
+        Programme.Cliquer(fen, "combiner", Sub(f)
+                                               Dim c As CombinerRapports = CType(f, CombinerRapports)
+                                               c.Generer.PerformClick()
+                                               For Each cle As String In {"EvalCouts", "Page couverture"}
+                                                   c.AvailableRapportsList.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) r.Cells(1).Value = cle).Selected = True
+                                                   c.ChooseRapport.PerformClick()
+                                               Next
+                                               choisis = String.Join(", ", c.ChosenRapportsList.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells(1).Value))
+                                               c.Generer.PerformClick()
+                                               c.Hide()
+                                           End Sub)
+        Assert.Equal("EvalCouts, Page couverture", choisis)
+        Assert.Equal(": Vous devez choisir au moins un rapport", Ui.Vus(1))
+        Assert.Equal({": Erreur lors du chargement de la mise en page", ": Erreur lors du chargement de la mise en page"}, Ui.Vus.Skip(2))
+        Assert.Empty(Directory.GetFiles(VarGlob.currentDirectory, "*.pdf"))
+    End Sub
 End Class
