@@ -78,4 +78,37 @@ Public Class J18_InfosProjet
                                              End Sub)
         Assert.Equal("P-42/Client:     Plomberie Roy/12 rue des Pins", relu)
     End Sub
+
+    <Fact>
+    Public Sub J18_fermer_sans_OK_demande_Oui_enregistre_Non_abandonne()
+        Dim fen As MainBase = Programme.Demarrer()
+        For Each reponse As DialogResult In {DialogResult.Yes, DialogResult.No}
+            Ui.Vus.Clear()
+            Dim texte As String = If(reponse = DialogResult.Yes, "Oui", "Non")
+            Programme.Cliquer(fen, "InfoProjet",
+                              Sub(f)
+                                  CType(f, InfosProjet).noProjet.Text = texte
+                                  f.Close()
+                              End Sub,
+                              Sub(f) f.DialogResult = reponse)
+            Assert.StartsWith("Appliquer les modifications?: ", Ui.Vus(1))
+        Next
+        Assert.Equal("Oui", Sql("projet.db", "SELECT NoProjet FROM InfosGenerales"))
+    End Sub
+
+    <Fact>
+    Public Sub J18_deux_fiches_client_garde_chacune_ses_champs_d_un_onglet_a_l_autre()
+        Dim fen As MainBase = Programme.Demarrer()
+        Programme.Cliquer(fen, "InfoProjet", Sub(f)
+                                                 Dim i As InfosProjet = CType(f, InfosProjet)
+                                                 i.NomFicheClient.Text = "Tremblay"
+                                                 i.VilleClient.Text = "Laval"
+                                                 Geste(i.InsererClient, "OnClick", EventArgs.Empty)
+                                                 i.NomFicheClient.Text = "Gagnon"
+                                                 i.VilleClient.Text = "Lévis"
+                                                 i.TabsClient.Tabs(0).Selected = True
+                                                 i.BoutonOK.PerformClick()
+                                             End Sub)
+        Assert.Equal("Gagnon:Lévis, Tremblay:Laval", Sql("projet.db", "SELECT group_concat(NomFiche || ':' || Ville, ', ') FROM (SELECT * FROM Contacts WHERE Classification = 'Client' ORDER BY NomFiche)"))
+    End Sub
 End Class
