@@ -150,4 +150,55 @@ Public Class J20_Outils
                     End Sub)
         Assert.Equal("IDCM: " & VarGlob.IDOrdiGlob.Replace("-", "") & "||www.estimation.example", texte)
     End Sub
+
+    <Fact>
+    Public Sub J19_suivant_parcourt_les_resultats_puis_annonce_la_fin_sans_compte()
+        Dim fen As MainBase = ProjetAvecActivites("Peinture murs", "Plâtre", "Peinture plafond")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Rechercher/remplacer")
+        Dim lignes As New List(Of Integer)
+        Ui.Executer(Sub()
+                        fen.ChampRechercheCombo.Text = "Description d'une activité"
+                        fen.ValeurRecherchee.Text = "PEINT"
+                        For clic As Integer = 1 To 3
+                            J18_InfosProjet.Geste(fen.BoutonSuivant, "OnClick", EventArgs.Empty)
+                            lignes.Add(fen.fenetreProprietesPiece.TableauActivites.ActiveRow.Index)
+                        Next
+                    End Sub)
+        Assert.Equal({0, 2, 2}, lignes)
+        Assert.Equal({"Recherche terminée: Recherche terminée à travers le projet"}, Ui.Vus)
+    End Sub
+
+    <Fact>
+    Public Sub J19_une_quantite_qui_n_est_pas_un_nombre_est_refusee_et_sans_description_rien_ne_se_cherche()
+        Dim fen As MainBase = Programme.Demarrer()
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "RechercherQteCout")
+        Dim apres As String = Nothing
+        Ui.Executer(Sub()
+                        fen.DescriptionActivite.Text = "Plâtre"
+                        fen.DescriptionActivite.Text = ""
+                        fen.QteRecherchee.Text = "douze"
+                        fen.QteRecherchee_BeforeExitEditMode(fen.QteRecherchee, Nothing)
+                        apres = fen.QteRecherchee.Text & "|" & (fen.QteRecherchee.Tag Is Nothing) & "|" & fen.BoutonSuivantQte.Enabled & fen.BoutonRemplacerToutQte.Enabled
+                    End Sub)
+        Assert.Equal("|True|FalseFalse", apres)
+        Assert.Equal({"Erreur: Ce n'est pas un nombre valide"}, Ui.Vus)
+    End Sub
+
+    <Fact>
+    Public Sub J20_un_projet_sans_erreur_le_dit_et_un_clic_sur_ce_message_ne_deplace_rien()
+        Dim fen As MainBase = ProjetAvecActivites()
+        Programme.Cliquer(fen, "Verifier")
+        Dim messages As New List(Of String)
+        Ui.Executer(Sub()
+                        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In fen.TableauVerification.Rows
+                            messages.Add(CStr(r.Cells("Erreur").Value))
+                        Next
+                        fen.TableauVerification.Rows(0).Selected = True
+                    End Sub)
+        Assert.Equal({"Aucune erreur détectée"}, messages)
+        Assert.Same(fen.Pieces.Nodes(0), fen.Pieces.ActiveNode)
+        Assert.Equal(1, fen.TableauVerification.Rows.Count)
+    End Sub
 End Class
