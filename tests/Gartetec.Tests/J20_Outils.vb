@@ -81,4 +81,124 @@ Public Class J20_Outils
         Assert.Equal("2: Deux activités du même nom dans une même division", erreurs.Last())
         Assert.Equal(2, activeApres)
     End Sub
+
+    <Fact>
+    Public Sub J31_filtre_par_categorie_mode_et_barre_d_etat()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim visibles As Integer, hautArbre As Integer, hautArbreNeuf As Integer
+        Ui.Executer(Sub()
+                        ' A price list with one category, listed in the filter as the program's start lists them.
+                        Using conn As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\db\items.bdi,version=3")
+                            conn.Open()
+                            Using cmd = conn.CreateCommand()
+                                cmd.CommandText = "INSERT INTO Categories VALUES (3, 'Plomberie', 1)"
+                                cmd.ExecuteNonQuery()
+                            End Using
+                        End Using
+                        Dim cats = fen.fenetreProprietesPiece.DataCategories
+                        fen.facade.getCategories(cats)
+                        For r As Integer = 0 To cats.Rows.Count - 1
+                            fen.FiltreData.Rows.Add(cats.Rows(r).GetCellValue("Nom"), cats.Rows(r).GetCellValue("Numero"), Nothing)
+                        Next
+                        fen.Pieces.ActiveNode = fen.Pieces.Nodes(0)
+                        Dim p = fen.fenetreProprietesPiece
+                        For Each categorie As Integer In {1, 0}
+                            fen.FiltreCombo.Rows(categorie).Activate()
+                            fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
+                            J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                        Next
+                        fen.FiltreCombo.Rows(1).Activate()
+                        fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
+                        visibles = p.TableauActivites.Rows.GetFilteredInNonGroupByRows.Length
+                        hautArbre = fen.Pieces.Top
+                        fen.ModeCombo.Rows(1).Activate()
+                        fen.ModeCombo_AfterCloseUp(fen.ModeCombo, EventArgs.Empty)
+                        hautArbreNeuf = fen.Pieces.Top
+                    End Sub)
+        Programme.Cliquer(fen, "MontrerCacherStatusBar")
+        Assert.Equal(1, visibles)
+        Assert.Equal("Construction neuve", fen.ModeCombo.Text)
+        Assert.Equal(26, hautArbreNeuf - hautArbre)
+        Assert.False(fen.UltraStatusBar1.Visible)
+        Assert.Equal("Montrer la barre d'état", fen.UltraToolbarsManager1.Tools("MontrerCacherStatusBar").SharedProps.Caption)
+    End Sub
+
+    <Fact>
+    Public Sub J33_ctrl_maj_r_execute_la_requete_sur_la_copie_de_travail()
+        Dim fen As MainBase = Programme.Demarrer()
+        Ui.Executer(Sub() fen.frmPrin_KeyDown(fen, New KeyEventArgs(Keys.R Or Keys.Control Or Keys.Shift)),
+                    Sub(f)
+                        Dim bloc As BlocNote = CType(f, BlocNote)
+                        bloc.NotesText.Text = "UPDATE InfosGenerales SET NoProjet = 'SQL-1'"
+                        bloc.Accept.PerformClick()
+                    End Sub)
+        Assert.Equal("SQL-1", J18_InfosProjet.Sql("projet.db", "SELECT NoProjet FROM InfosGenerales"))
+    End Sub
+
+    <Fact>
+    Public Sub J35_a_propos_montre_la_licence_de_cet_ordinateur()
+        Dim fen As MainBase = Programme.Demarrer()
+        ' The start's own licence check (refused here) gives the computer's ID, as on a real start.
+        Dim lic As New Licence
+        Assert.False(lic.verifieValide("", False))
+        Dim texte As String = Nothing
+        Programme.Cliquer(fen, "À propos de Gartetec")
+        Ui.Executer(Sub()
+                        Dim apropos As Splash = Application.OpenForms.OfType(Of Splash).Single()
+                        texte = apropos.IDOrdi.Text & "|" & apropos.DateExpiration.Text & "|" & apropos.Status.Text
+                        apropos.Close()
+                    End Sub)
+        Assert.Equal("IDCM: " & VarGlob.IDOrdiGlob.Replace("-", "") & "||www.estimation.example", texte)
+    End Sub
+
+    <Fact>
+    Public Sub J19_suivant_parcourt_les_resultats_puis_annonce_la_fin_sans_compte()
+        Dim fen As MainBase = ProjetAvecActivites("Peinture murs", "Plâtre", "Peinture plafond")
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Rechercher/remplacer")
+        Dim lignes As New List(Of Integer)
+        Ui.Executer(Sub()
+                        fen.ChampRechercheCombo.Text = "Description d'une activité"
+                        fen.ValeurRecherchee.Text = "PEINT"
+                        For clic As Integer = 1 To 3
+                            J18_InfosProjet.Geste(fen.BoutonSuivant, "OnClick", EventArgs.Empty)
+                            lignes.Add(fen.fenetreProprietesPiece.TableauActivites.ActiveRow.Index)
+                        Next
+                    End Sub)
+        Assert.Equal({0, 2, 2}, lignes)
+        Assert.Equal({"Recherche terminée: Recherche terminée à travers le projet"}, Ui.Vus)
+    End Sub
+
+    <Fact>
+    Public Sub J19_une_quantite_qui_n_est_pas_un_nombre_est_refusee_et_sans_description_rien_ne_se_cherche()
+        Dim fen As MainBase = Programme.Demarrer()
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "RechercherQteCout")
+        Dim apres As String = Nothing
+        Ui.Executer(Sub()
+                        fen.DescriptionActivite.Text = "Plâtre"
+                        fen.DescriptionActivite.Text = ""
+                        fen.QteRecherchee.Text = "douze"
+                        fen.QteRecherchee_BeforeExitEditMode(fen.QteRecherchee, Nothing)
+                        apres = fen.QteRecherchee.Text & "|" & (fen.QteRecherchee.Tag Is Nothing) & "|" & fen.BoutonSuivantQte.Enabled & fen.BoutonRemplacerToutQte.Enabled
+                    End Sub)
+        Assert.Equal("|True|FalseFalse", apres)
+        Assert.Equal({"Erreur: Ce n'est pas un nombre valide"}, Ui.Vus)
+    End Sub
+
+    <Fact>
+    Public Sub J20_un_projet_sans_erreur_le_dit_et_un_clic_sur_ce_message_ne_deplace_rien()
+        Dim fen As MainBase = ProjetAvecActivites()
+        Programme.Cliquer(fen, "Verifier")
+        Dim messages As New List(Of String)
+        Ui.Executer(Sub()
+                        For Each r As Infragistics.Win.UltraWinGrid.UltraGridRow In fen.TableauVerification.Rows
+                            messages.Add(CStr(r.Cells("Erreur").Value))
+                        Next
+                        fen.TableauVerification.Rows(0).Selected = True
+                    End Sub)
+        Assert.Equal({"Aucune erreur détectée"}, messages)
+        Assert.Same(fen.Pieces.Nodes(0), fen.Pieces.ActiveNode)
+        Assert.Equal(1, fen.TableauVerification.Rows.Count)
+    End Sub
 End Class
