@@ -283,7 +283,7 @@ Partial Public Class Projet
             Next
 
             'afficher les totaux de noeud
-            If totNoeud = noeud.CoutNoeud Then
+            If totNoeud <> noeud.CoutNoeud Then
                 fenetrePrin.modifierCoutNoeud(totNoeud, unite)
 
             End If
@@ -364,7 +364,7 @@ Partial Public Class Projet
             Next
 
             'afficher les totaux de noeud
-            If totNoeud = noeud.CoutNoeud Then
+            If totNoeud <> noeud.CoutNoeud Then
                 fenetrePrin.modifierCoutNoeud(totNoeud, unite)
 
             End If

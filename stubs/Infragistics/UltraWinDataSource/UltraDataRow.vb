@@ -108,8 +108,9 @@ Namespace Infragistics.Win.UltraWinDataSource
             Return column.Convert(column.DefaultValue)
         End Function
 
+        ''' <summary>A value set by code: no events (a bound control's edit raises them, through the three-argument form).</summary>
         Public Sub SetCellValue(key As String, value As Object)
-            SetCellValue(ColumnOf(key), value, True)
+            SetCellValue(ColumnOf(key), value, False)
         End Sub
 
         Public Sub SetCellValue(key As String, value As Object, raiseEvents As Boolean)
@@ -117,7 +118,7 @@ Namespace Infragistics.Win.UltraWinDataSource
         End Sub
 
         Public Sub SetCellValue(index As Integer, value As Object)
-            SetCellValue(Band.Columns(index), value, True)
+            SetCellValue(Band.Columns(index), value, False)
         End Sub
 
         Public Sub SetCellValue(index As Integer, value As Object, raiseEvents As Boolean)

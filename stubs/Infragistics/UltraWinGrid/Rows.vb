@@ -188,7 +188,7 @@ Namespace Infragistics.Win.UltraWinGrid
                 Return _unbound
             End Get
             Set(value As Object)
-                If Bound Then Row.ListObject.SetCellValue(Column.Key, value) Else _unbound = value
+                If Bound Then Row.ListObject.SetCellValue(Column.Key, value, True) Else _unbound = value
                 If IsInEditMode Then Core.View.SetEditText(Column.FormatValue(Me.Value))
                 Core.Repaint()
                 Core.View.OnAfterCellUpdate(Me)
