@@ -319,6 +319,25 @@ Public Class J23_Couts
     End Sub
 
     <Fact>
+    Public Sub J24_les_fleches_des_versements_avancent_d_un_point_sans_passer_sous_zero()
+        Dim fen As MainBase = PetitProjet()
+        Dim textes As String = Nothing
+        Programme.Cliquer(fen, "Échéanciers des versements...",
+                          Reponse(Of Versements)(Sub(t)
+                                                     Dim fleche = Function(sens As Infragistics.Win.UltraWinEditors.SpinButtonItem) New Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs(Nothing, sens)
+                                                     Declencher(t, "pourcentSignatureCombo_EditorSpinButtonClick", fleche(Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem))
+                                                     Declencher(t, "pourcentMiTravauxCombo_EditorSpinButtonClick", fleche(Infragistics.Win.UltraWinEditors.SpinButtonItem.PreviousItem))
+                                                     textes = t.pourcentSignatureCombo.Text & "|" & t.pourcentMiTravauxCombo.Text
+                                                     t.AppliquerFutur.Checked = False
+                                                     t.Accept.PerformClick()
+                                                 End Sub))
+        ' The template gives 50 % at the signature and 0 % midway.
+        Assert.Equal("51|0", textes)
+        Assert.Equal("51.0/0.0", Lire("SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
+        Assert.Equal("50.0/0.0", Sql("templates/vide.bft", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
+    End Sub
+
+    <Fact>
     Public Sub J25_une_facture_prend_le_client_du_carnet_et_ses_heures_au_taux()
         Dim fen As MainBase = PetitProjet()
         Sql("db/contacts.bdc", "INSERT INTO SousCategories VALUES (1, 1, 'Clients'); INSERT INTO Contacts(NoContact, NoCategorie, NoSousCategorie, NomFiche, NoRue, Ville, Province, Pays, CodePostal) VALUES (1, 1, 1, 'Gagnon, Louise', '12 rue des Érables', 'Lévis', 'Québec', 'Canada', 'G6V 1A1')")

@@ -5,12 +5,12 @@ Imports System.ComponentModel
 
 Namespace Infragistics.Win.UltraWinEditors
 
-    ''' <summary>Which spin arrow was clicked: the up arrow gives PreviousItem, the down arrow NextItem.</summary>
+    ''' <summary>Which spin arrow was clicked: the up arrow gives PreviousItem, the down arrow NextItem (Next and Previous name the same arrows).</summary>
     Public Enum SpinButtonItem
-        [Next]
-        Previous
         NextItem
         PreviousItem
+        [Next] = NextItem
+        Previous = PreviousItem
     End Enum
 
     Public Class EditorButtonEventArgs
