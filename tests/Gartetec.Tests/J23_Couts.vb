@@ -239,17 +239,16 @@ Public Class J23_Couts
         Dim textes As New List(Of String)
         Programme.Cliquer(fen, "conciliation",
                           Reponse(Of GestionCoutsEstimes)(Sub(g)
-                                                              For Each valeur In {700.0, 1200.0}
-                                                                  g.TableauCouts.ActiveCell = g.TableauCouts.Rows(0).Cells("CoutReel")
-                                                                  g.TableauCouts.ActiveCell.Value = valeur
-                                                                  g.TableauCouts.ActiveCell = g.TableauCouts.Rows(1).Cells("CoutReel")
-                                                                  g.TableauCouts.ActiveCell.Value = 380.0
+                                                              For Each valeurs In {({0, 700.0}), ({1, 380.0})}
+                                                                  g.TableauCouts.ActiveCell = g.TableauCouts.Rows(CInt(valeurs(0))).Cells("CoutReel")
+                                                                  g.TableauCouts.ActiveCell.Value = valeurs(1)
                                                                   textes.Add(g.EcartLabel.Text & " " & g.UltraLabel2.Text)
                                                               Next
                                                               g.Accept.PerformClick()
                                                           End Sub))
-        Assert.Equal({Montant(-40) & " (L'estimé à comparer est supérieur)", Montant(-540) & " (L'estimé à comparer est supérieur)"}, textes)
-        Assert.Equal(1200.0, Lire("SELECT CoutReel FROM ConciliationEstimes WHERE NomCateg = 'Armoires'"))
+        ' 660 $ against 700 $, then 380 $ against 380 $: 340 $ less, then 40 $ more.
+        Assert.Equal({Montant(340) & " (L'estimé à comparer est inférieur)", Montant(-40) & " (L'estimé à comparer est supérieur)"}, textes)
+        Assert.Equal(700.0, Lire("SELECT CoutReel FROM ConciliationEstimes WHERE NomCateg = 'Armoires'"))
     End Sub
 
     ''' <summary>
@@ -337,10 +336,17 @@ Public Class J23_Couts
         Assert.Equal("50.0/0.0", Sql("templates/vide.bft", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
     End Sub
 
+    ''' <summary>
+    ''' The address book with one client card (Travail / Clients / Résidentiels).
+    ''' </summary>
+    Private Sub CarnetAvecUnClient()
+        Sql("db/contacts.bdc", "INSERT INTO Categories VALUES (1, 'Clients', 'Travail'); INSERT INTO SousCategories VALUES (1, 1, 'Résidentiels'); INSERT INTO Contacts VALUES (1, 1, 1, 'Gagnon, Louise', '', 'Louise', 'Gagnon', '', '12 rue des Érables', 'Lévis', 'Québec', 'Canada', 'G6V 1A1', '', '', '', '', '', '', '', '', '', '')")
+    End Sub
+
     <Fact>
     Public Sub J25_une_facture_prend_le_client_du_carnet_et_ses_heures_au_taux()
         Dim fen As MainBase = PetitProjet()
-        Sql("db/contacts.bdc", "INSERT INTO SousCategories VALUES (1, 1, 'Clients'); INSERT INTO Contacts(NoContact, NoCategorie, NoSousCategorie, NomFiche, NoRue, Ville, Province, Pays, CodePostal) VALUES (1, 1, 1, 'Gagnon, Louise', '12 rue des Érables', 'Lévis', 'Québec', 'Canada', 'G6V 1A1')")
+        CarnetAvecUnClient()
         Dim client, totaux, montantFacture As String
         Ui.Vus.Clear()
         Programme.Cliquer(fen, "Facturation", Reponse(Of Facturation)(Sub(t)
@@ -366,6 +372,27 @@ Public Class J23_Couts
         Assert.Contains("Gagnon, Louise | 12 rue des Érables | Lévis | Québec | Canada | G6V 1A1 | 2026-001", apercu)
         Assert.Contains("Pose des armoires | 4,5 | 40 | 180", apercu)
         Assert.Contains("| 5 | 9,975", apercu)
+    End Sub
+
+    <Fact>
+    Public Sub J25_le_client_choisi_dans_le_carnet_va_sur_la_facture()
+        Dim fen As MainBase = PetitProjet()
+        CarnetAvecUnClient()
+        Dim client As String = Nothing
+        Programme.Cliquer(fen, "Facturation", Reponse(Of Facturation)(Sub(t)
+                                                                          Declencher(t, "AjoutActiviteVierge_Click")
+                                                                          t.TableauFactures.Rows(0).Selected = True
+                                                                          Declencher(t, "UltraButton1_Click")
+                                                                          client = t.NomFicheClient.Text & "|" & t.NoRueClient.Text & "|" & t.VilleClient.Text
+                                                                          t.DialogResult = DialogResult.OK
+                                                                      End Sub),
+                          Reponse(Of Contacts)(Sub(c)
+                                                   c.Arbre.Nodes(0).Selected = False
+                                                   c.Arbre.Nodes(0).Nodes(0).Selected = True
+                                                   c.TableauPersonnes.Rows(0).Selected = True
+                                                   Declencher(c, "TableauPersonnes_DoubleClick", EventArgs.Empty)
+                                               End Sub))
+        Assert.Equal("Gagnon, Louise|12 rue des Érables|Lévis", client)
     End Sub
 
     ''' <summary>
