@@ -90,10 +90,6 @@ Public Class J23_Couts
         Return fen
     End Function
 
-    Private Function Arbre(n As UltraTreeNode) As String
-        Return n.Text & "[" & String.Join(",", n.Nodes.Cast(Of UltraTreeNode).Select(Function(c) Arbre(c))) & "]"
-    End Function
-
     ''' <summary>
     ''' Runs a private handler of a form (or of its base form), as the click on its control does.
     ''' </summary>
@@ -129,20 +125,8 @@ Public Class J23_Couts
     End Sub
 
     ''' <summary>
-    ''' A value read back from projet.db.
-    ''' </summary>
-    Private Function Lire(ByVal requete As String) As Object
-        Using cn As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", "projet.db") & ",version=3")
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                cmd.CommandText = requete
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
-    ''' <summary>
-    ''' Runs a statement on a data file of %APPDATA%\Gartetec (to lay data a job starts from).
+    ''' Runs a statement on a data file of %APPDATA%\Gartetec: lays the data a job starts from, or
+    ''' reads back what the job wrote.
     ''' </summary>
     Private Function Sql(ByVal fichier As String, ByVal requete As String) As Object
         Using cn As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, fichier) & ",version=3")
@@ -205,9 +189,9 @@ Public Class J23_Couts
         Assert.Contains(Ui.Vus, Function(v) v.StartsWith("Dépenses encourues pour la catégorie: Armoires"))
         Assert.Contains(Ui.Vus, Function(v) v.StartsWith(": Page"))
         Assert.Contains(": Exportation terminée avec succès", Ui.Vus)
-        Assert.Equal(2L, Lire("SELECT count(*) FROM Factures WHERE VraiNomCateg = 'Armoires'"))
-        Assert.Equal(300.5, Lire("SELECT CoutReel FROM EstimeVSReel WHERE NomCateg = 'Armoires'"))
-        Assert.Equal("50 %", Lire("SELECT Pourcentage FROM EstimeVSReel WHERE NomCateg = 'Armoires'"))
+        Assert.Equal(2L, Sql("db/projet.db", "SELECT count(*) FROM Factures WHERE VraiNomCateg = 'Armoires'"))
+        Assert.Equal(300.5, Sql("db/projet.db", "SELECT CoutReel FROM EstimeVSReel WHERE NomCateg = 'Armoires'"))
+        Assert.Equal("50 %", Sql("db/projet.db", "SELECT Pourcentage FROM EstimeVSReel WHERE NomCateg = 'Armoires'"))
         Dim lignes() As String = File.ReadAllLines(csv, Text.Encoding.GetEncoding("ISO-8859-1"))
         Assert.Equal("Armoires,=660,=300.5,50 %,=B2*D2-C2,", lignes(1))
         Assert.Equal("Total,=sum(B2:B4),=sum(C2:C4),,=sum(E2:E4),", lignes(4))
@@ -228,8 +212,8 @@ Public Class J23_Couts
         ' 20 % of 660 $ out of 1040 $: 12,69 % on average, taken off the total with taxes.
         Assert.Equal("12,69 %", moyenne)
         Assert.Equal(12.69, fen.pourcentDepr)
-        Assert.Equal(12.69, Lire("SELECT PourcentDepr FROM AutresProprietes"))
-        Assert.Equal(132.0, Lire("SELECT CoutReel FROM Depreciation WHERE NomCateg = 'Armoires'"))
+        Assert.Equal(12.69, Sql("db/projet.db", "SELECT PourcentDepr FROM AutresProprietes"))
+        Assert.Equal(132.0, Sql("db/projet.db", "SELECT CoutReel FROM Depreciation WHERE NomCateg = 'Armoires'"))
         Assert.Equal("Total TTC: " & Montant(1040 * 1.14975 * (1 - 0.1269)), Barre(fen, "TotalTTC"))
     End Sub
 
@@ -248,7 +232,7 @@ Public Class J23_Couts
                                                           End Sub))
         ' 660 $ against 700 $, then 380 $ against 380 $: 340 $ less, then 40 $ more.
         Assert.Equal({Montant(340) & " (L'estimé à comparer est inférieur)", Montant(-40) & " (L'estimé à comparer est supérieur)"}, textes)
-        Assert.Equal(700.0, Lire("SELECT CoutReel FROM ConciliationEstimes WHERE NomCateg = 'Armoires'"))
+        Assert.Equal(700.0, Sql("db/projet.db", "SELECT CoutReel FROM ConciliationEstimes WHERE NomCateg = 'Armoires'"))
     End Sub
 
     ''' <summary>
@@ -290,7 +274,7 @@ Public Class J23_Couts
         Assert.Equal("Total: " & Montant(1321.32), Barre(fen, "Total"))
         Assert.Equal("Total TTC: " & Montant(1532.4), Barre(fen, "TotalTTC"))
         Dim valeurs As String = "SELECT PourcentTPS || '/' || PourcentTaxes || '/' || NumeroTPS || '/' || PourcentFrais || '/' || PourcentAdmin || '/' || PourcentProfit || '/' || PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"
-        Assert.Equal("6.0/15.975/123456789 RT0001/10.0/5.0/10.0/25.0/35.0", Lire(valeurs))
+        Assert.Equal("6.0/15.975/123456789 RT0001/10.0/5.0/10.0/25.0/35.0", Sql("db/projet.db", valeurs))
         Assert.Equal("6.0/15.975/123456789 RT0001/10.0/5.0/10.0/25.0/35.0", Sql("templates/vide.bft", valeurs))
     End Sub
 
@@ -314,7 +298,7 @@ Public Class J23_Couts
         ' 14,975 % = 1264,40 $.
         Assert.Equal("Total: " & Montant(1144), Barre(fen, "Total"))
         Assert.Equal("Total TTC: " & Montant(1264.4), Barre(fen, "TotalTTC"))
-        Assert.Equal("10.0/0.0/0", Lire("SELECT PourcentFrais || '/' || PourcentProfit || '/' || TaxesMD FROM AutresProprietes"))
+        Assert.Equal("10.0/0.0/0", Sql("db/projet.db", "SELECT PourcentFrais || '/' || PourcentProfit || '/' || TaxesMD FROM AutresProprietes"))
     End Sub
 
     <Fact>
@@ -332,7 +316,7 @@ Public Class J23_Couts
                                                  End Sub))
         ' The template gives 50 % at the signature and 0 % midway.
         Assert.Equal("51|0", textes)
-        Assert.Equal("51.0/0.0", Lire("SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
+        Assert.Equal("51.0/0.0", Sql("db/projet.db", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
         Assert.Equal("50.0/0.0", Sql("templates/vide.bft", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
     End Sub
 
@@ -471,8 +455,8 @@ Public Class J23_Couts
                                                                       c.OK.PerformClick()
                                                                   End Sub),
                           Sub(f) f.DialogResult = DialogResult.Yes)
-        Assert.Equal(0L, Lire("SELECT count(*) FROM Activites"))
-        Assert.Equal(0L, Lire("SELECT count(*) FROM CoutsActivite"))
+        Assert.Equal(0L, Sql("db/projet.db", "SELECT count(*) FROM Activites"))
+        Assert.Equal(0L, Sql("db/projet.db", "SELECT count(*) FROM CoutsActivite"))
         Assert.Equal(0, CType(fen.Pieces.ActiveNode.Tag, Node).Activites.Count)
         Assert.Equal("Coût projet: " & Montant(0), Barre(fen, "CoutProjet"))
     End Sub
@@ -487,7 +471,7 @@ Public Class J23_Couts
                                                                       c.Annuler.PerformClick()
                                                                   End Sub),
                           Sub(f) f.DialogResult = DialogResult.No)
-        Assert.Equal(2L, Lire("SELECT count(*) FROM Activites"))
+        Assert.Equal(2L, Sql("db/projet.db", "SELECT count(*) FROM Activites"))
         Assert.Equal("Coût projet: " & Montant(1040), Barre(fen, "CoutProjet"))
     End Sub
 End Class
