@@ -279,6 +279,30 @@ Public Class J23_Couts
     End Sub
 
     <Fact>
+    Public Sub J24_l_ancien_calcul_compose_les_deux_taxes_et_ne_touche_pas_au_modele()
+        Dim fen As MainBase = PetitProjet()
+        Dim appliquerAuModele As Boolean
+        Programme.Cliquer(fen, "Taxes", Reponse(Of Taxes)(Sub(t)
+                                                              t.AncienneMethodeCheck.Checked = True
+                                                              appliquerAuModele = t.AppliquerFutur.Checked
+                                                              t.AppliquerFutur.Checked = False
+                                                              t.Accept.PerformClick()
+                                                          End Sub))
+        Dim reouverture As Boolean
+        Programme.Cliquer(fen, "Taxes", Reponse(Of Taxes)(Sub(t)
+                                                              reouverture = t.AppliquerFutur.Checked
+                                                              t.DialogResult = DialogResult.Cancel
+                                                          End Sub))
+        ' 5 % then 9,975 % on top: (1,05 x 1,09975 - 1) = 15,47375 %.
+        Assert.True(appliquerAuModele)
+        Assert.False(reouverture)
+        Assert.Equal(15.47375, fen.pourcentTaxes, 5)
+        Assert.Equal("15.47375/-1", Sql("db/projet.db", "SELECT PourcentTaxes || '/' || AncienneMethode FROM AutresProprietes"))
+        Assert.Equal("14.975/0", Sql("templates/vide.bft", "SELECT PourcentTaxes || '/' || AncienneMethode FROM AutresProprietes"))
+        Assert.Equal("Total TTC: " & Montant(1040 * 1.1547375), Barre(fen, "TotalTTC"))
+    End Sub
+
+    <Fact>
     Public Sub J24_la_barre_d_etat_prend_ses_pourcentages_et_la_main_d_oeuvre_hors_taxes()
         Dim fen As MainBase = PetitProjet()
         Ui.Executer(Sub()
@@ -451,7 +475,9 @@ Public Class J23_Couts
         Dim fen As MainBase = PetitProjet()
         Ui.Executer(Sub() fen.dumpHD())
         Programme.Cliquer(fen, "Nettoyage", Reponse(Of Nettoyage)(Sub(c)
-                                                                      c.ActivitesCheck.Checked = True
+                                                                      For Each caseACocher In {c.PhotosCheck, c.NotesCheck, c.FormesCheck, c.ActivitesCheck, c.PortesCheck, c.ItemsCheck}
+                                                                          caseACocher.Checked = True
+                                                                      Next
                                                                       c.OK.PerformClick()
                                                                   End Sub),
                           Sub(f) f.DialogResult = DialogResult.Yes)
