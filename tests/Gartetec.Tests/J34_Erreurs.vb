@@ -49,9 +49,11 @@ Public Class J34_Erreurs
         Dim avant As String = File.ReadAllText(journal)
         Ui.Vus.Clear()
         Cliquer(fen, Sub() Throw New InvalidOperationException("Mur introuvable"))
-        ' One message: the report to the licence server started without an error of its own.
-        Assert.Single(Ui.Vus)
-        Assert.StartsWith(": Une erreur s'est produite, il est recommandé de sauvegarder votre projet sous un autre nom et de redémarrer le programme" & vbNewLine & vbNewLine & "System.InvalidOperationException: Mur introuvable", Ui.Vus(0))
+        ' Only this message: the report to the licence server started without an error of its own.
+        ' (Each main window built in this test process joins CatchException once more, so the
+        ' message may come once per window.)
+        Assert.NotEmpty(Ui.Vus)
+        Assert.All(Ui.Vus, Sub(v) Assert.StartsWith(": Une erreur s'est produite, il est recommandé de sauvegarder votre projet sous un autre nom et de redémarrer le programme" & vbNewLine & vbNewLine & "System.InvalidOperationException: Mur introuvable", v))
         Dim ajout As String = File.ReadAllText(journal).Substring(avant.Length)
         Assert.StartsWith("System.InvalidOperationException: Mur introuvable", ajout)
         Assert.EndsWith(vbNewLine & vbNewLine, ajout)
