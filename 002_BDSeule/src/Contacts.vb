@@ -838,8 +838,8 @@ Public Class Contacts
                 'recoit socket
                 Dim nb As Integer = client.Receive(myBuff)
 
-                ' Any exception, including one from a dropped client, is swallowed so the loop
-                ' keeps accepting connections.
+                ' Any exception before the real exit, including one from a dropped client, is
+                ' swallowed so the loop keeps accepting connections.
                 For i As Integer = 0 To nb - 1
                     message = message + Convert.ToChar(myBuff(i))
                 Next
@@ -855,7 +855,9 @@ Public Class Contacts
 
                 client.Close()
             Catch ex As Exception
-
+                ' On the real exit, Stop makes AcceptSocket throw: the thread ends there instead of
+                ' looping on a stopped listener.
+                If fermePourVrai Then Exit While
             End Try
 
         End While

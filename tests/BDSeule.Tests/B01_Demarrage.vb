@@ -73,9 +73,15 @@ Friend Class Carnet
         Ui.Executer(Sub() Outil(fen, cle).PerformClick(), reponses)
     End Sub
 
-    ''' <summary>Fichier > Quitter: the real exit, which frees port 8000.</summary>
+    ''' <summary>
+    ''' Fichier > Quitter: the real exit, which stops the listener on port 8000. Mono may leave a stopped listener's
+    ''' socket open until the socket is finalized (the program itself ends there): collecting frees the port for the
+    ''' next test.
+    ''' </summary>
     Public Shared Sub Quitter(ByVal fen As Contacts)
         If fen IsNot Nothing AndAlso Not fen.IsDisposed Then Cliquer(fen, "Quitter")
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>Selects the tree node with this key, as a click on it does.</summary>
