@@ -136,8 +136,8 @@ Public Class ContactAdd
         SQLComm.CommandText = "UPDATE Contacts SET  NomFiche = @NomFiche, NomCompagnie = @NomCompagnie, PrenomPersonne = @PrenomPersonne, NomPersonne = @NomPersonne, NoRue = @NoRue, Ville = @Ville, Province = @Province, Pays = @Pays, CodePostal = @CodePostal, TelTravail = @TelTravail, PosteTravail = @PosteTravail, TelTravail2 = @TelTravail2, PosteTravail2 = @PosteTravail2, TelMaison = @TelMaison, Cell = @Cell, Fax = @Fax, Notes = @Notes, Courriel = @Courriel, Www = @Www, Poste = @Poste WHERE NomFiche = @NomFiche OR NoContact = @NoContact"
         SQLComm.ExecuteNonQuery()
 
-        ' The saved name is now this contact's own. Mono validates every field when the form closes, and NomFiche_Validating
-        ' would otherwise offer the contact just saved for import.
+        ' The saved name is now this contact's own. Mono validates every field when the form
+        ' closes, and NomFiche_Validating would otherwise offer the contact just saved for import.
         NomFiche.Tag = NomFiche.Text
     End Sub
 

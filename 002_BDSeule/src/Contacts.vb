@@ -99,8 +99,9 @@ Public Class Contacts
             ' Listens on loopback port 8000 only. A local client that sends the exact text
             ' RestoreWindow brings the window back from the tray.
             tcpList = New TcpListener(IPAddress.Loopback, 8000)
-            ' Off Windows a port whose last connection still waits (TIME_WAIT) cannot be listened on again without
-            ' ReuseAddress, which there still refuses a port that another program listens on.
+            ' Off Windows a port whose last connection still waits (TIME_WAIT) cannot be listened
+            ' on again without ReuseAddress, which there still refuses a port another program
+            ' listens on.
             If Environment.OSVersion.Platform = PlatformID.Unix Then tcpList.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
             tcpList.Start()
 

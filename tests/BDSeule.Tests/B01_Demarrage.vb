@@ -157,16 +157,6 @@ Friend Class Carnet
         conn.Close()
         Return resultat
     End Function
-
-    ''' <summary>Runs SQL on contacts.bdc (to lay a category tree before the window opens).</summary>
-    Public Shared Sub Ecrire(ByVal sql As String)
-        Dim conn As New SqliteConnection("URI=file:" & Path.Combine(Dossier(), "db", "contacts.bdc") & ",version=3")
-        conn.Open()
-        Dim comm As SqliteCommand = conn.CreateCommand()
-        comm.CommandText = sql
-        comm.ExecuteNonQuery()
-        conn.Close()
-    End Sub
 End Class
 
 ''' <summary>
