@@ -55,6 +55,10 @@ Public Class Contacts
 
     Private Sub Contacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' Mono raises Load again whenever the window's handle is made anew (as bringing it back
+        ' from the tray does): the start runs once.
+        If Not tcpList Is Nothing Then Exit Sub
+
         ' Only another running process with the same name counts, so more than one match means
         ' this copy is a duplicate. fermePourVrai must be set before Close, because Close from
         ' code arrives in FormClosing as UserClosing and would otherwise only hide the window.
@@ -99,10 +103,6 @@ Public Class Contacts
             ' Listens on loopback port 8000 only. A local client that sends the exact text
             ' RestoreWindow brings the window back from the tray.
             tcpList = New TcpListener(IPAddress.Loopback, 8000)
-            ' Off Windows a port whose last connection still waits (TIME_WAIT) cannot be listened
-            ' on again without ReuseAddress, which there still refuses a port another program
-            ' listens on.
-            If Environment.OSVersion.Platform = PlatformID.Unix Then tcpList.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
             tcpList.Start()
 
             serveurThread = New Thread(AddressOf serveurFunc)

@@ -58,9 +58,9 @@ Friend Class Carnet
         End While
     End Sub
 
-    ''' <summary>The menu or toolbar item of a tool (toolbars, their menus, and the form's popup menus).</summary>
+    ''' <summary>The menu or toolbar item of a tool (toolbars, their menus, the form's popup menus, the tray's).</summary>
     Public Shared Function Outil(ByVal fen As Contacts, ByVal cle As String) As ToolStripItem
-        Dim bandes As IEnumerable(Of ToolStrip) = Ui.Tous(fen).OfType(Of ToolStrip)().Concat(Ui.Tous(fen).Where(Function(c) c.ContextMenuStrip IsNot Nothing).Select(Function(c) CType(c.ContextMenuStrip, ToolStrip)))
+        Dim bandes As IEnumerable(Of ToolStrip) = Ui.Tous(fen).OfType(Of ToolStrip)().Concat(Ui.Tous(fen).Where(Function(c) c.ContextMenuStrip IsNot Nothing).Select(Function(c) CType(c.ContextMenuStrip, ToolStrip))).Concat({fen.NotifyIcon1.ContextMenuStrip})
         Return bandes.SelectMany(Function(b) Articles(b.Items)).First(Function(i) TypeOf i.Tag Is ToolBase AndAlso CType(i.Tag, ToolBase).Key = cle)
     End Function
 
@@ -73,15 +73,9 @@ Friend Class Carnet
         Ui.Executer(Sub() Outil(fen, cle).PerformClick(), reponses)
     End Sub
 
-    ''' <summary>
-    ''' Fichier > Quitter: the real exit, which stops the listener on port 8000. Mono may leave a stopped listener's
-    ''' socket open until the socket is finalized (the program itself ends there): collecting frees the port for the
-    ''' next test.
-    ''' </summary>
+    ''' <summary>Fichier > Quitter: the real exit, which frees port 8000.</summary>
     Public Shared Sub Quitter(ByVal fen As Contacts)
         If fen IsNot Nothing AndAlso Not fen.IsDisposed Then Cliquer(fen, "Quitter")
-        GC.Collect()
-        GC.WaitForPendingFinalizers()
     End Sub
 
     ''' <summary>Selects the tree node with this key, as a click on it does.</summary>
@@ -165,7 +159,7 @@ End Class
 Public Class B01_Demarrage
 
     <Fact>
-    Public Sub B01_le_carnet_s_ouvre_se_cache_et_revient_par_RestoreWindow_puis_quitte()
+    Public Sub B01_le_carnet_s_ouvre_se_cache_et_revient_par_RestoreWindow_ou_la_zone_de_notification_puis_quitte()
         Dim fen As Contacts = Carnet.Ouvrir()
         Try
             Assert.Equal("Travail", fen.TypeAgendaCombo.Text)
@@ -183,6 +177,11 @@ Public Class B01_Demarrage
                 client.GetStream().Write(message, 0, message.Length)
             End Using
             Ui.Attendre(500)
+            Assert.True(fen.ShowInTaskbar)
+
+            ' The tray icon's menu brings it back too.
+            Ui.Executer(Sub() fen.Close())
+            Carnet.Cliquer(fen, "Restore")
             Assert.True(fen.ShowInTaskbar)
         Finally
             Carnet.Quitter(fen)
