@@ -55,6 +55,10 @@ Public Class Contacts
 
     Private Sub Contacts_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
+        ' Mono raises Load again whenever the window's handle is made anew (as bringing it back
+        ' from the tray does): the start runs once.
+        If Not tcpList Is Nothing Then Exit Sub
+
         ' Only another running process with the same name counts, so more than one match means
         ' this copy is a duplicate. fermePourVrai must be set before Close, because Close from
         ' code arrives in FormClosing as UserClosing and would otherwise only hide the window.
@@ -99,9 +103,6 @@ Public Class Contacts
             ' Listens on loopback port 8000 only. A local client that sends the exact text
             ' RestoreWindow brings the window back from the tray.
             tcpList = New TcpListener(IPAddress.Loopback, 8000)
-            ' Off Windows a port whose last connection still waits (TIME_WAIT) cannot be listened on again without
-            ' ReuseAddress, which there still refuses a port that another program listens on.
-            If Environment.OSVersion.Platform = PlatformID.Unix Then tcpList.Server.SetSocketOption(SocketOptionLevel.Socket, SocketOptionName.ReuseAddress, True)
             tcpList.Start()
 
             serveurThread = New Thread(AddressOf serveurFunc)
@@ -838,8 +839,8 @@ Public Class Contacts
                 'recoit socket
                 Dim nb As Integer = client.Receive(myBuff)
 
-                ' Any exception, including one from a dropped client, is swallowed so the loop
-                ' keeps accepting connections.
+                ' Any exception before the real exit, including one from a dropped client, is
+                ' swallowed so the loop keeps accepting connections.
                 For i As Integer = 0 To nb - 1
                     message = message + Convert.ToChar(myBuff(i))
                 Next
@@ -855,7 +856,9 @@ Public Class Contacts
 
                 client.Close()
             Catch ex As Exception
-
+                ' On the real exit, Stop makes AcceptSocket throw: the thread ends there instead of
+                ' looping on a stopped listener.
+                If fermePourVrai Then Exit While
             End Try
 
         End While
