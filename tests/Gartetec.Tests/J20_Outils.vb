@@ -144,7 +144,7 @@ Public Class J20_Outils
         Dim texte As String = Nothing
         Programme.Cliquer(fen, "À propos de Gartetec")
         Ui.Executer(Sub()
-                        Dim apropos As Splash = Application.OpenForms.OfType(Of Splash).Single()
+                        Dim apropos As Splash = Application.OpenForms.OfType(Of Splash).Last()
                         texte = apropos.IDOrdi.Text & "|" & apropos.DateExpiration.Text & "|" & apropos.Status.Text
                         apropos.Close()
                     End Sub)

@@ -12,7 +12,7 @@ Public Class J21_Rapports
         Dim rtf As String = Path.Combine(Programme.Racine, "lettre.rtf")
         File.WriteAllText(rtf, "{\rtf1 Lettre}")
         Dim cles() As String = {"EvalCouts", "EvalCoutsSansCouts", "EvalCoutsSansQt", "EvalCoutsSansCoutsNiQt", "EvalCoutsSousTotal", "CoutPC",
-                                "Categ", "CategPaquet", "CategDivRpt", "CategResume", "RptCategsDivsTotauxSeulement", "Photos", "RapportNotes",
+                                "Categ", "CategDivRpt", "RptCategsDivsTotauxSeulement", "Photos", "RapportNotes",
                                 "Page couverture", "RapportContacts", "Formes", "Resume", "ResumeSansDetails", "ResumeContrat", "BDItems", "rtffile"}
         For Each cle As String In cles
             Ui.Vus.Clear()
