@@ -59,6 +59,10 @@ Public Class Programme
                         fen.fenetreProprietesPiece.facade = fen.facade
                         fen.fenetreProprietesPiece.fenetrePrin = fen
                         fen.facade.getCategories(fen.fenetreProprietesPiece.DataCategories)
+                        For Each categorie In fen.fenetreProprietesPiece.DataCategories.Rows
+                            categorie.SetCellValue("Icone", fen.IconesBarreItem.Images(Math.Min(CInt(categorie.GetCellValue("Numero")), fen.IconesBarreItem.Images.Count - 1)))
+                            fen.FiltreData.Rows.Add(categorie.GetCellValue("Nom"), categorie.GetCellValue("Numero"), categorie.GetCellValue("Icone"))
+                        Next
                         fen.fenetreAjoutItem = New AjoutItem2()
                         fen.fenetreAjoutItem.facade = fen.facade
                         fen.fenetreAjoutItem.fenetrePrin = fen
@@ -69,6 +73,7 @@ Public Class Programme
                         fen.fenImages = New Images() With {.typeImages = "Division", .facade = fen.facade, .fenetrePrin = fen, .Owner = fen}
                         fen.fenNotes = New Notes() With {.typeImages = "Division", .facade = fen.facade, .Owner = fen}
                         fen.ComboTypeCout.Text = "Matériel"
+                        fen.ComboGardeRobe.Text = ""
                         AddHandler fen.aju_surfacePlancher.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
                         AddHandler fen.aju_perimetre.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
                         AddHandler fen.aju_surfaceMurs.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
