@@ -25,16 +25,16 @@ Public Class J11_Activites
     Friend Shared Function AjouterDivision(ByVal fen As MainBase, ByVal type As String, ByVal nom As String) As UltraTreeNode
         Dim noeud As UltraTreeNode = Nothing
         Executer(Sub()
-                        fen.AjoutDivision_Click(Nothing, Nothing)
-                        Dim rangee As UltraGridRow = fen.ComboType.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells(0).Value) = type)
-                        rangee.Activated = True
-                        fen.ComboType_RowSelected(fen.ComboType, New RowSelectedEventArgs(rangee))
-                        fen.ComboParent.Rows(fen.ComboParent.Rows.Count - 1).Activated = True
-                        fen.ComboNom.Text = nom
-                        fen.ComboGardeRobe.Text = ""
-                        fen.OK_Click(Nothing, Nothing)
-                        noeud = Noeuds(fen.Pieces.Nodes).First(Function(n) n.Text = nom)
-                    End Sub)
+                     fen.AjoutDivision_Click(Nothing, Nothing)
+                     Dim rangee As UltraGridRow = fen.ComboType.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells(0).Value) = type)
+                     rangee.Activated = True
+                     fen.ComboType_RowSelected(fen.ComboType, New RowSelectedEventArgs(rangee))
+                     fen.ComboParent.Rows(fen.ComboParent.Rows.Count - 1).Activated = True
+                     fen.ComboNom.Text = nom
+                     fen.ComboGardeRobe.Text = ""
+                     fen.OK_Click(Nothing, Nothing)
+                     noeud = Noeuds(fen.Pieces.Nodes).First(Function(n) n.Text = nom)
+                 End Sub)
         Return noeud
     End Function
 
@@ -94,18 +94,18 @@ Public Class J11_Activites
     Friend Shared Sub CreerItem(ByVal fen As MainBase, ByVal nom As String, ByVal coutMD As String)
         Dim ai As AjoutItem2 = fen.fenetreAjoutItem
         Executer(Sub()
-                        ai.Show()
-                        If ai.CategoriesData.Rows.Count = 0 Then
-                            fen.facade.ajouteItemComplet("Categories", "3", 0)
-                            ai.loadCategories()
-                            Clic(ai.AjoutSCatBouton)
-                        End If
-                        Clic(ai.AjoutItemBouton)
-                        ai.nomItemText.Focus()
-                        ai.nomItemText.Text = nom
-                        ai.NotesText.Focus()
-                        Saisir(ai.TableauCouts, ai.TableauCouts.Rows(1), "Coût unitaire", coutMD)
-                    End Sub)
+                     ai.Show()
+                     If ai.CategoriesData.Rows.Count = 0 Then
+                         fen.facade.ajouteItemComplet("Categories", "3", 0)
+                         ai.loadCategories()
+                         Clic(ai.AjoutSCatBouton)
+                     End If
+                     Clic(ai.AjoutItemBouton)
+                     ai.nomItemText.Focus()
+                     ai.nomItemText.Text = nom
+                     ai.NotesText.Focus()
+                     Saisir(ai.TableauCouts, ai.TableauCouts.Rows(1), "Coût unitaire", coutMD)
+                 End Sub)
     End Sub
 
     ''' <summary>
@@ -114,11 +114,11 @@ Public Class J11_Activites
     Friend Shared Sub Accepter(ByVal fen As MainBase, ByVal nom As String)
         Dim ai As AjoutItem2 = fen.fenetreAjoutItem
         Executer(Sub()
-                        Dim rangee As UltraGridRow = ai.ItemsList.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Nom").Value) = nom)
-                        rangee.Activate()
-                        rangee.Selected = True
-                        Clic(ai.Accept)
-                    End Sub)
+                     Dim rangee As UltraGridRow = ai.ItemsList.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Nom").Value) = nom)
+                     rangee.Activate()
+                     rangee.Selected = True
+                     Clic(ai.Accept)
+                 End Sub)
     End Sub
 
     ''' <summary>
@@ -166,9 +166,9 @@ Public Class J11_Activites
         Accepter(fen, "Peinture")
         Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
         Executer(Sub()
-                        Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Quantité", "10")
-                        Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Coût unitaire", "2,5")
-                    End Sub)
+                     Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Quantité", "10")
+                     Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Coût unitaire", "2,5")
+                 End Sub)
         Dim activite As UltraGridRow = pp.TableauActivites.Rows(0)
         Assert.Equal(25.0, CDbl(activite.Cells("Matériel").Value))
         ' The labour line, still at 0, takes the material quantity: 10 x 2.
