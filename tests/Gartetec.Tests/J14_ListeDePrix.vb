@@ -257,4 +257,15 @@ Public Class J14_ListeDePrix
         Assert.Equal("Escalier", wiz.Pieces.ActiveNode.Text)
         Assert.Equal({"Plinthe"}, pf.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
     End Sub
+    <Fact>
+    Public Sub J16_un_csv_au_cout_non_numerique_est_signale_et_la_liste_reste()
+        Dim fen As MainBase = Programme.Demarrer()
+        J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
+        Dim csv As String = Path.Combine(Programme.Racine, "items.csv")
+        File.WriteAllText(csv, EnTeteCsv & vbCrLf & "Finition;3;Murs;Plâtre;;P.C.;douze;;;;;;;;;;;;;;;;" & vbCrLf, Text.Encoding.GetEncoding("ISO-8859-1"))
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, J11_Activites.Fichier(csv))
+        Assert.Contains(Ui.Vus, Function(v) v.StartsWith("Erreur: Erreur lors de l'ouverture du fichier.") AndAlso v.EndsWith("Valeur numérique invalide : douze"))
+        Assert.Equal({"Gypse 1/2"}, Lire(Items(), "SELECT NomItem FROM Items"))
+    End Sub
 End Class
