@@ -390,4 +390,21 @@ Public Class J11_Activites
         Assert.Equal({"-1|0"}, Lire(fen, "SELECT Separateur, TotalTotal FROM Activites").Select(Function(l) String.Join("|", l)))
         Assert.Empty(Lire(fen, "SELECT * FROM CoutsActivite"))
     End Sub
+    <Fact>
+    Public Sub J12_une_formule_experte_mal_formee_ne_change_pas_l_activite()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece, 40)
+        CreerItem(fen, "Peinture", "2")
+        Accepter(fen, "Peinture")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub() Clic(Ui.Tous(pp.FormuleText).OfType(Of Button).First()),
+                 Sub(f)
+                     Ui.Tous(f).OfType(Of TextBox).First(Function(t) t.Multiline).Text = "[//_Surface murs] *"
+                     f.DialogResult = DialogResult.OK
+                 End Sub)
+        Dim activite As UltraGridRow = pp.TableauActivites.Rows(0)
+        Assert.Equal("", pp.FormuleText.Text)
+        Assert.Equal("", CStr(activite.Cells("Formule").Value))
+        Assert.Equal(0.0, CDbl(activite.Cells("Total").Value))
+    End Sub
 End Class
