@@ -180,7 +180,7 @@ Public Class J23_Couts
                                                           a.ListeFactures.Rows.Add("Quincaillerie", "Quincaillerie Côté", "F-102", 50.5, New Date(2026, 3, 5))
                                                           a.Accept.PerformClick()
                                                       End Sub),
-                          Sub(f) f.Close(),
+                          Sub(f) f.DialogResult = DialogResult.Cancel,
                           Sub(f) Enregistrer(f, csv))
         ' Armoires: 50 % of 660 $ less the invoices (300,50 $) = 29,50 $; with taxes (14,975 %) 33,92 $.
         Assert.Equal(Montant(29.5), ecart)

@@ -125,11 +125,9 @@ Namespace Infragistics.Win.UltraWinDataSource
             SetCellValue(Band.Columns(index), value, raiseEvents)
         End Sub
 
-        ''' <summary>Stores the value converted to the column's type; with raiseEvents, CellDataUpdating comes before, CellDataUpdated after (none when the value stays the same).</summary>
+        ''' <summary>Stores the value converted to the column's type; with raiseEvents, CellDataUpdating comes before, CellDataUpdated after.</summary>
         Public Sub SetCellValue(column As UltraDataColumn, value As Object, raiseEvents As Boolean)
             Dim src As UltraDataSource = Source
-            Dim ancienne As Object = Nothing
-            If raiseEvents AndAlso _values.TryGetValue(column.Key, ancienne) AndAlso Object.Equals(ancienne, column.Convert(value)) Then raiseEvents = False
             If raiseEvents AndAlso src IsNot Nothing Then value = src.OnCellDataUpdating(Me, column, value)
             value = column.Convert(value)
             _values(column.Key) = value

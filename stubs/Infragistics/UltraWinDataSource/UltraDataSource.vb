@@ -65,17 +65,8 @@ Namespace Infragistics.Win.UltraWinDataSource
             Return e.NewValue
         End Function
 
-        Private _dansCellDataUpdated As Boolean
-
-        ''' <summary>Raises CellDataUpdated; the cells that its handlers write meanwhile raise it no more.</summary>
         Friend Sub OnCellDataUpdated(row As UltraDataRow, column As UltraDataColumn, value As Object)
-            If _dansCellDataUpdated Then Return
-            _dansCellDataUpdated = True
-            Try
-                RaiseEvent CellDataUpdated(Me, New CellDataUpdatedEventArgs(row, column, value))
-            Finally
-                _dansCellDataUpdated = False
-            End Try
+            RaiseEvent CellDataUpdated(Me, New CellDataUpdatedEventArgs(row, column, value))
         End Sub
 
         Friend Sub OnRowAdded(row As UltraDataRow)
