@@ -30,6 +30,10 @@ Public Class Programme
     ''' </summary>
     Public Shared Function Demarrer() As MainBase
         NouvelUtilisateur()
+        ' The program sets fr-CA on its forms' thread; under Mono an Invoke runs with the caller's culture.
+        Dim culture As New Globalization.CultureInfo("fr-ca")
+        culture.NumberFormat.NumberDecimalDigits = 2
+        Threading.Thread.CurrentThread.CurrentCulture = culture
         Dim fen As MainBase = Nothing
         Ui.Executer(Sub()
                         fen = New MainBase()
