@@ -59,7 +59,7 @@ Public Class J20_Outils
                             quantites &= a.description & ":" & String.Join(" ", a.dataCouts.Cast(Of StructCouts).Select(Function(c) c.typeCout & "=" & c.quantite)) & "; "
                         Next
                     End Sub)
-        Assert.Equal("Plâtre:Matériel=12.5 Main d'oeuvre=0; Peinture:Matériel=0 Main d'oeuvre=0; ", quantites)
+        Assert.Equal("Plâtre:Matériel=12,5 Main d'oeuvre=0; Peinture:Matériel=0 Main d'oeuvre=0; ", quantites)
         Assert.Contains(vbCrLf & "1 remplacements", Ui.Vus.Last())
     End Sub
 

@@ -32,6 +32,13 @@ Public Class J29_Photos
                    Dim proprio As FileDialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                    Dim champ = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(proprio)
                    CType(champ("fileNameComboBox"), ComboBox).Text = String.Join(" ", chemins.Select(Function(c) """" & c & """"))
+                   ' Mono's file dialog draws the pictures' thumbnails from a thread of its own, and closing it
+                   ' before they are drawn can lock it: the user, too, sees them before clicking.
+                   Dim fin As Date = Date.Now.AddSeconds(1)
+                   While Date.Now < fin
+                       Application.DoEvents()
+                       Threading.Thread.Sleep(20)
+                   End While
                    CType(champ("openSaveButton"), Button).PerformClick()
                End Sub
     End Function
