@@ -38,19 +38,6 @@ Public Class J04_Projets
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(bouton, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>
-    ''' One value read from a project file by plain SQL.
-    ''' </summary>
-    Private Function Lire(ByVal fichier As String, ByVal sql As String) As Object
-        Using cnt As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & fichier & ",version=3")
-            cnt.Open()
-            Using cmd = cnt.CreateCommand()
-                cmd.CommandText = sql
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
     <Fact>
     Public Sub J06_enregistrer_sous_copie_le_projet_et_ajoute_le_temps_passe()
         Dim fen As MainBase = Programme.Demarrer()
@@ -58,7 +45,7 @@ Public Class J04_Projets
         Dim fichier As String = EnregistrerSous(fen, "maison.bfx")
         Assert.True(File.Exists(fichier))
         Assert.Equal("maison.bfx - Gartetec", fen.Text)
-        Assert.InRange(CLng(Lire(fichier, "SELECT CompteurTemps FROM AttributsProjet")), TimeSpan.FromMinutes(10).Ticks, TimeSpan.FromMinutes(11).Ticks)
+        Assert.InRange(CLng(Programme.Lire(fichier, "SELECT CompteurTemps FROM AttributsProjet")), TimeSpan.FromMinutes(10).Ticks, TimeSpan.FromMinutes(11).Ticks)
     End Sub
 
     <Fact>
@@ -179,7 +166,7 @@ Public Class J04_Projets
         Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Cancel.PerformClick())
         Assert.Equal(TimeSpan.FromHours(3).Ticks, fen.facade.getCompteurTemps())
         Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Accept.PerformClick())
-        Assert.Equal(0L, CLng(Lire(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), "SELECT CompteurTemps FROM AttributsProjet")))
+        Assert.Equal(0L, CLng(Programme.Lire(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), "SELECT CompteurTemps FROM AttributsProjet")))
     End Sub
 
     <Fact>
@@ -230,7 +217,7 @@ Public Class J04_Projets
         J08_Arbre.Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Chalet")
         Programme.Cliquer(fen, "Enregistrer")
         Assert.False(fen.UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled)
-        Assert.Equal(1L, CLng(Lire(fichier, "SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Chalet'")))
+        Assert.Equal(1L, CLng(Programme.Lire(fichier, "SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Chalet'")))
         Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
         Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
                                                  Dim o As OuvertureProjet = CType(f, OuvertureProjet)

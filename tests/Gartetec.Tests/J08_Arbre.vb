@@ -32,16 +32,6 @@ Public Class J08_Arbre
         Return liste.Cast(Of UltraTreeNode).First(Function(n) n.Text = texte)
     End Function
 
-    Private Function Lire(ByVal sql As String) As Object
-        Using cnt As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", "projet.db") & ",version=3")
-            cnt.Open()
-            Using cmd = cnt.CreateCommand()
-                cmd.CommandText = sql
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
     <Fact>
     Public Sub J08_batiment_niveau_appartement_piece_puis_enregistres()
         Dim fen As MainBase = Programme.Demarrer()
@@ -53,8 +43,8 @@ Public Class J08_Arbre
         Assert.Equal("Logement 1", Noeud(fen, "Cuisine").Parent.Text)
         Assert.True(fen.UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled)
         Ui.Executer(Sub() fen.dumpHD())
-        Assert.Equal("Pièce", Lire("SELECT Type FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'"))
-        Assert.Equal(Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Logement 1'"), Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'"))
+        Assert.Equal("Pièce", Programme.Lire("SELECT Type FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'"))
+        Assert.Equal(Programme.Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Logement 1'"), Programme.Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'"))
     End Sub
 
     ''' <summary>
@@ -89,7 +79,7 @@ Public Class J08_Arbre
         Assert.Equal({"Nom déjà utilisé: Ce nom est déjà utilisé par une salle située au même endroit", "Nom invalide: Ce nom n'est pas valide"}, Ui.Vus)
         Assert.Equal("Rez-de-chaussée", Noeud(fen, "Salle à manger").Parent.Text)
         Ui.Executer(Sub() fen.dumpHD())
-        Assert.Equal(1L, CLng(Lire("SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Salle à manger'")))
+        Assert.Equal(1L, CLng(Programme.Lire("SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom = 'Salle à manger'")))
     End Sub
 
     <Fact>
@@ -109,7 +99,7 @@ Public Class J08_Arbre
         Assert.Equal("Maison", fen.Pieces.ActiveNode.Text)
         Assert.Equal(0, fen.Pieces.ActiveNode.Nodes.Count)
         Ui.Executer(Sub() fen.dumpHD())
-        Assert.Equal(0L, CLng(Lire("SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom IN ('Rez-de-chaussée', 'Cuisine', 'Salon') AND (deleted IS NULL OR deleted = 0)")))
+        Assert.Equal(0L, CLng(Programme.Lire("SELECT COUNT(*) FROM PiecesEtNiveaux WHERE Nom IN ('Rez-de-chaussée', 'Cuisine', 'Salon') AND (deleted IS NULL OR deleted = 0)")))
     End Sub
 
     <Fact>
@@ -119,7 +109,7 @@ Public Class J08_Arbre
         Programme.Cliquer(fen, "EtatVert")
         Assert.Equal(Color.FromArgb(0, 255, 0), Noeud(fen, "Salon").Override.NodeAppearance.BackColor2)
         Ui.Executer(Sub() fen.dumpHD())
-        Assert.Equal("Vert", Lire("SELECT Couleur FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
+        Assert.Equal("Vert", Programme.Lire("SELECT Couleur FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
     End Sub
 
     <Fact>
@@ -137,7 +127,7 @@ Public Class J08_Arbre
         Assert.Equal("Étage", Noeud(fen, "Salon").Parent.Text)
         Assert.Equal("Cuisine", Noeud(fen, "Rez-de-chaussée").Nodes.Cast(Of UltraTreeNode).Single().Text)
         Ui.Executer(Sub() fen.dumpHD())
-        Assert.Equal(Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Étage'"), Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
+        Assert.Equal(Programme.Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Étage'"), Programme.Lire("SELECT NoParent FROM PiecesEtNiveaux WHERE Nom = 'Salon'"))
     End Sub
 
     <Fact>

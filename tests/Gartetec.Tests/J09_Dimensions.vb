@@ -52,20 +52,10 @@ Public Class J09_Dimensions
         Assert.Equal(360.0, fen.MursVal)
         Assert.Equal(1008.0, fen.VolumeVal)
         Ui.Executer(Sub() fen.dumpHD())
-        Dim no As Object = Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'")
-        Assert.Equal(10.5, CDbl(Lire("SELECT Longueur FROM Dimensions WHERE NoPiece = " & no)))
-        Assert.Equal(360.0, CDbl(Lire("SELECT SurfaceMurs FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Dim no As Object = Programme.Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'")
+        Assert.Equal(10.5, CDbl(Programme.Lire("SELECT Longueur FROM Dimensions WHERE NoPiece = " & no)))
+        Assert.Equal(360.0, CDbl(Programme.Lire("SELECT SurfaceMurs FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
     End Sub
-
-    Private Function Lire(ByVal sql As String) As Object
-        Using cnt As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", "projet.db") & ",version=3")
-            cnt.Open()
-            Using cmd = cnt.CreateCommand()
-                cmd.CommandText = sql
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
 
     ''' <summary>
     ''' Clicks in an adjustment's box, types the value and leaves it.
@@ -95,10 +85,10 @@ Public Class J09_Dimensions
         Ui.Executer(Sub() Cliquer(fen.MoinsAjuPlancher))
         Assert.Equal(Color.Red, fen.UltraTabControl1.Tabs("Ajustements").Appearance.ForeColor)
         Ui.Executer(Sub() fen.dumpHD())
-        Dim no As Object = Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'")
-        Assert.Equal(-5.0, CDbl(Lire("SELECT AjustementPlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
-        Assert.Equal(115.0, CDbl(Lire("SELECT SurfacePlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
-        Assert.Equal(46.0, CDbl(Lire("SELECT Perimetre FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Dim no As Object = Programme.Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Cuisine'")
+        Assert.Equal(-5.0, CDbl(Programme.Lire("SELECT AjustementPlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Assert.Equal(115.0, CDbl(Programme.Lire("SELECT SurfacePlancher FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Assert.Equal(46.0, CDbl(Programme.Lire("SELECT Perimetre FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
     End Sub
 
     <Fact>

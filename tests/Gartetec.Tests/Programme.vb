@@ -94,4 +94,20 @@ Public Class Programme
     Public Shared Sub Cliquer(ByVal fen As MainBase, ByVal cle As String, ByVal ParamArray reponses() As Action(Of Form))
         Ui.Executer(Sub() fen.UltraToolbarsManager1_ToolClick(fen.UltraToolbarsManager1, New ToolClickEventArgs(fen.UltraToolbarsManager1.Tools(cle), Nothing)), reponses)
     End Sub
+    ''' <summary>
+    ''' One value read by plain SQL from a data file (the working copy's projet.db when none is named).
+    ''' </summary>
+    Public Shared Function Lire(ByVal fichier As String, ByVal sql As String) As Object
+        Using cnt As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & fichier & ",version=3")
+            cnt.Open()
+            Using cmd = cnt.CreateCommand()
+                cmd.CommandText = sql
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    Public Shared Function Lire(ByVal sql As String) As Object
+        Return Lire(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), sql)
+    End Function
 End Class
