@@ -212,4 +212,35 @@ Public Class J10_Forme
         Dim dimensions = CType(J08_Arbre.Noeud(fen, "Salon").Tag, Node).Dimensions.Cast(Of longLargHaut)
         Assert.Equal({"10x6", "6x4"}, dimensions.Select(Function(d) Math.Round(d.longueur, 3) & "x" & Math.Round(d.largeur, 3)))
     End Sub
+
+    ''' <summary>
+    ''' An activity's place picked on the drawn plan: all the walls chosen, then "surface"; the
+    ''' activity's quantity becomes the walls' surface.
+    ''' </summary>
+    <Fact>
+    Public Sub J10_les_murs_choisis_sur_le_plan_donnent_la_quantite_de_l_activite()
+        Dim piece As Infragistics.Win.UltraWinTree.UltraTreeNode = Nothing
+        Dim fen As MainBase = J11_Activites.AvecPiece(piece)
+        Dessiner(fen, Sub(f) Choisir(f, "Carré"))
+        J11_Activites.CreerItem(fen, "Peinture", "2")
+        J11_Activites.Accepter(fen, "Peinture")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        J11_Activites.Executer(Sub()
+                                   Dim minuterie As New Windows.Forms.Timer With {.Interval = 100}
+                                   AddHandler minuterie.Tick, Sub()
+                                                                  Dim forme As FormePiece = Application.OpenForms.OfType(Of FormePiece).FirstOrDefault(Function(f) f.Visible)
+                                                                  If forme Is Nothing Then Return
+                                                                  minuterie.Stop()
+                                                                  GetType(FormePiece).GetMethod("MursComplet_MouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme, {forme.MursComplet, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+                                                                  J11_Activites.Clic(forme.SetLieuSurface)
+                                                              End Sub
+                                   minuterie.Start()
+                                   pp.TableauActivites.Rows(0).Activate()
+                                   J11_Activites.Clic(pp.LieuGraphique)
+                                   minuterie.Dispose()
+                               End Sub)
+        Dim activite As UltraGridRow = pp.TableauActivites.Rows(0)
+        Assert.True(CBool(activite.Cells("Murs").Value))
+        Assert.Equal({256.0, 512.0}, {CDbl(activite.Cells("qteMD").Value), CDbl(activite.Cells("Total").Value)})
+    End Sub
 End Class
