@@ -407,4 +407,34 @@ Public Class J11_Activites
         Assert.Equal("", CStr(activite.Cells("Formule").Value))
         Assert.Equal(0.0, CDbl(activite.Cells("Total").Value))
     End Sub
+    ''' <summary>
+    ''' The first activity dragged onto the second one's row and dropped: the room's activities
+    ''' come in the new order, in the grid and in the working copy.
+    ''' </summary>
+    <Fact>
+    Public Sub J12_une_activite_glissee_sur_la_suivante_change_l_ordre()
+        Dim piece As UltraTreeNode = Nothing
+        Dim fen As MainBase = AvecPiece(piece)
+        CreerItem(fen, "Gypse 1/2", "35")
+        CreerItem(fen, "Peinture", "2")
+        Accepter(fen, "Gypse 1/2")
+        Accepter(fen, "Peinture")
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Executer(Sub()
+                     Dim tableau As UltraGrid = pp.TableauActivites
+                     ' The grid painted, as the user sees it before dragging.
+                     Application.DoEvents()
+                     Dim source As UltraGridRow = tableau.Rows(0)
+                     source.Activate()
+                     source.Selected = True
+                     Dim cible As Rectangle = tableau.Rows(1).GetUIElement().Rect
+                     Dim ecran As Point = tableau.PointToScreen(New Point(cible.X + cible.Width \ 2, cible.Y + cible.Height \ 2))
+                     Dim donnees As New DataObject(source)
+                     Dim lever = Sub(nom As String, effet As DragDropEffects) GetType(Control).GetMethod(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(tableau, {New DragEventArgs(donnees, 0, ecran.X, ecran.Y, DragDropEffects.Move, effet)})
+                     lever("OnDragOver", DragDropEffects.None)
+                     lever("OnDragDrop", DragDropEffects.Move)
+                 End Sub)
+        Assert.Equal({"Peinture", "Gypse 1/2"}, pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
+        Assert.Equal({"Peinture", "Gypse 1/2"}, Lire(fen, "SELECT NomItem FROM Activites ORDER BY Ordre").Select(Function(l) CStr(l(0))))
+    End Sub
 End Class
