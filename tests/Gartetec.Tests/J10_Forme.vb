@@ -214,11 +214,11 @@ Public Class J10_Forme
     End Sub
 
     ''' <summary>
-    ''' An activity's place picked on the drawn plan: all the walls chosen, then "surface"; the
-    ''' activity's quantity becomes the walls' surface.
+    ''' An activity's place picked on the drawn plan: one wall of the square room clicked, then
+    ''' "surface"; the activity's quantity becomes that wall's surface (8 ft by 8 ft).
     ''' </summary>
     <Fact>
-    Public Sub J10_les_murs_choisis_sur_le_plan_donnent_la_quantite_de_l_activite()
+    Public Sub J10_le_mur_choisi_sur_le_plan_donne_la_quantite_de_l_activite()
         Dim piece As Infragistics.Win.UltraWinTree.UltraTreeNode = Nothing
         Dim fen As MainBase = J11_Activites.AvecPiece(piece)
         Dessiner(fen, Sub(f) Choisir(f, "Carré"))
@@ -231,7 +231,8 @@ Public Class J10_Forme
                                                                   Dim forme As FormePiece = Application.OpenForms.OfType(Of FormePiece).FirstOrDefault(Function(f) f.Visible)
                                                                   If forme Is Nothing Then Return
                                                                   minuterie.Stop()
-                                                                  GetType(FormePiece).GetMethod("MursComplet_MouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme, {forme.MursComplet, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
+                                                                  Application.DoEvents()
+                                                                  Clic(forme, 4, 0)
                                                                   J11_Activites.Clic(forme.SetLieuSurface)
                                                               End Sub
                                    minuterie.Start()
@@ -240,7 +241,8 @@ Public Class J10_Forme
                                    minuterie.Dispose()
                                End Sub)
         Dim activite As UltraGridRow = pp.TableauActivites.Rows(0)
-        Assert.True(CBool(activite.Cells("Murs").Value))
-        Assert.Equal({256.0, 512.0}, {CDbl(activite.Cells("qteMD").Value), CDbl(activite.Cells("Total").Value)})
+        Assert.False(CBool(activite.Cells("Murs").Value))
+        Assert.Equal("Mur Façade", CStr(activite.Cells("AutreLieu").Value))
+        Assert.Equal({64.0, 128.0}, {CDbl(activite.Cells("qteMD").Value), CDbl(activite.Cells("Total").Value)})
     End Sub
 End Class

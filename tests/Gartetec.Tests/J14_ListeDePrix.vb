@@ -268,4 +268,54 @@ Public Class J14_ListeDePrix
         Assert.Contains(Ui.Vus, Function(v) v.StartsWith("Erreur: Erreur lors de l'ouverture du fichier.") AndAlso v.EndsWith("Valeur numérique invalide : douze"))
         Assert.Equal({"Gypse 1/2"}, Lire(Items(), "SELECT NomItem FROM Items"))
     End Sub
+
+    ''' <summary>
+    ''' A row of one of the editor's lists dragged over another row's upper (or lower) half, then
+    ''' dropped, as the mouse does it once the list is painted.
+    ''' </summary>
+    Private Sub Glisser(ByVal grille As UltraGrid, ByVal source As UltraGridRow, ByVal cible As UltraGridRow, ByVal enHaut As Boolean)
+        Application.DoEvents()
+        Dim zone As Rectangle = cible.GetUIElement().Rect
+        Dim ecran As Point = grille.PointToScreen(New Point(zone.X + zone.Width \ 2, If(enHaut, zone.Top + zone.Height \ 4, zone.Bottom - zone.Height \ 4)))
+        Dim donnees As New DataObject(source)
+        For Each nom As String In {"OnDragOver", "OnDragDrop"}
+            GetType(Control).GetMethod(nom, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grille, {New DragEventArgs(donnees, 0, ecran.X, ecran.Y, DragDropEffects.Move, DragDropEffects.Move)})
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub J15_glisser_un_item_une_sous_categorie_et_une_categorie_au_dessus_de_la_premiere()
+        Dim fen As MainBase = Programme.Demarrer()
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        For Each nom As String In {"Gypse 1/2", "Plâtre", "Peinture"}
+            J11_Activites.CreerItem(fen, nom, "1")
+        Next
+        J11_Activites.Executer(Sub()
+                                   ai.ItemsList.Rows(2).Activate()
+                                   ai.ItemsList.Rows(2).Selected = True
+                                   Glisser(ai.ItemsList, ai.ItemsList.Rows(2), ai.ItemsList.Rows(0), True)
+                               End Sub)
+        Assert.Equal({"Peinture", "Gypse 1/2", "Plâtre"}, ai.ItemsList.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Nom").Value)))
+        Assert.Equal({"Peinture", "Gypse 1/2", "Plâtre"}, Lire(Items(), "SELECT NomItem FROM Items ORDER BY Ordre"))
+        ' A second sub-category, then a second category, each dragged above the first.
+        J11_Activites.Executer(Sub()
+                                   J11_Activites.Clic(ai.AjoutSCatBouton)
+                                   Application.DoEvents()
+                                   ai.SousCategList.Rows(1).Activate()
+                                   ai.SousCategList.Rows(1).Selected = True
+                                   Glisser(ai.SousCategList, ai.SousCategList.Rows(1), ai.SousCategList.Rows(0), True)
+                               End Sub)
+        Assert.Equal({"2", "1"}, ai.SousCategList.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NumeroSansPrefixe").Value)))
+        Assert.Equal({"2", "1"}, Lire(Items(), "SELECT NoSousCategorie FROM SousCategories ORDER BY Ordre"))
+        J11_Activites.Executer(Sub()
+                                   fen.facade.ajouteItemComplet("Categories", "4", 1)
+                                   ai.loadCategories()
+                                   Application.DoEvents()
+                                   ai.CategoriesList.Rows(1).Activate()
+                                   ai.CategoriesList.Rows(1).Selected = True
+                                   Glisser(ai.CategoriesList, ai.CategoriesList.Rows(1), ai.CategoriesList.Rows(0), True)
+                               End Sub)
+        Assert.Equal({"4", "3"}, ai.CategoriesList.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Numero").Value)))
+        Assert.Equal({"4", "3"}, Lire(Items(), "SELECT NoCategorie FROM Categories ORDER BY Ordre"))
+    End Sub
 End Class
