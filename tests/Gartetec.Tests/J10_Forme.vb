@@ -46,16 +46,6 @@ Public Class J10_Forme
         GetType(ComboBox).GetMethod("OnDropDownClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(forme.TypeFormeCombo, {EventArgs.Empty})
     End Sub
 
-    Private Function Lire(ByVal sql As String) As Object
-        Using cnt As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, "db", "projet.db") & ",version=3")
-            cnt.Open()
-            Using cmd = cnt.CreateCommand()
-                cmd.CommandText = sql
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
-    End Function
-
     <Fact>
     Public Sub J10_piece_carree_dessinee()
         Dim fen As MainBase = Piece()
@@ -72,9 +62,9 @@ Public Class J10_Forme
         Assert.Equal(4, salon.listeMurs.Count)
         Assert.NotNull(salon.ScreenShotForme)
         Ui.Executer(Sub() fen.dumpHD())
-        Dim no As Object = Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Salon'")
-        Assert.Equal(4L, CLng(Lire("SELECT COUNT(*) FROM Murs WHERE NoPiece = " & no)))
-        Assert.Equal(512.0, CDbl(Lire("SELECT Volume FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
+        Dim no As Object = Programme.Lire("SELECT NoPiece FROM PiecesEtNiveaux WHERE Nom = 'Salon'")
+        Assert.Equal(4L, CLng(Programme.Lire("SELECT COUNT(*) FROM Murs WHERE NoPiece = " & no)))
+        Assert.Equal(512.0, CDbl(Programme.Lire("SELECT Volume FROM ResultatsEtAjustements WHERE NoPiece = " & no)))
     End Sub
 
     <Fact>

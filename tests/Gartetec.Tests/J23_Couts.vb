@@ -129,13 +129,7 @@ Public Class J23_Couts
     ''' reads back what the job wrote.
     ''' </summary>
     Private Function Sql(ByVal fichier As String, ByVal requete As String) As Object
-        Using cn As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & Path.Combine(VarGlob.currentDirectory, fichier) & ",version=3")
-            cn.Open()
-            Using cmd = cn.CreateCommand()
-                cmd.CommandText = requete
-                Return cmd.ExecuteScalar()
-            End Using
-        End Using
+        Return Programme.Lire(Path.Combine(VarGlob.currentDirectory, fichier), requete)
     End Function
 
     ''' <summary>
