@@ -19,12 +19,15 @@ Module LicenceServer
         Console.WriteLine("LicenceServer: " & String.Join(" ", listener.Prefixes))
         While True
             Dim ctx As HttpListenerContext = listener.GetContext()
-            Try
-                Repondre(ctx)
-            Catch ex As Exception
-                Console.WriteLine(ex.Message)
-            End Try
-            ctx.Response.Close()
+            ' Each call on a thread of its own, so that a slow client holds up no other.
+            Threading.ThreadPool.QueueUserWorkItem(Sub()
+                                                       Try
+                                                           Repondre(ctx)
+                                                       Catch ex As Exception
+                                                           Console.WriteLine(ex.Message)
+                                                       End Try
+                                                       ctx.Response.Close()
+                                                   End Sub)
         End While
     End Sub
 

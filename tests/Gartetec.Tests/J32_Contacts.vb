@@ -20,7 +20,13 @@ Public Class J32_Contacts
         Dim demarres As New List(Of Process)
         Try
             Programme.Cliquer(fen, "Contacts")
-            demarres = CarnetsOuverts().Where(Function(p) Not avant.Contains(p.Id)).ToList()
+            ' The new process may take a moment to show its command line.
+            Dim fin As Date = Date.Now.AddSeconds(10)
+            Do
+                demarres = CarnetsOuverts().Where(Function(p) Not avant.Contains(p.Id)).ToList()
+                If demarres.Count > 0 OrElse Date.Now > fin Then Exit Do
+                Threading.Thread.Sleep(200)
+            Loop
             Programme.Cliquer(fen, "Contacts")
             Dim ensuite As Integer = CarnetsOuverts().Where(Function(p) Not avant.Contains(p.Id)).Count()
             Assert.Equal(1, demarres.Count)
