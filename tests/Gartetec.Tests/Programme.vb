@@ -22,6 +22,9 @@ Public Class Programme
         FileIO.FileSystem.CopyDirectory(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "DevAppData", "Gartetec"), VarGlob.currentDirectory)
         VarGlob.autosaveFolderGlob = Path.Combine(Racine, "Sauvegardes")
         VarGlob.repertoireRecent = Racine
+        ' One test process makes far more licence-service calls than a session of the program (every error
+        ' it shows reports itself with logErrorAsync); Mono keeps two connections a host by default.
+        Net.ServicePointManager.DefaultConnectionLimit = 50
     End Sub
 
     ''' <summary>
