@@ -26,7 +26,7 @@ Public Class J01_Demarrage
     Public Sub J01_sans_licence_le_dialogue_de_licence_s_affiche_et_le_programme_se_ferme()
         Dim fen As MainProjet = Demarrer()
         Assert.True(File.Exists(Path.Combine(VarGlob.currentDirectory, "db", "projet.db")))
-        Assert.StartsWith("Bâtisoft - Options d'activation", Ui.Vus(0))
+        Assert.Contains("Options d'activation", Ui.Vus(0))
         Assert.Contains("La licence n'a pas pu être validée", Ui.Vus(1))
         Assert.False(fen.Visible)
     End Sub

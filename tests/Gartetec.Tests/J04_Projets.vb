@@ -69,20 +69,6 @@ Public Class J04_Projets
         Assert.Equal(fichier, VarGlob.pathFichierGlob)
     End Sub
 
-    ''' <summary>
-    ''' The main window's MainFCalcul, made as MainProjet's load handler makes it; its main window is a
-    ''' MainProjet whose window is never made (so its licence check never runs), holding fen's item window.
-    ''' </summary>
-    Private Sub JoindreFeuilles(ByVal fen As MainBase)
-        Ui.Executer(Sub()
-                        fen.fenetreWiz = New MainFCalcul()
-                        fen.fenetreWiz.vraieFenetrePrin = New MainProjet() With {.fenetreAjoutItem = fen.fenetreAjoutItem}
-                        fen.fenetreWiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
-                        fen.fenetreWiz.Show()
-                        fen.fenetreWiz.Close()
-                    End Sub)
-    End Sub
-
     <Fact>
     Public Sub J05_ouvrir_un_projet_recent()
         Dim fen As MainBase = Programme.Demarrer()
@@ -186,7 +172,6 @@ Public Class J04_Projets
     <Fact>
     Public Sub J17_exporter_puis_importer_les_feuilles_de_calcul()
         Dim fen As MainBase = Programme.Demarrer()
-        JoindreFeuilles(fen)
         Dim feuilles As String = Path.Combine(VarGlob.currentDirectory, "db", "fcalcul.bdf")
         Dim fichier As String = Path.Combine(Programme.Racine, "feuilles.bdf")
         Programme.Cliquer(fen, "Exporter la feuille de calcul actuelle", Sub(f) Repondre(f, fichier))

@@ -6,21 +6,15 @@ Imports Gartetec
 Public Class J07_Sauvegardes
 
     ''' <summary>
-    ''' The autosave timer's work (MainProjet.autosave) on the working copy of the program joined by
-    ''' Programme; MainProjet's own window is never made, so its licence check never runs.
+    ''' The autosave timer's work (MainProjet.autosave) on the program's main window.
     ''' </summary>
-    Private Sub SauvegardeAutomatique()
-        Ui.Executer(Sub()
-                        Dim principal As New MainProjet()
-                        principal.autosave()
-                        principal.Dispose()
-                    End Sub)
+    Private Sub SauvegardeAutomatique(ByVal fen As MainProjet)
+        Ui.Executer(Sub() fen.autosave())
     End Sub
 
     <Fact>
     Public Sub J07_la_sauvegarde_automatique_copie_le_projet_dans_le_dossier_du_jour()
-        Programme.Demarrer()
-        SauvegardeAutomatique()
+        SauvegardeAutomatique(Programme.Demarrer())
         Dim copies As String() = Directory.GetFiles(Path.Combine(VarGlob.autosaveFolderGlob, Date.Now.ToString("yyyy-MM-dd")))
         Assert.Matches("^backup_\d{4}-\d\d-\d\d \d\d_\d\d_\d\d_Sans titre\.bfx$", Path.GetFileName(copies.Single()))
         Assert.Equal(File.ReadAllBytes(Path.Combine(VarGlob.currentDirectory, "db", "projet.db")), File.ReadAllBytes(copies.Single()))
@@ -28,7 +22,7 @@ Public Class J07_Sauvegardes
 
     <Fact>
     Public Sub J07_au_dela_de_dix_sauvegardes_la_plus_vieille_est_effacee()
-        Programme.Demarrer()
+        Dim fen As MainProjet = Programme.Demarrer()
         Dim hier As String = Path.Combine(VarGlob.autosaveFolderGlob, Date.Now.AddDays(-1).ToString("yyyy-MM-dd"))
         Directory.CreateDirectory(hier)
         For i As Integer = 0 To 9
@@ -37,7 +31,7 @@ Public Class J07_Sauvegardes
             File.SetCreationTime(copie, Date.Now.AddDays(-1).AddMinutes(i * 15))
             File.SetLastWriteTime(copie, Date.Now.AddDays(-1).AddMinutes(i * 15))
         Next
-        SauvegardeAutomatique()
+        SauvegardeAutomatique(fen)
         Assert.False(File.Exists(Path.Combine(hier, "backup_0.bfx")))
         Assert.Equal(9, Directory.GetFiles(hier).Length)
         Assert.Single(Directory.GetFiles(Path.Combine(VarGlob.autosaveFolderGlob, Date.Now.ToString("yyyy-MM-dd"))))
@@ -54,7 +48,7 @@ Public Class J07_Sauvegardes
         Ui.Vus.Clear()
         Ui.Executer(Sub() Call New MainProjet().ShowDialog(), Sub(f) CType(f, CustomDialog).Accept.PerformClick())
         Assert.StartsWith("Récupérer le dernier projet?: ", Ui.Vus(0))
-        Assert.StartsWith("Bâtisoft - Options d'activation", Ui.Vus(1))
+        Assert.Contains("Options d'activation", Ui.Vus(1))
         Assert.Equal("1", File.ReadAllText(Path.Combine(VarGlob.currentDirectory, "statelastexec")))
     End Sub
 

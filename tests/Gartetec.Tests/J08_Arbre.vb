@@ -37,6 +37,16 @@ Public Class J08_Arbre
         Dim fen As MainBase = Programme.Demarrer()
         Dim projet As String = fen.Pieces.Nodes(0).Text
         Ajouter(fen, "Bâtiment", projet, "Maison")
+        ' "Pièce" chosen while no level exists: the list offers no place and OK stays off.
+        Dim aucun As String = Nothing, okActif As Boolean = True
+        Ui.Executer(Sub()
+                        fen.AjoutDivision_Click(fen.AjoutDivision, EventArgs.Empty)
+                        fen.ComboType.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells(0).Value) = "Pièce").Activate()
+                        aucun = fen.ComboParent.Rows(0).Cells(1).Text
+                        okActif = fen.OK.Enabled
+                    End Sub)
+        Assert.Equal("Aucun endroit approprié", aucun)
+        Assert.False(okActif)
         Ajouter(fen, "Niveau", "Maison", "Rez-de-chaussée")
         Ajouter(fen, "Appartement", "Rez-de-chaussée", "Logement 1")
         Ajouter(fen, "Pièce", "Rez-de-chaussée/Logement 1", "Cuisine")
@@ -60,7 +70,7 @@ Public Class J08_Arbre
                     End Sub)
     End Sub
 
-    Private Function Arbre() As MainBase
+    Friend Shared Function Arbre() As MainBase
         Dim fen As MainBase = Programme.Demarrer()
         Ajouter(fen, "Bâtiment", fen.Pieces.Nodes(0).Text, "Maison")
         Ajouter(fen, "Niveau", "Maison", "Rez-de-chaussée")

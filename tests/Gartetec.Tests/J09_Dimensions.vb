@@ -46,6 +46,9 @@ Public Class J09_Dimensions
         Saisir(fen, 0, "LongueurPi", "10")
         Saisir(fen, 0, "LongueurPo", "6")
         Saisir(fen, 0, "LargeurPi", "12")
+        Dim vus As String = Nothing
+        Ui.Executer(Sub() vus = String.Join(" ", CType(fen.DataGridDimensionsPiPo, DataGridView).Rows(0).Cells.Cast(Of DataGridViewCell).Select(Function(c) c.FormattedValue)))
+        Assert.StartsWith("10' 12' 8' 6"" 0""", vus)
         Assert.Equal(126.0, fen.PlancherVal)
         Assert.Equal(126.0, fen.PlafondVal)
         Assert.Equal(45.0, fen.PerimetreVal)

@@ -83,40 +83,48 @@ Public Class J20_Outils
     End Sub
 
     <Fact>
-    Public Sub J31_filtre_par_categorie_mode_et_barre_d_etat()
-        Dim fen As MainBase = Programme.Demarrer()
-        Dim visibles As Integer, hautArbre As Integer, hautArbreNeuf As Integer
+    Public Sub J31_filtre_par_categorie_comptes_pieces_en_gras_mode_et_barre_d_etat()
+        Dim fen As MainBase = J08_Arbre.Arbre()
+        Dim cuisine = J08_Arbre.Noeud(fen, "Cuisine"), salon = J08_Arbre.Noeud(fen, "Salon")
+        Dim p = fen.fenetreProprietesPiece
+        Dim compte = Function() CInt(fen.FiltreData.Rows.Cast(Of Infragistics.Win.UltraWinDataSource.UltraDataRow).First(Function(r) r.GetCellValue("Nom") = "Plomberie").GetCellValue("Nombre"))
+        Dim filtrer = Sub(rangee As Integer)
+                          fen.FiltreCombo.Rows(rangee).Activate()
+                          fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
+                      End Sub
+        Dim comptes As New List(Of Integer), visibles As Integer, gras As New List(Of Infragistics.Win.DefaultableBoolean), hautArbre As Integer, hautArbreNeuf As Integer
         Ui.Executer(Sub()
                         ' A price list with one category, listed in the filter as the program's start lists them.
-                        Using conn As New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\db\items.bdi,version=3")
-                            conn.Open()
-                            Using cmd = conn.CreateCommand()
-                                cmd.CommandText = "INSERT INTO Categories VALUES (3, 'Plomberie', 1)"
-                                cmd.ExecuteNonQuery()
-                            End Using
-                        End Using
-                        Dim cats = fen.fenetreProprietesPiece.DataCategories
-                        fen.facade.getCategories(cats)
-                        For r As Integer = 0 To cats.Rows.Count - 1
-                            fen.FiltreData.Rows.Add(cats.Rows(r).GetCellValue("Nom"), cats.Rows(r).GetCellValue("Numero"), Nothing)
-                        Next
-                        fen.Pieces.ActiveNode = fen.Pieces.Nodes(0)
-                        Dim p = fen.fenetreProprietesPiece
-                        For Each categorie As Integer In {1, 0}
-                            fen.FiltreCombo.Rows(categorie).Activate()
-                            fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
-                            J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
-                        Next
-                        fen.FiltreCombo.Rows(1).Activate()
-                        fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
+                        Programme.Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "INSERT INTO Categories VALUES (3, 'Plomberie', 1)")
+                        fen.facade.getCategories(p.DataCategories)
+                        fen.FiltreData.Rows.Add(p.DataCategories.Rows(0).GetCellValue("Nom"), p.DataCategories.Rows(0).GetCellValue("Numero"), Nothing)
+                        fen.Pieces.ActiveNode = cuisine
+                        filtrer(1)
+                        J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                        J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                        comptes.Add(compte())
+                        filtrer(0)
+                        J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                        fen.Pieces.ActiveNode = salon
+                        J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
+                        fen.Pieces.ActiveNode = cuisine
+                        filtrer(1)
                         visibles = p.TableauActivites.Rows.GetFilteredInNonGroupByRows.Length
+                        gras.Add(cuisine.Override.NodeAppearance.FontData.Bold)
+                        gras.Add(salon.Override.NodeAppearance.FontData.Bold)
+                    End Sub)
+        Ui.Executer(Sub() J18_InfosProjet.Geste(p.SupprActivite, "OnClick", EventArgs.Empty), Sub(f) f.DialogResult = DialogResult.Yes)
+        Ui.Executer(Sub()
+                        comptes.Add(compte())
                         hautArbre = fen.Pieces.Top
                         fen.ModeCombo.Rows(1).Activate()
                         fen.ModeCombo_AfterCloseUp(fen.ModeCombo, EventArgs.Empty)
                         hautArbreNeuf = fen.Pieces.Top
                     End Sub)
         Programme.Cliquer(fen, "MontrerCacherStatusBar")
-        Assert.Equal(1, visibles)
+        Assert.Equal({2, 1}, comptes)
+        Assert.Equal(2, visibles)
+        Assert.Equal("True Default", String.Join(" ", gras))
         Assert.Equal("Construction neuve", fen.ModeCombo.Text)
         Assert.Equal(26, hautArbreNeuf - hautArbre)
         Assert.False(fen.UltraStatusBar1.Visible)

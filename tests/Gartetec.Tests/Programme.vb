@@ -28,39 +28,67 @@ Public Class Programme
     End Sub
 
     ''' <summary>
-    ''' The main window as the program joins it behind the licence check (MainProjet.PfrmPrin_Load
-    ''' from "licenceValide = True" on), on a new project. Runs on the forms' thread.
+    ''' The program's main window, a MainProjet, begun behind the licence check: its load handler
+    ''' (PfrmPrin_Load, which checks the licence first) is taken off before it is shown, and what that
+    ''' handler joins past "licenceValide = True" is joined here, on a new project. Runs on the forms' thread.
     ''' </summary>
-    Public Shared Function Demarrer() As MainBase
+    Public Shared Function Demarrer() As MainProjet
         NouvelUtilisateur()
         ' The program sets fr-CA on its forms' thread; under Mono an Invoke runs with the caller's culture.
         Dim culture As New Globalization.CultureInfo("fr-ca")
         culture.NumberFormat.NumberDecimalDigits = 2
         Threading.Thread.CurrentThread.CurrentCulture = culture
-        Dim fen As MainBase = Nothing
+        Dim fen As MainProjet = Nothing
         Ui.Executer(Sub()
-                        fen = New MainBase()
-                        VarGlob.pb = New Progres
+                        fen = New MainProjet()
+                        GetType(Control).GetEvent("HandleCreated").RemoveEventHandler(fen, [Delegate].CreateDelegate(GetType(EventHandler), fen,
+                            GetType(MainProjet).GetMethod("PfrmPrin_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)))
+                        VarGlob.pb = New Progres With {.Owner = fen}
                         VarGlob.calcuGlob = New Calcu()
                         fen.Show()
-                        fen.facade = New FacadeControleur(VarGlob.currentDirectory & "\db\projet.db")
-                        fen.facade.fenetrePrin = fen
                         fen.ModeCombo.DataBind()
                         fen.ModeCombo.Rows(0).Activate()
                         fen.TaxesMDCombo.DataBind()
                         fen.TaxesMDCombo.Rows(0).Activate()
+                        fen.facade = New FacadeControleur(VarGlob.currentDirectory & "\db\projet.db")
+                        fen.facade.fenetrePrin = fen
+                        ' From here on, as PfrmPrin_Load past the licence check.
+                        VarGlob.calcuGlob.xMax = fen.Size.Width
+                        VarGlob.calcuGlob.yMax = fen.Size.Height
                         fen.ModeCombo_AfterCloseUp(Nothing, Nothing)
                         fen.ChampRechercheCombo.DataBind()
                         fen.ChampRechercheCombo.Rows(0).Activate()
                         fen.FiltreCombo.DataBind()
                         fen.FiltreCombo.Rows(0).Activate()
                         fen.Pieces.DrawFilter = fen.UltraTree_DropHightLight_DrawFilter
+                        Dim cultureHtCal As New Globalization.CultureInfo("fr-ca")
+                        Dim cultureHtPo As New Globalization.CultureInfo("fr-ca")
+                        cultureHtCal.NumberFormat.CurrencySymbol = "'"
+                        cultureHtCal.NumberFormat.CurrencyPositivePattern = 1
+                        cultureHtPo.NumberFormat.CurrencySymbol = Chr(34)
+                        cultureHtPo.NumberFormat.CurrencyPositivePattern = 1
+                        For Each mesure In {"Longueur", "Largeur", "Hauteur", "Murs int."}
+                            fen.DataGridDimensionsPiPo.DisplayLayout.Bands(0).Columns(mesure & "Pi").FormatInfo = cultureHtCal
+                            fen.DataGridDimensionsPiPo.DisplayLayout.Bands(0).Columns(mesure & "Po").FormatInfo = cultureHtPo
+                        Next
                         fen.Pieces.Override.SortComparer = New NodeCompare()
                         For Each aju In {fen.aju_surfacePlancher, fen.aju_surfacePlafond, fen.aju_surfaceMurs, fen.aju_perimetre}
                             aju.Tag = 0
                             aju.Value = 0
                         Next
+                        ValideEntree.ValideAjustement(fen.aju_surfacePlafond, fen.aju_surfacePlafond.Tag, fen.MoinsAjuPlafond, fen.PlusAjuPlafond, MainBase.UNITESSURFACE)
+                        ValideEntree.ValideAjustement(fen.aju_surfacePlancher, fen.aju_surfacePlancher.Tag, fen.MoinsAjuPlancher, fen.PlusAjuPlancher, MainBase.UNITESSURFACE)
+                        ValideEntree.ValideAjustement(fen.aju_surfaceMurs, fen.aju_surfaceMurs.Tag, fen.MoinsAjuMurs, fen.PlusAjuMurs, MainBase.UNITESSURFACE)
+                        ValideEntree.ValideAjustement(fen.aju_perimetre, fen.aju_perimetre.Tag, fen.MoinsAjuPerimetre, fen.PlusAjuPerimetre, MainBase.UNITESLONG)
                         VarGlob.nomFichierGlob = ""
+                        fen.UltraToolbarsManager1.Tools("Enregistrer sous...").SharedProps.Enabled = False
+                        fen.UltraToolbarsManager1.Tools("InfoProjet").SharedProps.Enabled = False
+                        For Each menu In {"Rapports", "Affichage", "Outils", "Édition"}
+                            For Each item As ButtonTool In DirectCast(fen.UltraToolbarsManager1.Tools(menu), PopupMenuTool).Tools
+                                item.SharedProps.Enabled = False
+                            Next
+                        Next
+                        fen.Text = "Gartetec"
                         fen.fenetreProprietesPiece = New ProprietesPiece()
                         fen.fenetreProprietesPiece.MdiParent = fen
                         fen.fenetreProprietesPiece.facade = fen.facade
@@ -77,10 +105,17 @@ Public Class Programme
                         fen.fenetreAjoutItem.Owner = fen
                         fen.fenetreAjoutItem.loadCategories()
                         fen.fenOuverture = New OuvertureProjet()
-                        fen.fenImages = New Images() With {.typeImages = "Division", .facade = fen.facade, .fenetrePrin = fen, .Owner = fen}
-                        fen.fenNotes = New Notes() With {.typeImages = "Division", .facade = fen.facade, .Owner = fen}
+                        fen.fenImages = New Images() With {.typeImages = "Division", .facade = fen.facade, .fenetrePrin = fen, .Owner = fen,
+                            .FormBorderStyle = FormBorderStyle.FixedToolWindow, .StartPosition = FormStartPosition.Manual, .Location = New Point(205, 75)}
+                        fen.fenNotes = New Notes() With {.typeImages = "Division", .facade = fen.facade, .Owner = fen,
+                            .StartPosition = FormStartPosition.Manual, .Location = New Point(205, 75)}
                         fen.ComboTypeCout.Text = "Matériel"
                         fen.ComboGardeRobe.Text = ""
+                        fen.fenetreWiz = New MainFCalcul()
+                        fen.fenetreWiz.vraieFenetrePrin = fen
+                        fen.fenetreWiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
+                        fen.fenetreWiz.Show()
+                        fen.fenetreWiz.Close()
                         AddHandler fen.aju_surfacePlancher.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
                         AddHandler fen.aju_perimetre.EditorButtonClick, AddressOf fen.aju_EditorButtonClick
                         AddHandler fen.aju_surfaceMurs.EditorButtonClick, AddressOf fen.aju_EditorButtonClick

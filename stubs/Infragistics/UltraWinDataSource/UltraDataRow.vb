@@ -270,8 +270,14 @@ Namespace Infragistics.Win.UltraWinDataSource
             Return InsertRow(_list.Count, New UltraDataRow(), values, True)
         End Function
 
-        Public Function Add(raiseEvents As Boolean, ParamArray values As Object()) As UltraDataRow
-            Return InsertRow(_list.Count, New UltraDataRow(), values, raiseEvents)
+        ''' <summary>
+        ''' Add(False, v1, v2...) and Add(True): a Boolean first argument says whether RowAdded is raised; any other
+        ''' first argument, Nothing included, is the first cell. One array after the Boolean holds the cells.
+        ''' </summary>
+        Public Function Add(Of T)(first As T, ParamArray values As Object()) As UltraDataRow
+            If GetType(T) IsNot GetType(Boolean) Then Return Add(New Object() {first}.Concat(values).ToArray())
+            If values.Length = 1 AndAlso TypeOf values(0) Is Object() Then values = CType(values(0), Object())
+            Return InsertRow(_list.Count, New UltraDataRow(), values, CBool(CObj(first)))
         End Function
 
         Public Function Insert(index As Integer, ParamArray values As Object()) As UltraDataRow

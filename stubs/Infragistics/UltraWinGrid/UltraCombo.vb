@@ -70,8 +70,14 @@ Namespace Infragistics.Win.UltraWinGrid
             End Set
         End Property
 
+        ''' <summary>Makes the rows afresh; the chosen value stays chosen, on the row that now holds it, with no event.</summary>
         Public Sub DataBind()
+            Dim kept As Object = Value
             Core.DataBind()
+            If kept Is Nothing Then Return
+            Core.ActiveRow = Core.Rows.List.FirstOrDefault(Function(r) Object.Equals(r.Cells(ValueColumn(r)).Value, kept))
+            If Core.ActiveRow IsNot Nothing Then Core.Selected.Rows.List.Add(Core.ActiveRow)
+            RefreshView()
         End Sub
 
         Public ReadOnly Property DisplayLayout As UltraGridLayout
