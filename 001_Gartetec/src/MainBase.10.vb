@@ -381,8 +381,9 @@ Partial Public Class MainBase
                 ' Ajout du temps ouvert juste avant l'enregistrement
                 Dim compteur As Long = facade.getCompteurTemps
                 ' Ticks are 100-nanosecond units. Ten minutes open adds 6,000,000,000 to the
-                ' stored counter before saving. The span is always measured from heureOuverture.
+                ' stored counter before saving. The clock restarts so the next save adds only the time after this one.
                 compteur += DateTime.Now.Ticks - VarGlob.heureOuverture
+                VarGlob.heureOuverture = DateTime.Now.Ticks
                 facade.setCompteurTemps(compteur)
 
                 enregistrerProjet()
@@ -394,6 +395,7 @@ Partial Public Class MainBase
                 ' Same time accounting as Enregistrer, done before the save-as dialog so the
                 ' stored counter includes the current session.
                 compteur += DateTime.Now.Ticks - VarGlob.heureOuverture
+                VarGlob.heureOuverture = DateTime.Now.Ticks
                 facade.setCompteurTemps(compteur)
 
                 enregistrerProjetSous()
@@ -484,8 +486,8 @@ Partial Public Class MainBase
                 dialog.Xpic.Visible = False
                 dialog.Message.Text = "Ceci remettra le temps passé sur le projet à zéro, voulez-vous continuer?"
                 Dim reponse As DialogResult = dialog.ShowDialog()
-                ' Only a Yes answer resets the counter. Any other result leaves it unchanged.
-                If reponse = System.Windows.Forms.DialogResult.Yes Then facade.setCompteurTemps(0)
+                ' Only a Yes answer resets the counter, and the clock with it. Any other result leaves them unchanged.
+                If reponse = System.Windows.Forms.DialogResult.Yes Then facade.setCompteurTemps(0) : VarGlob.heureOuverture = DateTime.Now.Ticks
 
             Case "Taxes"
                 Dim Dialogue As New Taxes

@@ -42,9 +42,10 @@ Partial Public Class MainBase
 
             If ecranConfirm.DialogResult = Windows.Forms.DialogResult.Yes Then
                 ' The elapsed time since heureOuverture, in ticks of 100 ns, is added to the
-                ' stored counter before saving, so the saved file carries it.
+                ' stored counter before saving, so the saved file carries it; the clock restarts.
                 Dim tmp as Long = facade.getCompteurTemps()
                 tmp +=  DateTime.Now.Ticks - heureOuverture
+                heureOuverture = DateTime.Now.Ticks
                 facade.setCompteurTemps(tmp)
                 enregistrerProjet()
 

@@ -43,6 +43,7 @@ Public Class J04_Projets
         Dim fen As MainBase = Programme.Demarrer()
         VarGlob.heureOuverture = Date.Now.Ticks - TimeSpan.FromMinutes(10).Ticks
         Dim fichier As String = EnregistrerSous(fen, "maison.bfx")
+        Programme.Cliquer(fen, "Enregistrer")
         Assert.True(File.Exists(fichier))
         Assert.Equal("maison.bfx - Gartetec", fen.Text)
         Assert.InRange(CLng(Programme.Lire(fichier, "SELECT CompteurTemps FROM AttributsProjet")), TimeSpan.FromMinutes(10).Ticks, TimeSpan.FromMinutes(11).Ticks)
@@ -163,10 +164,12 @@ Public Class J04_Projets
     Public Sub J28_remettre_le_compteur_de_temps_a_zero()
         Dim fen As MainBase = Programme.Demarrer()
         fen.facade.setCompteurTemps(TimeSpan.FromHours(3).Ticks)
+        VarGlob.heureOuverture = Date.Now.Ticks - TimeSpan.FromMinutes(135).Ticks
         Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Cancel.PerformClick())
         Assert.Equal(TimeSpan.FromHours(3).Ticks, fen.facade.getCompteurTemps())
         Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Accept.PerformClick())
         Assert.Equal(0L, CLng(Programme.Lire(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), "SELECT CompteurTemps FROM AttributsProjet")))
+        Assert.InRange(CLng(Programme.Lire(EnregistrerSous(fen, "remis.bfx"), "SELECT CompteurTemps FROM AttributsProjet")), 0L, TimeSpan.FromMinutes(1).Ticks)
     End Sub
 
     <Fact>
