@@ -887,7 +887,8 @@ Namespace Infragistics.Win.UltraWinGrid
             EnsureView()
             If Not IsHandleCreated Then Return Core.DisplayRows()
             Dim first As Integer = Math.Max(0, FirstDisplayedScrollingRowIndex)
-            Dim count As Integer = MyBase.Rows.GetRowCount(DataGridViewElementStates.Displayed)
+            ' The rows that fit as the grid is laid out now (right after a rebind too), not as it was last painted.
+            Dim count As Integer = DisplayedRowCount(True)
             Return _display.Skip(first).Take(Math.Max(count, 0)).ToList()
         End Function
 
