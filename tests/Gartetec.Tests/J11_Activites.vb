@@ -87,19 +87,14 @@ Public Class J11_Activites
     End Function
 
     ''' <summary>
-    ''' A price-list item made in the editor: a category (the editor shows no button for it, so the
-    ''' price list's class adds it), then a sub-category and an item through the editor's buttons,
-    ''' named, with the unit cost of its labour line.
+    ''' A price-list item made in the editor's shipped category: a sub-category and an item through
+    ''' the editor's buttons, named, with the unit cost of its labour line.
     ''' </summary>
     Friend Shared Sub CreerItem(ByVal fen As MainBase, ByVal nom As String, ByVal coutMD As String)
         Dim ai As AjoutItem2 = fen.fenetreAjoutItem
         Executer(Sub()
                      ai.Show()
-                     If ai.CategoriesData.Rows.Count = 0 Then
-                         fen.facade.ajouteItemComplet("Categories", "3", 0)
-                         ai.loadCategories()
-                         Clic(ai.AjoutSCatBouton)
-                     End If
+                     If ai.SousCategData.Rows.Count = 0 Then Clic(ai.AjoutSCatBouton)
                      Clic(ai.AjoutItemBouton)
                      ai.nomItemText.Focus()
                      ai.nomItemText.Text = nom
@@ -155,7 +150,7 @@ Public Class J11_Activites
         Assert.Equal("Gypse 1/2", tableau.Rows(0).Cells("NomItem").Value)
         Dim lignes = Lire(fen, "SELECT a.NomItem, a.NoItem, c.TypeCout, c.CoutUnitaire FROM Activites a JOIN CoutsActivite c ON c.NoActivite = a.NoActivite ORDER BY c.NoLigne")
         Assert.Equal(2, lignes.Count)
-        Assert.Equal({"Gypse 1/2", "3.1.1", "Main d'oeuvre", 35.0}, lignes(1))
+        Assert.Equal({"Gypse 1/2", "1.1.1", "Main d'oeuvre", 35.0}, lignes(1))
     End Sub
 
     <Fact>
@@ -222,19 +217,19 @@ Public Class J11_Activites
                      ai.ItemsList.Rows(0).Activate()
                      Clic(ai.AjoutBarreItems)
                  End Sub)
-        Dim favori As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = fen.ListeItems.Groups("3").Items("3.1.1")
+        Dim favori As Infragistics.Win.UltraWinExplorerBar.UltraExplorerBarItem = fen.ListeItems.Groups("1").Items("1.1.1")
         Assert.Equal("Gypse 1/2", favori.Text)
         Executer(Sub() fen.ListeItems_ItemClick(fen.ListeItems, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(favori)))
         Dim activite As UltraGridRow = fen.fenetreProprietesPiece.TableauActivites.Rows.Cast(Of UltraGridRow).Single()
-        Assert.Equal({"3.1.1", "Gypse 1/2", "35"}, {CStr(activite.Cells("NoItem").Value), CStr(activite.Cells("NomItem").Value), CStr(activite.Cells("coutUniMD").Value)})
-        Assert.Equal(1, Lire(fen, "SELECT NoItem FROM BarreItems WHERE NoCategItem = 3").Count)
+        Assert.Equal({"1.1.1", "Gypse 1/2", "35"}, {CStr(activite.Cells("NoItem").Value), CStr(activite.Cells("NomItem").Value), CStr(activite.Cells("coutUniMD").Value)})
+        Assert.Equal(1, Lire(fen, "SELECT NoItem FROM BarreItems WHERE NoCategItem = 1").Count)
         ' Delete mode: a click takes the item off the bar instead.
         Executer(Sub()
                      fen.SupprimerItem_Click(Nothing, Nothing)
                      fen.ListeItems_ItemClick(fen.ListeItems, New Infragistics.Win.UltraWinExplorerBar.ItemEventArgs(favori))
                  End Sub)
         Assert.Equal(1, fen.fenetreProprietesPiece.TableauActivites.Rows.Count)
-        Assert.False(fen.ListeItems.Groups.Exists("3") AndAlso fen.ListeItems.Groups("3").Items.Exists("3.1.1"))
+        Assert.False(fen.ListeItems.Groups.Exists("1") AndAlso fen.ListeItems.Groups("1").Items.Exists("1.1.1"))
         Assert.Empty(Lire(fen, "SELECT NoItem FROM BarreItems"))
     End Sub
     <Fact>
@@ -295,7 +290,7 @@ Public Class J11_Activites
                      Clic(ai.ChoisirPorteFen)
                  End Sub)
         activite = pp.TableauActivites.Rows(0)
-        Assert.Equal({"3.1.2", "Plâtre", "12"}, {CStr(activite.Cells("NoItem").Value), CStr(activite.Cells("NomItem").Value), CStr(activite.Cells("coutUniMD").Value)})
+        Assert.Equal({"1.1.2", "Plâtre", "12"}, {CStr(activite.Cells("NoItem").Value), CStr(activite.Cells("NomItem").Value), CStr(activite.Cells("coutUniMD").Value)})
         Assert.Equal({"Plâtre"}, Lire(fen, "SELECT NomItem FROM Activites").Select(Function(l) CStr(l(0))))
         ' Deleted after the warning: the room and the working copy have none left.
         Executer(Sub() Clic(pp.SupprActivite), Sub(f) f.DialogResult = DialogResult.Yes)

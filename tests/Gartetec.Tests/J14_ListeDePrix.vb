@@ -38,10 +38,14 @@ Public Class J14_ListeDePrix
     Public Sub J15_l_editeur_de_la_liste_de_prix_ajoute_renomme_supprime_et_cherche()
         Dim fen As MainBase = Programme.Demarrer()
         Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        ' From the shipped category, through the editor's visible buttons.
         J11_Activites.CreerItem(fen, "Gypse 1/2", "35")
         J11_Activites.CreerItem(fen, "Plâtre", "12")
         J11_Activites.Executer(Sub()
-                                   ' The sub-category renamed in its list.
+                                   ' The category and the sub-category renamed in their lists.
+                                   J11_Activites.Clic(ai.ModifCategBouton)
+                                   ai.CategoriesList.EditingControl.Text = "Finition"
+                                   ai.CategoriesList.PerformAction(UltraGridAction.ExitEditMode)
                                    J11_Activites.Clic(ai.ModifSCatBouton)
                                    ai.SousCategList.EditingControl.Text = "Murs"
                                    ai.SousCategList.PerformAction(UltraGridAction.ExitEditMode)
@@ -50,12 +54,12 @@ Public Class J14_ListeDePrix
                                    ai.ItemsList.Rows(1).Selected = True
                                End Sub)
         J11_Activites.Executer(Sub() J11_Activites.Clic(ai.SupprItemBouton), Sub(f) f.DialogResult = DialogResult.Yes)
-        Assert.Equal({"3|1|Murs"}, Lire(Items(), "SELECT NoCategorie, NoSousCategorie, NomSousCategorie FROM SousCategories"))
-        Assert.Equal({"3.1.1|Gypse 1/2"}, Lire(Items(), "SELECT NoComplet, NomItem FROM Items"))
-        Assert.Equal({"3.1.1"}, Lire(Items(), "SELECT DISTINCT NoItem FROM CoutsItems"))
+        Assert.Equal({"1|Finition|1|Murs"}, Lire(Items(), "SELECT c.NoCategorie, c.NomCategorie, s.NoSousCategorie, s.NomSousCategorie FROM Categories c JOIN SousCategories s ON s.NoCategorie = c.NoCategorie"))
+        Assert.Equal({"1.1.1|Gypse 1/2"}, Lire(Items(), "SELECT NoComplet, NomItem FROM Items"))
+        Assert.Equal({"1.1.1"}, Lire(Items(), "SELECT DISTINCT NoItem FROM CoutsItems"))
         ' A new item takes the deleted one's number, and none of its costs.
         J11_Activites.Executer(Sub() J11_Activites.Clic(ai.AjoutItemBouton))
-        Assert.Equal({"3.1.1|Main d'oeuvre|35", "3.1.2|Main d'oeuvre|0"}, Lire(Items(), "SELECT NoItem, TypeCout, CoutUnitaire FROM CoutsItems WHERE NoLigne = 1 ORDER BY NoItem"))
+        Assert.Equal({"1.1.1|Main d'oeuvre|35", "1.1.2|Main d'oeuvre|0"}, Lire(Items(), "SELECT NoItem, TypeCout, CoutUnitaire FROM CoutsItems WHERE NoLigne = 1 ORDER BY NoItem"))
         ' The search keeps the lists to what holds the text.
         J11_Activites.Executer(Sub()
                                    ai.SearchTextBox.Focus()
@@ -64,6 +68,10 @@ Public Class J14_ListeDePrix
         Assert.Empty(ai.ItemsList.Rows.GetFilteredInNonGroupByRows())
         J11_Activites.Executer(Sub() ai.SearchTextBox.Text = "Gyp")
         Assert.Equal("Gypse 1/2", ai.ItemsList.Rows.GetFilteredInNonGroupByRows().Single().Cells("Nom").Value)
+        ' Cleared by its button, the search selects the first category and item again, which can be deleted.
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.UltraButton1))
+        J11_Activites.Executer(Sub() J11_Activites.Clic(ai.SupprItemBouton), Sub(f) f.DialogResult = DialogResult.Yes)
+        Assert.Equal({"1.1.2|Nouvel item"}, Lire(Items(), "SELECT NoComplet, NomItem FROM Items"))
     End Sub
     Private Const EnTeteCsv As String = "Categorie;NoCategorie;SousCategorie;Nom;Notes;MaterielUnites;MaterielCoutUnitaire;MainDOeuvreUnites;MainDOeuvreCoutUnitaire;MatMDUnites;MatMDCoutUnitaire;TempsRequis;TempsUnites;FournitQuantite;FournitType;PrixUnitaireReference;Code;CodeMarchand;DateModification;DescriptionImage1;Image1;DescriptionImage2;Image2"
 
@@ -315,7 +323,7 @@ Public Class J14_ListeDePrix
                                    ai.CategoriesList.Rows(1).Selected = True
                                    Glisser(ai.CategoriesList, ai.CategoriesList.Rows(1), ai.CategoriesList.Rows(0), True)
                                End Sub)
-        Assert.Equal({"4", "3"}, ai.CategoriesList.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Numero").Value)))
-        Assert.Equal({"4", "3"}, Lire(Items(), "SELECT NoCategorie FROM Categories ORDER BY Ordre"))
+        Assert.Equal({"4", "1"}, ai.CategoriesList.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("Numero").Value)))
+        Assert.Equal({"4", "1"}, Lire(Items(), "SELECT NoCategorie FROM Categories ORDER BY Ordre"))
     End Sub
 End Class

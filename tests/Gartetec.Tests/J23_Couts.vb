@@ -398,11 +398,11 @@ Public Class J23_Couts
     End Sub
 
     ''' <summary>
-    ''' The price list with the kitchen's category: one item, 50 $ of material a unit and 40 $ an hour
-    ''' of labour.
+    ''' The price list with the kitchen's category (the shipped one, renamed): one item, 50 $ of
+    ''' material a unit and 40 $ an hour of labour.
     ''' </summary>
     Private Sub ListeDePrix()
-        Sql("db/items.bdi", "INSERT INTO Categories VALUES (1, 'Armoires', 0); INSERT INTO Categories VALUES (2, 'Plomberie', 1); INSERT INTO SousCategories VALUES (1, 1, 'Cuisine', 0); INSERT INTO Items VALUES (1, 1, 1, '1.1.1', 'Armoire murale', '', '', '', 0, 0, NULL, 0, '', '', 0, ''); INSERT INTO CoutsItems VALUES ('1.1.1', 0, 'Installation', 'Matériel', 'Unité(s)', 50); INSERT INTO CoutsItems VALUES ('1.1.1', 1, 'Installation', 'Main d''oeuvre', 'Heures', 40)")
+        Sql("db/items.bdi", "UPDATE Categories SET NomCategorie = 'Armoires'; INSERT INTO Categories VALUES (2, 'Plomberie', 1); INSERT INTO SousCategories VALUES (1, 1, 'Cuisine', 0); INSERT INTO Items VALUES (1, 1, 1, '1.1.1', 'Armoire murale', '', '', '', 0, 0, NULL, 0, '', '', 0, ''); INSERT INTO CoutsItems VALUES ('1.1.1', 0, 'Installation', 'Matériel', 'Unité(s)', 50); INSERT INTO CoutsItems VALUES ('1.1.1', 1, 'Installation', 'Main d''oeuvre', 'Heures', 40)")
     End Sub
 
     ''' <summary>
