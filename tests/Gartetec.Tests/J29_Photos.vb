@@ -151,6 +151,7 @@ Public Class J29_Photos
         Dim fen As MainBase = AvecBatiments("Bloc A")
         Dim texte As String = Nothing
         Dim fermee As Boolean
+        Dim fond As Color
         Ui.Executer(Sub()
                         ' A level "Salon" in the building.
                         fen.ComboType.SelectedRow = fen.ComboType.Rows(1)
@@ -159,11 +160,18 @@ Public Class J29_Photos
                         fen.Pieces.ActiveNode = fen.Pieces.GetNodeByKey("2")
                         fen.DescriptionPhotos_Click(fen.DescriptionPhotos, EventArgs.Empty)
                     End Sub, Sub(f)
-                                 texte = CType(f, PancartePhotos).Texte.Text
+                                 Dim etiquette As Control = CType(f, PancartePhotos).Texte
+                                 texte = etiquette.Text
+                                 Using image As New Bitmap(etiquette.Width, etiquette.Height)
+                                     etiquette.DrawToBitmap(image, New Rectangle(Point.Empty, image.Size))
+                                     fond = image.GetPixel(1, 1)
+                                 End Using
                                  GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f, {New KeyEventArgs(Keys.Escape)})
                                  fermee = Not f.Visible
                              End Sub)
         Assert.Equal(" Bloc A " & vbCrLf & "/ SALON", texte)
+        ' White letters on the black of the label's appearance.
+        Assert.Equal(Color.Black.ToArgb(), fond.ToArgb())
         Assert.True(fermee)
     End Sub
 End Class

@@ -66,6 +66,25 @@ Namespace Infragistics.Win.Misc
             _appearance.ApplyImage(ImageList, Image)
         End Sub
 
+        ''' <summary>The appearance's colours, where it sets them, win over the control's: the label draws with its appearance.</summary>
+        Public Overrides Property BackColor As Color
+            Get
+                Return If(_appearance IsNot Nothing AndAlso _appearance.HasValue AndAlso Not Appearance.BackColor.IsEmpty, Appearance.BackColor, MyBase.BackColor)
+            End Get
+            Set(value As Color)
+                MyBase.BackColor = value
+            End Set
+        End Property
+
+        Public Overrides Property ForeColor As Color
+            Get
+                Return If(_appearance IsNot Nothing AndAlso _appearance.HasValue AndAlso Not Appearance.ForeColor.IsEmpty, Appearance.ForeColor, MyBase.ForeColor)
+            End Get
+            Set(value As Color)
+                MyBase.ForeColor = value
+            End Set
+        End Property
+
         ''' <summary>The back colour (the designer sets it under this name).</summary>
         Public Property BackColorInternal As Color
             Get
