@@ -53,4 +53,28 @@ Public Class B04_Categories
             Carnet.Quitter(fen)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub une_sous_categorie_supprimee_ne_rend_pas_ses_contacts_a_la_suivante()
+        Dim fen As Contacts = Carnet.Ouvrir()
+        Try
+            Dim cle As String = Carnet.AjouterSousCategorie(fen, "Fournisseurs", "Électriciens")
+            Carnet.AjouterContact(fen, Sub(c) c.NomFiche.Text = "Électro Laval")
+            Dim m As ModifierCateg = Carnet.Structure(fen)
+            Ui.Executer(Sub()
+                            fen.Arbre.ActiveNode = fen.Arbre.GetNodeByKey(cle)
+                            m.SupprimerBouton.PerformClick()
+                        End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+            ' The next sub-category of the category takes a number of its own: the contact left below the deleted one stays out.
+            Ui.Executer(Sub()
+                            m.NomAjoutText.Text = "Plombiers"
+                            m.AjouterBouton.PerformClick()
+                        End Sub)
+            Carnet.Choisir(fen, fen.Arbre.ActiveNode.Key)
+            Assert.Equal("Plombiers", fen.Arbre.ActiveNode.Text)
+            Assert.Equal(0, fen.TableauPersonnes.Rows.Count)
+        Finally
+            Carnet.Quitter(fen)
+        End Try
+    End Sub
 End Class
