@@ -87,17 +87,13 @@ Public Class J20_Outils
         Dim fen As MainBase = J08_Arbre.Arbre()
         Dim cuisine = J08_Arbre.Noeud(fen, "Cuisine"), salon = J08_Arbre.Noeud(fen, "Salon")
         Dim p = fen.fenetreProprietesPiece
-        Dim compte = Function() CInt(fen.FiltreData.Rows.Cast(Of Infragistics.Win.UltraWinDataSource.UltraDataRow).First(Function(r) r.GetCellValue("Nom") = "Plomberie").GetCellValue("Nombre"))
+        Dim compte = Function() CInt(fen.FiltreData.Rows.Cast(Of Infragistics.Win.UltraWinDataSource.UltraDataRow).First(Function(r) r.GetCellValue("Nom") = "Nouvelle catégorie").GetCellValue("Nombre"))
         Dim filtrer = Sub(rangee As Integer)
                           fen.FiltreCombo.Rows(rangee).Activate()
                           fen.FiltreCombo_AfterCloseUp(fen.FiltreCombo, EventArgs.Empty)
                       End Sub
         Dim comptes As New List(Of Integer), visibles As Integer, gras As New List(Of Infragistics.Win.DefaultableBoolean), hautArbre As Integer, hautArbreNeuf As Integer
         Ui.Executer(Sub()
-                        ' A price list with one category, listed in the filter as the program's start lists them.
-                        Programme.Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "INSERT INTO Categories VALUES (3, 'Plomberie', 1)")
-                        fen.facade.getCategories(p.DataCategories)
-                        fen.FiltreData.Rows.Add(p.DataCategories.Rows(0).GetCellValue("Nom"), p.DataCategories.Rows(0).GetCellValue("Numero"), Nothing)
                         fen.Pieces.ActiveNode = cuisine
                         filtrer(1)
                         J18_InfosProjet.Geste(p.AjoutActiviteVierge, "OnClick", EventArgs.Empty)
