@@ -263,10 +263,10 @@ Partial Public Class MainBase
                 Aide_Click(Aide, EventArgs.Empty)
 
             Case "Support technique..."
-                System.Diagnostics.Process.Start("http://www.estimation.example/rejoindre.aspx")
+                Util.ouvrirLien("http://www.estimation.example/rejoindre.aspx")
 
             Case "demoEnLigne"
-                System.Diagnostics.Process.Start("http://www.estimation.example/logiciel-estimation-demo.aspx")
+                Util.ouvrirLien("http://www.estimation.example/logiciel-estimation-demo.aspx")
 
             Case "Resume"
                 dumpHD()

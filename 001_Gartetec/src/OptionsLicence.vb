@@ -91,11 +91,11 @@ Public Class OptionsLicence
     End Sub
 
     Private Sub video_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles video.LinkClicked
-        System.Diagnostics.Process.Start("http://www.editeur.example/demo.aspx")
+        Util.ouvrirLien("http://www.editeur.example/demo.aspx")
     End Sub
 
     Private Sub buyButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buyButton.Click
-        System.Diagnostics.Process.Start("http://www.editeur.example/acheter.aspx")
+        Util.ouvrirLien("http://www.editeur.example/acheter.aspx")
         UltraTabControl1.Tabs(1).Selected = True
     End Sub
 
@@ -104,11 +104,11 @@ Public Class OptionsLicence
     End Sub
 
     Private Sub buy2button_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles buy2button.LinkClicked
-        System.Diagnostics.Process.Start("http://www.editeur.example/acheter.aspx")
+        Util.ouvrirLien("http://www.editeur.example/acheter.aspx")
     End Sub
 
     Private Sub forgetPassLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles forgetPassLink.LinkClicked
-        System.Diagnostics.Process.Start("http://www.editeur.example/")
+        Util.ouvrirLien("http://www.editeur.example/")
     End Sub
 
     Private Sub loginButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles loginButton.Click
@@ -156,7 +156,7 @@ Public Class OptionsLicence
     End Sub
 
     Private Sub rejoindre_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles rejoindre.LinkClicked
-        System.Diagnostics.Process.Start("http://www.editeur.example/rejoindre.aspx")
+        Util.ouvrirLien("http://www.editeur.example/rejoindre.aspx")
     End Sub
 
     Private Sub DownloadDemoLicense_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DownloadDemoLicense.Click

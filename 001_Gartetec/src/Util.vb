@@ -35,4 +35,11 @@ Public Class Util
         Return BitConverter.ToString(arrayByte)
     End Function
 
+    ''' <summary>
+    ''' Opens a web address in the browser. Off Windows Mono's Process.Start refuses a URL: xdg-open takes it.
+    ''' </summary>
+    Public Shared Sub ouvrirLien(ByVal url As String)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then System.Diagnostics.Process.Start(url) Else System.Diagnostics.Process.Start("xdg-open", url)
+    End Sub
+
 End Class

@@ -495,7 +495,9 @@ Public Class Contacts
     End Sub
 
     Private Sub Colonne1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkClickedEventArgs) Handles Colonne1.LinkClicked
-
+        Dim ie As New SHDocVw.InternetExplorer
+        ie.Visible = True
+        ie.Navigate(e.LinkText, Nothing, Nothing, Nothing, Nothing)
     End Sub
 
     Private Sub UltraToolbarsManager1_ToolClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinToolbars.ToolClickEventArgs) Handles UltraToolbarsManager1.ToolClick

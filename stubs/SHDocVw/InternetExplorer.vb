@@ -11,7 +11,8 @@ Namespace SHDocVw
         ''' <summary>Opens <paramref name="URL"/>; the other arguments of the browser's own call are not used.</summary>
         Public Sub Navigate(URL As String, Optional Flags As Object = Nothing, Optional TargetFrameName As Object = Nothing,
                             Optional PostData As Object = Nothing, Optional Headers As Object = Nothing)
-            Process.Start(New ProcessStartInfo(URL) With {.UseShellExecute = True})?.Dispose()
+            ' Off Windows Mono's shell start refuses a URL: xdg-open opens it.
+            Process.Start(If(Environment.OSVersion.Platform = PlatformID.Win32NT, New ProcessStartInfo(URL) With {.UseShellExecute = True}, New ProcessStartInfo("xdg-open", URL)))?.Dispose()
         End Sub
     End Class
 

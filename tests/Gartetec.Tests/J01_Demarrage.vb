@@ -51,17 +51,18 @@ Public Class J01_Demarrage
     End Sub
 
     <Fact>
-    Public Sub J03_une_connexion_sans_nom_est_refusee_puis_le_serveur_refuse_le_compte()
-        Demarrer(Sub(f) f.DialogResult = DialogResult.Cancel,
-                 Sub(f)
-                     Dim o As OptionsLicence = CType(f, OptionsLicence)
-                     o.UltraTabControl1.Tabs(1).Selected = True
-                     o.loginButton.PerformClick()
-                     o.username.Text = "marie"
-                     o.password.Text = "secret"
-                     o.loginButton.PerformClick()
-                     o.DialogResult = DialogResult.Cancel
-                 End Sub)
+    Public Sub J03_acheter_ouvre_la_page_d_achat_puis_une_connexion_sans_nom_est_refusee_puis_le_serveur_refuse_le_compte()
+        Dim lien As String = Navigateur.LienOuvert(Sub() Demarrer(Sub(f) f.DialogResult = DialogResult.Cancel,
+                                                                  Sub(f)
+                                                                      Dim o As OptionsLicence = CType(f, OptionsLicence)
+                                                                      o.buyButton.PerformClick()
+                                                                      o.loginButton.PerformClick()
+                                                                      o.username.Text = "marie"
+                                                                      o.password.Text = "secret"
+                                                                      o.loginButton.PerformClick()
+                                                                      o.DialogResult = DialogResult.Cancel
+                                                                  End Sub))
+        Assert.Equal("http://www.editeur.example/acheter.aspx", lien)
         Assert.Contains(": Vous devez entrer votre nom d'usager et mot de passe", Ui.Vus)
         Assert.Contains(Ui.Vus, Function(v) v.StartsWith(": Erreur : le serveur de licence refuse la demande."))
     End Sub
