@@ -211,7 +211,7 @@ Public Class Contacts
     Private Sub TableauPersonnes_AfterSelectChange(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinGrid.AfterSelectChangeEventArgs) Handles TableauPersonnes.AfterSelectChange
         If TableauPersonnes.Selected.Rows.Count = 1 Then
 
-            ' The template is reloaded for each selection so every tag is present again. Each Find
+            ' The template is reloaded for each selection so every tag is present again. Each Trouver
             ' selects a tag so the next SelectedText replaces it.
             Colonne1.LoadFile(VarGlob.currentDirectory & "\db\contact.rtf")
 
@@ -220,14 +220,14 @@ Public Class Contacts
 
             'NOM DE LA FICHE
             If Convert.ToString(c.Cells("NomFiche").Value) = "" Then
-                Colonne1.Find("<NomFiche>")
+                Trouver("<NomFiche>")
                 If (Convert.ToString(c.Cells("PrenomPersonne").Value) & " " & Convert.ToString(c.Cells("NomPersonne").Value)) <> "" Then
                     Colonne1.SelectedText = Convert.ToString(c.Cells("PrenomPersonne").Value) & " " & Convert.ToString(c.Cells("NomPersonne").Value)
                 Else
                     Colonne1.SelectedText = " "
                 End If
             Else
-                Colonne1.Find("<NomFiche>")
+                Trouver("<NomFiche>")
                 Colonne1.SelectedText = Convert.ToString(c.Cells("NomFiche").Value)
             End If
 
@@ -236,20 +236,20 @@ Public Class Contacts
             If Convert.ToString(c.Cells("NomCompagnie").Value) = "" Then
                 ' With no company the label and tag are found together, so the whole "Compagnie:"
                 ' entry becomes a space.
-                Colonne1.Find("Compagnie: <NomCompagnie>")
+                Trouver("Compagnie: <NomCompagnie>")
                 Colonne1.SelectedText = " "
             Else
-                Colonne1.Find("<NomCompagnie>")
+                Trouver("<NomCompagnie>")
                 Colonne1.SelectedText = Convert.ToString(c.Cells("NomCompagnie").Value)
             End If
 
 
             'CONTACT
             If Convert.ToString(c.Cells("PrenomPersonne").Value) = "" And Convert.ToString(c.Cells("NomPersonne").Value) = "" Then
-                Colonne1.Find("Contact: <NomPersonne>")
+                Trouver("Contact: <NomPersonne>")
                 Colonne1.SelectedText = " "
             Else
-                Colonne1.Find("<NomPersonne>")
+                Trouver("<NomPersonne>")
                 Colonne1.SelectedText = Convert.ToString(c.Cells("PrenomPersonne").Value) & " " & Convert.ToString(c.Cells("NomPersonne").Value)
 
             End If
@@ -264,11 +264,11 @@ Public Class Contacts
             Dim tabAdresse() As String = {Nothing, "<Adresse1>", "<Adresse2>", "<Adresse3>", "<Adresse4>", "<www>", Nothing}
 
             '<Adresse1> No Rue
-            Colonne1.Find(tabAdresse(i))
+            Trouver(tabAdresse(i))
             If Convert.ToString(c.Cells("NoRue").Value) <> "" Then
                 Colonne1.SelectedText = Convert.ToString(c.Cells("NoRue").Value)
                 i += 1
-                Colonne1.Find(tabAdresse(i))
+                Trouver(tabAdresse(i))
             End If
             '<Adresse2> Ville (Province)
             If Convert.ToString(c.Cells("Ville").Value) <> "" Or Convert.ToString(c.Cells("Province").Value) <> "Québec" Then
@@ -279,21 +279,21 @@ Public Class Contacts
 
                 Colonne1.SelectedText = Convert.ToString(c.Cells("Ville").Value) & province
                 i += 1
-                Colonne1.Find(tabAdresse(i))
+                Trouver(tabAdresse(i))
             End If
 
             '<Adresse3> Code postal
             If Convert.ToString(c.Cells("CodePostal").Value) <> "" Then
                 Colonne1.SelectedText = Convert.ToString(c.Cells("CodePostal").Value)
                 i += 1
-                Colonne1.Find(tabAdresse(i))
+                Trouver(tabAdresse(i))
             End If
 
             '<Adresse4> Pays
             If Convert.ToString(c.Cells("Pays").Value) <> "" Then
                 Colonne1.SelectedText = Convert.ToString(c.Cells("Pays").Value)
                 i += 1
-                Colonne1.Find(tabAdresse(i))
+                Trouver(tabAdresse(i))
             End If
 
             '<www> web
@@ -304,7 +304,7 @@ Public Class Contacts
 
             'Effacement des adresses restantes
             While i <= 5
-                Colonne1.Find(tabAdresse(i))
+                Trouver(tabAdresse(i))
                 Colonne1.SelectedText = " "
                 i += 1
             End While
@@ -315,7 +315,7 @@ Public Class Contacts
             Dim tabInfos() As String = {Nothing, "<Infos1>", "<Infos2>", "<Infos3>", "<Infos4>", "<Infos5>", "<Infos6>"}
 
             'INFO1 TelTravail
-            Colonne1.Find(tabInfos(i))
+            Trouver(tabInfos(i))
             If c.Cells("TelTravail").Value <> "" Then
                 Colonne1.SelectedText = "Tel. travail: " + c.Cells("TelTravail").Value
                 If Convert.ToString(c.Cells("PosteTravail").Value) <> "" Then
@@ -324,7 +324,7 @@ Public Class Contacts
                     Colonne1.SelectedText = Colonne1.SelectedText + " ext. " + Convert.ToString(c.Cells("PosteTravail").Value)
                 End If
                 i += 1
-                Colonne1.Find(tabInfos(i))
+                Trouver(tabInfos(i))
             End If
 
             'INFO2 TelTravail2
@@ -334,21 +334,21 @@ Public Class Contacts
                     Colonne1.SelectedText = Colonne1.SelectedText + " ext. " + Convert.ToString(c.Cells("PosteTravail2").Value)
                 End If
                 i += 1
-                Colonne1.Find(tabInfos(i))
+                Trouver(tabInfos(i))
             End If
 
             'INFO3 TelMaison
             If c.Cells("TelMaison").Value <> "" Then
                 Colonne1.SelectedText = "Tel. maison: " + c.Cells("TelMaison").Value
                 i += 1
-                Colonne1.Find(tabInfos(i))
+                Trouver(tabInfos(i))
             End If
 
             'INFO4 Cell
             If c.Cells("Cell").Value <> "" Then
                 Colonne1.SelectedText = "Cellulaire: " + c.Cells("Cell").Value
                 i += 1
-                Colonne1.Find(tabInfos(i))
+                Trouver(tabInfos(i))
             End If
 
 
@@ -356,7 +356,7 @@ Public Class Contacts
             If c.Cells("Fax").Value <> "" Then
                 Colonne1.SelectedText = "Fax: " + c.Cells("Fax").Value
                 i += 1
-                Colonne1.Find(tabInfos(i))
+                Trouver(tabInfos(i))
             End If
 
             'INFO6 Courriel
@@ -366,15 +366,15 @@ Public Class Contacts
             End If
 
             While i <= 6
-                Colonne1.Find(tabInfos(i))
+                Trouver(tabInfos(i))
                 Colonne1.SelectedText = " "
                 i += 1
             End While
 
             'NOTES
-            Colonne1.Find("<Notes>")
+            Trouver("<Notes>")
             Colonne1.SelectedText = " " + Convert.ToString(c.Cells("Notes").Value)
-            Colonne1.Find("<NotesTitre>")
+            Trouver("<NotesTitre>")
             ' The "Notes" title is shown only when there are notes.
             If c.Cells("Notes").Value = "" Then
                 Colonne1.SelectedText = " "
@@ -397,6 +397,15 @@ Public Class Contacts
             ImprimerBouton.Visible = False
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Colonne1.Find that also selects what it finds, as Find does on Windows (Mono's Find only
+    ''' gives the position). When nothing is found the selection stays where it was.
+    ''' </summary>
+    Private Sub Trouver(ByVal texte As String)
+        Dim debut As Integer = Colonne1.Find(texte)
+        If debut >= 0 Then Colonne1.Select(debut, texte.Length)
     End Sub
 
     Private Sub Arbre_AfterSelect(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinTree.SelectEventArgs) Handles Arbre.AfterSelect

@@ -41,6 +41,7 @@ Public Class J18_InfosProjet
     <Fact>
     Public Sub J18_les_infos_du_projet_et_les_contacts_choisis_sont_enregistres_et_relus()
         Dim fen As MainBase = Programme.Demarrer()
+        Dim carte As String = Nothing
         CarnetAvecContacts()
         Programme.Cliquer(fen, "InfoProjet",
                           Sub(f)
@@ -63,8 +64,11 @@ Public Class J18_InfosProjet
                               c.Arbre.GetNodeByKey("1.7").Selected = True
                               c.TableauPersonnes.Rows(0).Selected = False
                               c.TableauPersonnes.Rows(1).Selected = True
+                              carte = c.Colonne1.Text
                               Geste(c.TableauPersonnes, "OnDoubleClick", EventArgs.Empty)
                           End Sub)
+        Assert.Equal({"Plomberie Roy", "Compagnie: Roy inc.", "Contact: Luc Roy", "", "8 rue Roy" & vbTab & "Tel. travail: 418-555-0100 ext. 12", "Québec (Québec)" & vbTab & "Courriel: luc@roy.example", "G1A 1A1" & vbTab & " ", "Canada" & vbTab & " "}, carte.Split(CChar(vbLf)).Take(8))
+        Assert.DoesNotContain("<", carte)
         Assert.Equal("P-42", Sql("projet.db", "SELECT NoProjet FROM InfosGenerales"))
         Assert.Equal("Plomberie Roy", Sql("projet.db", "SELECT Contact FROM InfosGenerales"))
         Assert.Equal("418-555-0100 ext. 12", Sql("projet.db", "SELECT TelBureau FROM InfosGenerales"))
