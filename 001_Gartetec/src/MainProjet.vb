@@ -119,9 +119,11 @@ Partial Public Class MainProjet
         ' Ne pas ouvrir l'application plus d'une fois
         Dim runningProcess As Process = Process.GetCurrentProcess
 
-        ' Matches any process with the same name, not only this executable.
-        If Process.GetProcessesByName(runningProcess.ProcessName).Length > 1 Then
-            AppActivate(Array.Find(Process.GetProcessesByName(runningProcess.ProcessName), Function(p) p.Id <> runningProcess.Id).Id)
+        ' Matches any process with the same name, not only this executable. Off Windows another managed
+        ' program shows under Mono's name, so the processes that Mono runs on Gartetec.exe are taken.
+        Dim copies As Process() = If(Environment.OSVersion.Platform = PlatformID.Win32NT, Process.GetProcessesByName(runningProcess.ProcessName), Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Split(ChrW(0)).ElementAtOrDefault(1) Like "*Gartetec.exe").ToArray())
+        If copies.Length > 1 Then
+            AppActivate(Array.Find(copies, Function(p) p.Id <> runningProcess.Id).Id)
             ' Environment.Exit ends the process without raising Closing, so neither prefs.xml nor
             ' statelastexec is written by this instance.
             Environment.Exit(-2)

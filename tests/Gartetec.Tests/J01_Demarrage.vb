@@ -32,6 +32,27 @@ Public Class J01_Demarrage
     End Sub
 
     <Fact>
+    Public Sub J01_un_second_demarrage_pendant_que_le_programme_tourne_se_termine_par_moins_2()
+        Programme.NouvelUtilisateur()
+        Directory.Delete(VarGlob.currentDirectory, True)
+        Dim info As New ProcessStartInfo("mono", """" & Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Gartetec.exe") & """") With {.UseShellExecute = False}
+        info.EnvironmentVariables("MONO_IOMAP") = "all"
+        Dim premier As Process = Process.Start(info), second As Process = Nothing
+        Try
+            ' The first lays the user's data once past its own single-instance check; then it waits in the licence dialog.
+            Assert.True(Threading.SpinWait.SpinUntil(Function() Directory.Exists(VarGlob.currentDirectory), 60000))
+            second = Process.Start(info)
+            Assert.True(second.WaitForExit(60000))
+            ' Environment.Exit(-2): the system keeps the code's low byte.
+            Assert.Equal(-2 And 255, second.ExitCode)
+        Finally
+            For Each p As Process In {premier, second}.Where(Function(x) x IsNot Nothing AndAlso Not x.HasExited)
+                p.Kill()
+            Next
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub J02_une_demande_d_essai_sans_arobase_est_signalee_puis_le_serveur_refuse()
         Dim rougeSansArobase As Boolean
         Dim reponse As String = Nothing
