@@ -76,12 +76,15 @@ Public Class J01_Demarrage
         Dim lien As String = Navigateur.LienOuvert(Sub() Demarrer(Sub(f) f.DialogResult = DialogResult.Cancel,
                                                                   Sub(f)
                                                                       Dim o As OptionsLicence = CType(f, OptionsLicence)
-                                                                      o.buyButton.PerformClick()
-                                                                      o.loginButton.PerformClick()
-                                                                      o.username.Text = "marie"
-                                                                      o.password.Text = "secret"
-                                                                      o.loginButton.PerformClick()
-                                                                      o.DialogResult = DialogResult.Cancel
+                                                                      Try
+                                                                          o.buyButton.PerformClick()
+                                                                          o.loginButton.PerformClick()
+                                                                          o.username.Text = "marie"
+                                                                          o.password.Text = "secret"
+                                                                          o.loginButton.PerformClick()
+                                                                      Finally
+                                                                          o.DialogResult = DialogResult.Cancel
+                                                                      End Try
                                                                   End Sub))
         Assert.Equal("http://www.editeur.example/acheter.aspx", lien)
         Assert.Contains(": Vous devez entrer votre nom d'usager et mot de passe", Ui.Vus)
