@@ -33,6 +33,9 @@ Public Class Rapport
     Private centreX As Integer
     Private noPage As Integer
     Private viewerform As Form1
+    Private tables() As String = {"PiecesEtNiveaux", "Activites", "CoutsActivite", "InfosGenerales", "AutresProprietes"}
+    Private typeLogo As String = "entete"
+    Private baseDonnees As String = VarGlob.currentDirectory & "\db\projet.db"
 
 
     ''' <summary>
@@ -107,15 +110,27 @@ Public Class Rapport
 
 
     ''' <summary>
-    ''' Builds the report of typeRapport from the tables it reads, binds the layout's logo, then
-    ''' writes it to directExportFilename as PDF (direct export) or shows it in the viewer window.
+    ''' Chooses the report of typeRapport, binds the layout's logo, then fills it and writes it to
+    ''' directExportFilename as PDF (direct export) or shows it in the viewer window.
     ''' Nothing is shown when the layout cannot be loaded: ajusteMiseEnPage has said why.
     ''' </summary>
     Public Sub afficherRapport()
+        Dim rapport As ReportDocument = choisirRapport()
+        If rapport Is Nothing Then Exit Sub
+
+        If Not ajusteMiseEnPage(rapport, typeLogo) Then
+            Exit Sub
+        End If
+
+        remplirEtAfficher(rapport)
+    End Sub
+
+    ''' <summary>
+    ''' The report of typeRapport, with the tables it reads, its logo type and its data file;
+    ''' Nothing for a key it does not know.
+    ''' </summary>
+    Public Function choisirRapport() As ReportDocument
         Dim rapport As ReportDocument
-        Dim tables() As String = {"PiecesEtNiveaux", "Activites", "CoutsActivite", "InfosGenerales", "AutresProprietes"}
-        Dim typeLogo As String = "entete"
-        Dim baseDonnees As String = VarGlob.currentDirectory & "\db\projet.db"
 
         Select Case typeRapport
             Case "EvalCouts", "EvalCoutsSansQt", "EvalCoutsSousTotal"
@@ -145,6 +160,22 @@ Public Class Rapport
             Case "Resume", "ResumeSansDetails", "ResumeContrat"
                 rptResume = New ReportClass With {.ResourceName = typeRapport & ".rpt"}
                 rapport = rptResume
+                ' One Resume row: the project's sums, taken as updateStatusBar takes them, and its rates.
+                Dim noeud As Node
+                Dim coutTotal As New Cout
+                For i As Integer = 0 To fenetrePrin.Pieces.Nodes.Count - 1
+                    noeud = fenetrePrin.Pieces.Nodes(i).Tag
+                    coutTotal += noeud.CoutNoeud + noeud.CoutEnfants
+                Next
+                Dim pourcentTPS, pourcentTVQ, pourcentTaxes, pourcentSignature, pourcentMiTravaux As Double
+                Dim ancienneMethode As Boolean
+                Dim numeroTPS As String = "", numeroTVQ As String = ""
+                fenetrePrin.facade.getTaxes(pourcentTPS, pourcentTVQ, pourcentTaxes, ancienneMethode, numeroTPS, numeroTVQ)
+                fenetrePrin.facade.getVersements(pourcentSignature, pourcentMiTravaux)
+                Dim donneesResume As New DatasetResume
+                donneesResume._Resume.AddResumeRow(coutTotal.Mat, coutTotal.MD, coutTotal.Div, coutTotal.Total, fenetrePrin.pourcentAdmin, fenetrePrin.pourcentProfit, pourcentTPS, pourcentTVQ,
+                                                   ancienneMethode, fenetrePrin.pourcentDepr, fenetrePrin.pourcentFrais, numeroTPS, numeroTVQ, pourcentSignature, pourcentMiTravaux)
+                rapport.SetDataSource(donneesResume._Resume)
             Case "RapportNotes"
                 rptNotes = New RptNotes
                 rapport = rptNotes
@@ -182,13 +213,16 @@ Public Class Rapport
                 rapport.SetDataSource(texte)
             Case Else
                 VarGlob.pb.Hide()
-                Exit Sub
+                Return Nothing
         End Select
+        Return rapport
+    End Function
 
-        If Not ajusteMiseEnPage(rapport, typeLogo) Then
-            Exit Sub
-        End If
-
+    ''' <summary>
+    ''' What follows the layout check: fills the report's tables from the data file, then writes it
+    ''' to directExportFilename as PDF (direct export) or shows it in the viewer window.
+    ''' </summary>
+    Public Sub remplirEtAfficher(ByVal rapport As ReportDocument)
         Dim donnees As New DataSet
         Dim connexion As New SqliteConnection("URI=file:" & baseDonnees & ",version=3")
         connexion.Open()

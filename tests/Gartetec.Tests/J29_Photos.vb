@@ -27,7 +27,7 @@ Public Class J29_Photos
     ''' <summary>
     ''' An answer to a file dialog: types the paths in its file name box and clicks Open.
     ''' </summary>
-    Private Function Choisir(ByVal ParamArray chemins() As String) As Action(Of Form)
+    Friend Shared Function Choisir(ByVal ParamArray chemins() As String) As Action(Of Form)
         Return Sub(f)
                    Dim proprio As FileDialog = f.GetType().GetField("owner", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)
                    Dim champ = Function(n As String) GetType(FileDialog).GetField(n, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(proprio)
@@ -46,7 +46,7 @@ Public Class J29_Photos
     ''' <summary>
     ''' A photo of the given size as a JPEG file in the user's folder.
     ''' </summary>
-    Private Function Photo(ByVal nom As String, ByVal l As Integer, ByVal h As Integer) As String
+    Friend Shared Function Photo(ByVal nom As String, ByVal l As Integer, ByVal h As Integer) As String
         Dim chemin As String = Path.Combine(Programme.Racine, nom)
         Using b As New Bitmap(l, h)
             b.Save(chemin, Imaging.ImageFormat.Jpeg)
