@@ -59,10 +59,11 @@ Public Class Rapport
     End Sub
 
     ''' <summary>
-    ''' Opens the file with whatever program the shell associates with its extension.
+    ''' Opens the file with whatever program the shell associates with its extension (off Windows,
+    ''' where Mono's shell start would run the file itself, through xdg-open).
     ''' </summary>
     Public Shared Sub viewPDF(ByVal filename As String)
-        Process.Start(filename)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Process.Start(filename) Else Process.Start("xdg-open", """" & filename & """")
     End Sub
 
     Private Shared Function GetAcroreadPath() As String

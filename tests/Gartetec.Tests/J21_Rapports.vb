@@ -116,7 +116,6 @@ Public Class J21_Rapports
         Programme.Cliquer(fen, "combiner", Sub(f)
                                                Dim c As CombinerRapports = CType(f, CombinerRapports)
                                                c.Generer.PerformClick()
-                                               fen.dumpHD()
                                                For Each cle As String In {"EvalCouts", "Page couverture"}
                                                    c.AvailableRapportsList.Rows.Cast(Of UltraGridRow).First(Function(r) r.Cells(1).Value = cle).Selected = True
                                                    c.ChooseRapport.PerformClick()
