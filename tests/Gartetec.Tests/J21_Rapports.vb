@@ -48,7 +48,7 @@ Public Class J21_Rapports
     ''' The report code past the layout check, made and called as facade.afficherRapport and afficherRapport do: the
     ''' chosen report filled and exported to pdf, or shown in Form1, whose title and text it gives (and closes it).
     ''' </summary>
-    Friend Shared Function Rapporter(ByVal fen As MainBase, ByVal cle As String, Optional ByVal pdf As String = "", Optional ByVal rtf As String = "") As String
+    Private Shared Function Rapporter(ByVal fen As MainBase, ByVal cle As String, Optional ByVal pdf As String = "", Optional ByVal rtf As String = "") As String
         Dim vu As String = Nothing
         Ui.Executer(Sub()
                         Dim r As New Rapport(cle, VarGlob.currentDirectory & "\db\projet.db", pdf <> "", pdf, rtf) With {.fenetrePrin = fen}
