@@ -153,8 +153,12 @@ Public Class MainFCalcul
         If CType(Pieces.ActiveNode, UltraTreeNode) Is Nothing Then
             Pieces.ActiveNode = Pieces.Nodes(0)
         End If
-        ' Only the active sheet's variables and activities are written here.
+        ' Only the active sheet's variables, activities and schema images are written here; the
+        ' images go to the file, as when leaving the sheet, since the next showing reloads them.
         facade.setVariables(CType(Pieces.ActiveNode, UltraTreeNode).Tag.Variables, fenetreProprietesPiece.TableauVariables)
+        If fenetreProprietesPiece.imageModifiee Then
+            facade.modifierImagesW(Pieces.ActiveNode.Key, fenetreProprietesPiece.PhotoPB1.Image, fenetreProprietesPiece.PhotoPB2.Image, fenetreProprietesPiece.PhotoPB3.Image, fenetreProprietesPiece.PhotoCheck1.Checked, fenetreProprietesPiece.PhotoCheck2.Checked, fenetreProprietesPiece.PhotoCheck3.Checked)
+        End If
 
         facade.setListeActivites(CType(CType(Pieces.ActiveNode, UltraTreeNode).Tag, Node).Activites, fenetreProprietesPiece.TableauActivites)
 
@@ -231,6 +235,12 @@ Public Class MainFCalcul
             fenetreAjoutItem.Accept.Text = "Ajouter dans la feuille courante"
             Me.Pieces_AfterActivate(Nothing, New NodeEventArgs(Pieces.ActiveNode))
         End If
+        ' Mono's ShowDialog disables every form it has met, hidden ones too (this one once shown, its
+        ' MDI child, the windows it opens over itself), and enables them again only on FormClosed,
+        ' which the cancelled close never raises. Windows disables only the other visible windows.
+        For Each f As Form In Application.OpenForms
+            If Not Me.Visible OrElse Not f.Visible OrElse f Is Me OrElse f.MdiParent Is Me Then f.Enabled = True
+        Next
     End Sub
 
 

@@ -1,6 +1,7 @@
 Imports Gartetec
 Imports Infragistics.Win.UltraWinGrid
 Imports Infragistics.Win.UltraWinTree
+Imports Infragistics.Win.UltraWinExplorerBar
 Imports Mono.Data.SqliteClient
 
 ''' <summary>
@@ -107,20 +108,25 @@ Public Class J14_ListeDePrix
         Assert.Equal({"Gypse 1/2"}, Lire(Path.Combine(VarGlob.currentDirectory, "db", "items.bdi"), "SELECT NomItem FROM Items"))
     End Sub
     ''' <summary>
-    ''' The calculation-sheet window as MainProjet's load handler joins it (fenetreWiz). Its
-    ''' vraieFenetrePrin is typed MainProjet, whose handle creation is the licence check: here it is
-    ''' a MainProjet never shown, that only lends the price-list window.
+    ''' The calculation-sheet window opened from the room's button, as the user opens it (a modal
+    ''' window): etapes run in it, the dialogs they open take the answers. Returns whether the window
+    ''' was left open; it is then hidden, so that the test goes on.
     ''' </summary>
-    Private Function FeuilleDeCalcul(ByVal fen As MainBase) As MainFCalcul
-        Dim wiz As MainFCalcul = Nothing
-        J11_Activites.Executer(Sub()
-                                   wiz = New MainFCalcul()
-                                   wiz.vraieFenetrePrin = New MainProjet() With {.fenetreAjoutItem = fen.fenetreAjoutItem}
-                                   wiz.vraieFenetreProprietesPiece = fen.fenetreProprietesPiece
-                                   fen.fenetreWiz = wiz
-                                   wiz.Show()
-                               End Sub)
-        Return wiz
+    Private Function DansLaFeuille(ByVal fen As MainBase, ByVal etapes As Action, ByVal ParamArray reponses() As Action(Of Form)) As Boolean
+        Dim ouverte As Boolean
+        Dim erreur As Exception = Nothing
+        J11_Activites.Executer(Sub() J11_Activites.Clic(fen.fenetreProprietesPiece.FcalculBouton),
+                               {CType(Sub(f As Form)
+                                    Try
+                                        etapes()
+                                    Catch ex As Exception
+                                        erreur = ex
+                                    End Try
+                                    ouverte = f.Visible
+                                    f.Hide()
+                                End Sub, Action(Of Form))}.Concat(reponses).ToArray())
+        If erreur IsNot Nothing Then Throw New Exception(erreur.ToString())
+        Return ouverte
     End Function
 
     ''' <summary>
@@ -138,36 +144,86 @@ Public Class J14_ListeDePrix
     End Sub
 
     <Fact>
-    Public Sub J14_une_feuille_de_calcul_avec_variable_et_formule_s_enregistre_dans_fcalcul()
+    Public Sub J14_une_feuille_de_calcul_va_dans_la_piece_et_dans_la_barre_du_projet()
         Dim piece As UltraTreeNode = Nothing
         Dim fen As MainBase = J11_Activites.AvecPiece(piece)
         J11_Activites.CreerItem(fen, "Plinthe", "3")
-        Dim wiz As MainFCalcul = FeuilleDeCalcul(fen)
+        J11_Activites.CreerItem(fen, "Peinture", "2")
+        Dim wiz As MainFCalcul = fen.fenetreWiz
         Dim pf As ProprietesBase = wiz.fenetreProprietesPiece
-        ' A new sheet, with a variable and an activity whose formula uses it.
-        J11_Activites.Executer(Sub()
-                                   J11_Activites.Clic(wiz.AjoutDivision)
-                                   SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
-                                   J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
-                               End Sub)
-        Assert.Equal("Nouvelle feuille", wiz.Pieces.ActiveNode.Text)
-        Assert.Equal("Feuilles Usager", wiz.Pieces.ActiveNode.Parent.Text)
-        J11_Activites.Accepter(fen, "Plinthe")
-        J11_Activites.Executer(Sub() J11_Activites.Clic(Ui.Tous(pf.FormuleText).OfType(Of Button).First()),
-                               Sub(f)
-                                   Ui.Tous(f).OfType(Of TextBox).First(Function(t) t.Multiline).Text = "[//Longueur] * 2"
-                                   f.DialogResult = DialogResult.OK
-                               End Sub)
-        Assert.Equal(24.0, CDbl(pf.TableauActivites.Rows(0).Cells("FormuleResultat").Value))
-        Assert.Equal(72.0, CDbl(pf.TableauActivites.Rows(0).Cells("Total").Value))
-        ' Closing hides the window and keeps the sheet; saving writes db\fcalcul.bdf.
-        J11_Activites.Executer(Sub()
-                                   wiz.Close()
-                                   wiz.dumpHD()
-                               End Sub)
+        Dim ai As AjoutItem2 = fen.fenetreAjoutItem
+        Dim schema As String = Path.Combine(Programme.Racine, "schemas", "escalier.png")
+        Directory.CreateDirectory(Path.GetDirectoryName(schema))
+        Using image As New Bitmap(40, 30)
+            image.Save(schema, Imaging.ImageFormat.Png)
+        End Using
+        Dim formule = Function(texte As String) CType(Sub(f As Form)
+                                                          Ui.Tous(f).OfType(Of TextBox).First(Function(t) t.Multiline).Text = texte
+                                                          f.DialogResult = DialogResult.OK
+                                                      End Sub, Action(Of Form))
+        Dim ajouter = Sub(nom As String)
+                          Dim rangee As UltraGridRow = ai.ItemsList.Rows.Cast(Of UltraGridRow).First(Function(r) CStr(r.Cells("Nom").Value) = nom)
+                          rangee.Activate()
+                          rangee.Selected = True
+                          J11_Activites.Clic(ai.Accept)
+                          J11_Activites.Clic(Ui.Tous(pf.FormuleText).OfType(Of Button).First())
+                      End Sub
+        Dim lu As New List(Of String)
+        ' A new sheet: a variable, two activities from the price list opened over it, each with a
+        ' formula on the variable, and a schema. The window and what opens over it take clicks.
+        Assert.False(DansLaFeuille(fen, Sub()
+                                            J11_Activites.Clic(wiz.AjoutDivision)
+                                            SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
+                                            J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
+                                            J11_Activites.Clic(pf.AjoutActivite)
+                                            lu.Add(String.Join("|", wiz.Enabled, pf.Enabled, ai.Visible, ai.Enabled))
+                                            ajouter("Plinthe")
+                                            ajouter("Peinture")
+                                            J11_Activites.Clic(pf.PhotoBouton1)
+                                            wiz.Close()
+                                        End Sub, formule("[//Longueur] * 2"), formule("[//Longueur]"), J11_Activites.Fichier(schema)))
+        Assert.Equal({"True|True|True|True"}, lu)
+        Assert.True(fen.Enabled)
+        ' Opened again, it has its variable, its totals and its schema; the checked activity goes
+        ' into the room and the window closes.
+        lu.Clear()
+        Assert.False(DansLaFeuille(fen, Sub()
+                                            lu.Add(pf.TableauVariables.Rows(0).Cells("Description").Value & "=" & pf.TableauVariables.Rows(0).Cells("Valeur").Value)
+                                            lu.AddRange(pf.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value & " " & r.Cells("Total").Value)))
+                                            lu.Add(String.Join("|", wiz.Enabled, pf.PhotoPB1.Image IsNot Nothing))
+                                            pf.TableauActivites.Rows(0).Cells("Transferer").Value = True
+                                            pf.TableauActivites.Rows(1).Cells("Transferer").Value = False
+                                            J11_Activites.Clic(pf.OKFeuilleCalcul)
+                                        End Sub))
+        Assert.Equal({"Longueur=12", "Plinthe 72", "Peinture 24", "True|True"}, lu)
+        ' Saved as the program saves it (dumpHD), in db\fcalcul.bdf.
+        J11_Activites.Executer(Sub() wiz.dumpHD())
         Dim fcalcul As String = Path.Combine(VarGlob.currentDirectory, "db", "fcalcul.bdf")
         Assert.Equal({"Nouvelle feuille|Longueur|12"}, Lire(fcalcul, "SELECT p.Nom, v.Description, v.Valeur FROM Variables v JOIN PiecesEtNiveaux p ON p.NoPiece = v.NoPiece"))
-        Assert.Equal({"Plinthe|[//Longueur] * 2|24|72"}, Lire(fcalcul, "SELECT NomItem, Formule, FormuleResultat, TotalTotal FROM Activites"))
+        Assert.Equal({"Plinthe|[//Longueur] * 2|24|72", "Peinture|[//Longueur]|12|24"}, Lire(fcalcul, "SELECT NomItem, Formule, FormuleResultat, TotalTotal FROM Activites ORDER BY Ordre"))
+        Assert.Equal({"1"}, Lire(fcalcul, "SELECT COUNT(*) FROM Images"))
+        Dim activites = Function() fen.fenetreProprietesPiece.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value & " " & r.Cells("qteMD").Value & " " & r.Cells("Total").Value))
+        Assert.Equal({"Plinthe 24 72"}, activites())
+        ' Saved to the project's bar under the name typed; the bar's item clicked in another room
+        ' brings the activity in; in delete mode a click takes the item off the bar.
+        Assert.False(DansLaFeuille(fen, Sub() J11_Activites.Clic(pf.OKFeuilleCalculBarre),
+                                   Sub(f)
+                                       CType(f, NomFCalcul).NomText.Text = "Escalier"
+                                       f.DialogResult = DialogResult.OK
+                                   End Sub))
+        Dim item As UltraExplorerBarItem = fen.BarreCalcul.Groups(0).Items(0)
+        Assert.Equal("Escalier", item.Text)
+        Dim salon As UltraTreeNode = J11_Activites.AjouterDivision(fen, "Pièce", "Salon")
+        J11_Activites.Executer(Sub()
+                                   fen.Pieces.ActiveNode = salon
+                                   fen.BarreCalcul_ItemClick(fen.BarreCalcul, New ItemEventArgs(item))
+                               End Sub)
+        Assert.Equal({"Plinthe 24 72"}, activites())
+        J11_Activites.Executer(Sub()
+                                   fen.SupprimerPorte_Click(Nothing, Nothing)
+                                   fen.BarreCalcul_ItemClick(fen.BarreCalcul, New ItemEventArgs(item))
+                               End Sub)
+        Assert.Equal(0, fen.BarreCalcul.Groups(0).Items.Count)
     End Sub
     <Fact>
     Public Sub J15_une_sous_categorie_supprimee_ne_rend_pas_ses_items_a_la_suivante()
@@ -229,9 +285,12 @@ Public Class J14_ListeDePrix
         Dim piece As UltraTreeNode = Nothing
         Dim fen As MainBase = J11_Activites.AvecPiece(piece)
         J11_Activites.CreerItem(fen, "Plinthe", "3")
-        Dim wiz As MainFCalcul = FeuilleDeCalcul(fen)
+        Dim wiz As MainFCalcul = fen.fenetreWiz
         Dim pf As ProprietesBase = wiz.fenetreProprietesPiece
-        J11_Activites.Executer(Sub() J11_Activites.Clic(wiz.AjoutDivision))
+        J11_Activites.Executer(Sub()
+                                   wiz.Show()
+                                   J11_Activites.Clic(wiz.AjoutDivision)
+                               End Sub)
         J11_Activites.Accepter(fen, "Plinthe")
         J11_Activites.Executer(Sub()
                                    wiz.Close()
