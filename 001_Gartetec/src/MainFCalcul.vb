@@ -235,9 +235,10 @@ Public Class MainFCalcul
             fenetreAjoutItem.Accept.Text = "Ajouter dans la feuille courante"
             Me.Pieces_AfterActivate(Nothing, New NodeEventArgs(Pieces.ActiveNode))
         End If
-        ' Mono's ShowDialog disables every form it has met, hidden ones too (this one once shown, its
-        ' MDI child, the windows it opens over itself), and enables them again only on FormClosed,
-        ' which the cancelled close never raises. Windows disables only the other visible windows.
+        ' Mono's ShowDialog disables every open form, hidden ones too (this one, shown once at the
+        ' start, its MDI child, the price list it opens over itself), and enables them again only on
+        ' FormClosed, which the cancelled close never raises. Windows disables only the other
+        ' visible windows.
         For Each f As Form In Application.OpenForms
             If Not Me.Visible OrElse Not f.Visible OrElse f Is Me OrElse f.MdiParent Is Me Then f.Enabled = True
         Next
