@@ -58,6 +58,8 @@ Module LicenceServer
         End If
         Console.WriteLine(If(op, "?") & ": " & Refus)
         ctx.Response.ContentType = "text/xml; charset=utf-8"
+        ' Each reply closes its connection, so that no client sends its next call on one that Mono's listener has let go.
+        ctx.Response.KeepAlive = False
         Dim octets() As Byte = New Text.UTF8Encoding(False).GetBytes(reponse.OuterXml)
         ctx.Response.OutputStream.Write(octets, 0, octets.Length)
     End Sub

@@ -40,6 +40,10 @@ Public Class Programme
         Threading.Thread.CurrentThread.CurrentCulture = culture
         Dim fen As MainProjet = Nothing
         Ui.Executer(Sub()
+                        ' As in a new process, no window of an earlier test is left open.
+                        For Each ancienne As Form In Application.OpenForms.Cast(Of Form).ToList()
+                            ancienne.Dispose()
+                        Next
                         fen = New MainProjet()
                         GetType(Control).GetEvent("HandleCreated").RemoveEventHandler(fen, [Delegate].CreateDelegate(GetType(EventHandler), fen,
                             GetType(MainProjet).GetMethod("PfrmPrin_Load", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)))

@@ -755,7 +755,13 @@ Namespace Infragistics.Win.UltraWinToolbars
                     If tool.InstanceProps.IsFirstInGroup AndAlso bar.Strip.Items.Count > 0 Then bar.Strip.Items.Add(New ToolStripSeparator)
                     bar.Strip.Items.Add(MakeItem(tool, bar.IsMainMenuBar))
                 Next
-                area.Controls.Add(bar.Strip)
+                Try
+                    area.Controls.Add(bar.Strip)
+                Catch ex As NullReferenceException
+                    ' Mono makes the overflow drop-down at the strip's first layout, and now and then it throws while
+                    ' its window is made (it is laid out before its constructor has ended): the layout is done again.
+                    area.PerformLayout()
+                End Try
                 bar.Strip.BringToFront()
                 AddHandler bar.Strip.SizeChanged, Sub() ShowStrips()
                 If bar.IsMainMenuBar AndAlso TypeOf DockWithinContainer Is Form Then DirectCast(DockWithinContainer, Form).MainMenuStrip = DirectCast(bar.Strip, MenuStrip)
