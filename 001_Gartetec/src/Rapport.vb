@@ -59,11 +59,10 @@ Public Class Rapport
     End Sub
 
     ''' <summary>
-    ''' Opens the file with whatever program the shell associates with its extension (off Windows,
-    ''' where Mono's shell start would run the file itself, through xdg-open).
+    ''' Opens the file with whatever program the shell associates with its extension.
     ''' </summary>
     Public Shared Sub viewPDF(ByVal filename As String)
-        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Process.Start(filename) Else Process.Start("xdg-open", """" & filename & """")
+        Util.ouvrirLien(filename)
     End Sub
 
     Private Shared Function GetAcroreadPath() As String

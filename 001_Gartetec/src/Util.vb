@@ -36,10 +36,10 @@ Public Class Util
     End Function
 
     ''' <summary>
-    ''' Opens a web address in the browser. Off Windows Mono's Process.Start refuses a URL: xdg-open takes it.
+    ''' Opens a web address in the browser, or a file in its program. Off Windows Mono's Process.Start refuses a URL: xdg-open takes it.
     ''' </summary>
     Public Shared Sub ouvrirLien(ByVal url As String)
-        If Environment.OSVersion.Platform = PlatformID.Win32NT Then System.Diagnostics.Process.Start(url) Else System.Diagnostics.Process.Start("xdg-open", url)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then System.Diagnostics.Process.Start(url) Else System.Diagnostics.Process.Start("xdg-open", """" & url & """")
     End Sub
 
 End Class
