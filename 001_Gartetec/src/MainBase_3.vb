@@ -30,9 +30,9 @@ Partial Public Class MainBase
          MessageBox.Show("Ce nom est invalide", "Nom invalide", MessageBoxButtons.OK, MessageBoxIcon.Error)
       End If
 
-      ' When no parent fits, the placeholder row carries Nothing. In that case nothing is added,
-      ' but the refresh steps at the end still run.
-      Dim NodeParent As UltraTreeNode = ComboParent.ActiveRow.Cells(0).Value
+      ' When no parent fits, the placeholder row carries no node (its cell reads back as DBNull). In
+      ' that case nothing is added, but the refresh steps at the end still run.
+      Dim NodeParent As UltraTreeNode = TryCast(ComboParent.ActiveRow.Cells(0).Value, UltraTreeNode)
 
       Dim cpt As Integer
       If Not NodeParent Is Nothing Then

@@ -44,9 +44,14 @@ Public Class J08_Arbre
                         fen.ComboType.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells(0).Value) = "Pièce").Activate()
                         aucun = fen.ComboParent.Rows(0).Cells(1).Text
                         okActif = fen.OK.Enabled
+                        ' A name typed and Enter pressed adds nothing.
+                        fen.ComboNom.Text = "Cuisine"
+                        fen.ComboNom_KeyDown(fen.ComboNom, New KeyEventArgs(Keys.Enter))
                     End Sub)
         Assert.Equal("Aucun endroit approprié", aucun)
         Assert.False(okActif)
+        Assert.Equal("Maison", fen.Pieces.Nodes(0).Nodes.Cast(Of UltraTreeNode).Single().Text)
+        Assert.Equal(0, Noeud(fen, "Maison").Nodes.Count)
         Ajouter(fen, "Niveau", "Maison", "Rez-de-chaussée")
         Ajouter(fen, "Appartement", "Rez-de-chaussée", "Logement 1")
         Ajouter(fen, "Pièce", "Rez-de-chaussée/Logement 1", "Cuisine")
