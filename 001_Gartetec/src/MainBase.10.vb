@@ -486,8 +486,8 @@ Partial Public Class MainBase
                 dialog.Xpic.Visible = False
                 dialog.Message.Text = "Ceci remettra le temps passé sur le projet à zéro, voulez-vous continuer?"
                 Dim reponse As DialogResult = dialog.ShowDialog()
-                ' Only a Yes answer resets the counter, and the clock with it. Any other result leaves them unchanged.
-                If reponse = System.Windows.Forms.DialogResult.Yes Then facade.setCompteurTemps(0) : VarGlob.heureOuverture = DateTime.Now.Ticks
+                ' Only a Yes answer resets the counter, and the clock with it, as a change still to save. Any other result leaves them unchanged.
+                If reponse = System.Windows.Forms.DialogResult.Yes Then facade.setCompteurTemps(0) : VarGlob.heureOuverture = DateTime.Now.Ticks : UltraToolbarsManager1.Tools("Enregistrer").SharedProps.Enabled = True
 
             Case "Taxes"
                 Dim Dialogue As New Taxes

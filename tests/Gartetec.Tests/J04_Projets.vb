@@ -149,13 +149,15 @@ Public Class J04_Projets
     <Fact>
     Public Sub J28_remettre_le_compteur_de_temps_a_zero()
         Dim fen As MainBase = Programme.Demarrer()
-        fen.facade.setCompteurTemps(TimeSpan.FromHours(3).Ticks)
         VarGlob.heureOuverture = Date.Now.Ticks - TimeSpan.FromMinutes(135).Ticks
+        Dim fichier As String = EnregistrerSous(fen, "remis.bfx")
         Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Cancel.PerformClick())
-        Assert.Equal(TimeSpan.FromHours(3).Ticks, fen.facade.getCompteurTemps())
+        Assert.InRange(fen.facade.getCompteurTemps(), TimeSpan.FromMinutes(135).Ticks, TimeSpan.FromMinutes(136).Ticks)
+        ' The reset alone is a change: Nouveau Projet asks to save it first.
         Programme.Cliquer(fen, "Remettre le compteur de temps à zéro", Sub(f) CType(f, CustomDialog).Accept.PerformClick())
-        Assert.Equal(0L, CLng(Programme.Lire(Path.Combine(VarGlob.currentDirectory, "db", "projet.db"), "SELECT CompteurTemps FROM AttributsProjet")))
-        Assert.InRange(CLng(Programme.Lire(EnregistrerSous(fen, "remis.bfx"), "SELECT CompteurTemps FROM AttributsProjet")), 0L, TimeSpan.FromMinutes(1).Ticks)
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, CustomDialog).Accept.PerformClick(), Sub(f) CType(f, Nouveau).OK.PerformClick())
+        Assert.Equal("Sans titre - Gartetec", fen.Text)
+        Assert.InRange(CLng(Programme.Lire(fichier, "SELECT CompteurTemps FROM AttributsProjet")), 0L, TimeSpan.FromMinutes(1).Ticks)
     End Sub
 
     <Fact>
