@@ -654,7 +654,7 @@ Partial Class Contacts
         Appearance32.BorderColor = System.Drawing.Color.Transparent
         Appearance32.TextTrimming = CType(3, Infragistics.Win.TextTrimming)
         Me.TableauPersonnes.DisplayLayout.Override.CellAppearance = Appearance32
-        Me.TableauPersonnes.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.EditAndSelectText
+        Me.TableauPersonnes.DisplayLayout.Override.CellClickAction = Infragistics.Win.UltraWinGrid.CellClickAction.RowSelect
         Me.TableauPersonnes.DisplayLayout.Override.CellPadding = 3
         Me.TableauPersonnes.DisplayLayout.Override.ColumnAutoSizeMode = Infragistics.Win.UltraWinGrid.ColumnAutoSizeMode.AllRowsInBand
         Me.TableauPersonnes.DisplayLayout.Override.ColumnSizingArea = Infragistics.Win.UltraWinGrid.ColumnSizingArea.HeadersOnly

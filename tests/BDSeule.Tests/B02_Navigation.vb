@@ -41,6 +41,21 @@ Public Class B02_Navigation
             Carnet.ChoisirType(fen, "Travail")
             Carnet.Choisir(fen, cle)
             Assert.Equal("Électro Laval", fen.TableauPersonnes.Rows(0).Cells("NomFiche").Value)
+
+            ' With a second contact chosen, a mouse click on the first one's row shows its card.
+            Carnet.AjouterContact(fen, Sub(c) c.NomFiche.Text = "Plomberie Nord")
+            Assert.StartsWith("Plomberie Nord", fen.Colonne1.Text)
+            Ui.Executer(Sub()
+                            Dim grille As DataGridView = fen.TableauPersonnes
+                            Dim ligne As Integer = fen.TableauPersonnes.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).ToList().FindIndex(Function(r) CStr(r.Cells("NomFiche").Value) = "Électro Laval")
+                            Dim zone As Rectangle = grille.GetCellDisplayRectangle(grille.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.Visible).Index, ligne, False)
+                            Dim clic As New MouseEventArgs(MouseButtons.Left, 1, zone.X + zone.Width \ 2, zone.Y + zone.Height \ 2, 0)
+                            For Each methode In {"OnMouseDown", "OnMouseUp", "OnMouseClick"}
+                                GetType(Control).GetMethod(methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grille, {clic})
+                            Next
+                        End Sub)
+            Assert.Equal("Électro Laval", fen.TableauPersonnes.Selected.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Single().Cells("NomFiche").Value)
+            Assert.StartsWith("Électro Laval", fen.Colonne1.Text)
         Finally
             Carnet.Quitter(fen)
         End Try
