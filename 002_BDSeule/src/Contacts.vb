@@ -823,6 +823,8 @@ Public Class Contacts
                 tcpList.Stop()
                 serveurThread.Join(700)
             End If
+            ' The tray icon goes with the window.
+            NotifyIcon1.Dispose()
         End If
     End Sub
 

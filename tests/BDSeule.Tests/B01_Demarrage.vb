@@ -187,6 +187,8 @@ Public Class B01_Demarrage
             Carnet.Quitter(fen)
         End Try
         Assert.True(fen.IsDisposed)
+        ' The tray icon is taken away with the window, not left to the finalizer.
+        Assert.False(CBool(GetType(NotifyIcon).GetField("systray_active", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(fen.NotifyIcon1)))
         Assert.Throws(Of SocketException)(Function() New TcpClient("127.0.0.1", 8000))
     End Sub
 End Class
