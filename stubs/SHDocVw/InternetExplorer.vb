@@ -12,7 +12,7 @@ Namespace SHDocVw
         Public Sub Navigate(URL As String, Optional Flags As Object = Nothing, Optional TargetFrameName As Object = Nothing,
                             Optional PostData As Object = Nothing, Optional Headers As Object = Nothing)
             ' Off Windows Mono's shell start refuses a URL: xdg-open opens it.
-            Process.Start(If(Environment.OSVersion.Platform = PlatformID.Win32NT, New ProcessStartInfo(URL) With {.UseShellExecute = True}, New ProcessStartInfo("xdg-open", URL)))?.Dispose()
+            Process.Start(If(Environment.OSVersion.Platform = PlatformID.Win32NT, New ProcessStartInfo(URL) With {.UseShellExecute = True}, New ProcessStartInfo("xdg-open", """" & URL & """")))?.Dispose()
         End Sub
     End Class
 
