@@ -151,6 +151,18 @@ Public Class J11_Activites
         Dim lignes = Lire(fen, "SELECT a.NomItem, a.NoItem, c.TypeCout, c.CoutUnitaire FROM Activites a JOIN CoutsActivite c ON c.NoActivite = a.NoActivite ORDER BY c.NoLigne")
         Assert.Equal(2, lignes.Count)
         Assert.Equal({"Gypse 1/2", "1.1.1", "Main d'oeuvre", 35.0}, lignes(1))
+        ' The bottom row of the activity list (code box, delete button, Total) lies inside the main window's MDI area, top
+        ' to bottom along its left edge (the program keeps the list 796 pixels wide and crops its right in a narrower area).
+        Dim dedans As New List(Of Boolean)
+        Executer(Sub()
+                     Dim mdi As MdiClient = fen.Controls.OfType(Of MdiClient).Single()
+                     Dim zone As Rectangle = mdi.RectangleToScreen(mdi.ClientRectangle)
+                     For Each c As Control In {fen.fenetreProprietesPiece.EntreeCodeText, fen.fenetreProprietesPiece.SupprActivite, fen.fenetreProprietesPiece.totalCouts}
+                         Dim r As Rectangle = c.Parent.RectangleToScreen(c.Bounds)
+                         dedans.Add(zone.Contains(r.Location) AndAlso zone.Contains(r.Left, r.Bottom - 1))
+                     Next
+                 End Sub)
+        Assert.Equal({True, True, True}, dedans)
     End Sub
 
     <Fact>

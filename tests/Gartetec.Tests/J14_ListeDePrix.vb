@@ -180,6 +180,8 @@ Public Class J14_ListeDePrix
         ' A new sheet: a variable, two activities from the price list opened over it, each with a
         ' formula on the variable, and a schema. The window and what opens over it take clicks.
         Assert.False(DansLaFeuille(fen, Sub()
+                                            ' The sheet fills the sheet window's MDI area.
+                                            Assert.Equal(wiz.Controls.OfType(Of MdiClient).Single().ClientRectangle, pf.Bounds)
                                             J11_Activites.Clic(wiz.AjoutDivision)
                                             SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
                                             J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")

@@ -1,12 +1,13 @@
 ' Stand-in for the outside control library's Infragistics.Win.UltraWinTabbedMdi manager (not to be had here): a component
-' that keeps the settings designer files give it, written from the project's callers. The MDI children stay plain
-' WinForms MDI windows.
+' that keeps the settings designer files give it, written from the project's callers. Each MDI child of its form is a
+' document without caption or border that fills the MDI area and follows its size; no tabs are drawn (the program shows
+' one child a form).
 Imports System.ComponentModel
 Imports Infragistics.Win.UltraWinTabs
 
 Namespace Infragistics.Win.UltraWinTabbedMdi
 
-    ''' <summary>Keeps the tabbed-MDI settings of its form.</summary>
+    ''' <summary>Keeps the tabbed-MDI settings of its form and lays its MDI children over the whole MDI area.</summary>
     Public Class UltraTabbedMdiManager
         Inherits Component
         Implements ISupportInitialize
@@ -16,6 +17,7 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         End Sub
 
         Public Property MdiParent As Form
+        Private WithEvents _client As MdiClient
         Public Property ViewStyle As ViewStyle
         Public ReadOnly Property TabGroupSettings As New TabGroupSettings
         Public ReadOnly Property TabSettings As New MdiTabSettings
@@ -24,6 +26,12 @@ Namespace Infragistics.Win.UltraWinTabbedMdi
         End Sub
 
         Public Sub EndInit() Implements ISupportInitialize.EndInit
+            _client = MdiParent.Controls.OfType(Of MdiClient)().Single()
+        End Sub
+
+        Private Sub _client_ControlAdded(sender As Object, e As ControlEventArgs) Handles _client.ControlAdded
+            CType(e.Control, Form).FormBorderStyle = FormBorderStyle.None
+            e.Control.Dock = DockStyle.Fill
         End Sub
     End Class
 
