@@ -141,6 +141,7 @@ Public Class MainFCalcul
         ' Gives the shared add-item window back to the main project window, undoing what
         ' VisibleChanged set.
         fenetreAjoutItem.fenetreProprietesPiece = vraieFenetreProprietesPiece
+        fenetreAjoutItem.RemoveOwnedForm(fenetreAjoutItem) ' For Mono: see VisibleChanged.
         fenetreAjoutItem.Owner = Me.vraieFenetrePrin
         fenetreAjoutItem.AjoutBarreItems.Visible = True
         fenetreAjoutItem.Accept.Text = "Ajouter dans la pièce courante"
@@ -229,6 +230,9 @@ Public Class MainFCalcul
         ' this window's properties. It then reloads the active sheet.
         If Me.Visible And Pieces.ActiveNode IsNot Nothing Then
             fenetreAjoutItem = vraieFenetrePrin.fenetreAjoutItem
+            ' For Mono: the old owner's RemoveOwnedForm, which a new Owner calls, moves a window already
+            ' made under an unmapped one; its own RemoveOwnedForm clears the owner without moving it.
+            fenetreAjoutItem.RemoveOwnedForm(fenetreAjoutItem)
             fenetreAjoutItem.Owner = Me
             fenetreAjoutItem.fenetreProprietesPiece = Me.fenetreProprietesPiece
             fenetreAjoutItem.AjoutBarreItems.Visible = False

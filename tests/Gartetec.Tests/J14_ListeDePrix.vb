@@ -176,6 +176,13 @@ Public Class J14_ListeDePrix
                           J11_Activites.Clic(ai.Accept)
                           J11_Activites.Clic(Ui.Tous(pf.FormuleText).OfType(Of Button).First())
                       End Sub
+        ' The map state of a form's X window, as xwininfo reads it: IsViewable when it is on screen.
+        Dim carte = Function(f As Form)
+                        Application.DoEvents()
+                        Using p As Process = Process.Start(New ProcessStartInfo("xwininfo", "-id " & f.Handle.ToInt64()) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                            Return Text.RegularExpressions.Regex.Match(p.StandardOutput.ReadToEnd(), "Map State: (\w+)").Groups(1).Value
+                        End Using
+                    End Function
         Dim lu As New List(Of String)
         ' A new sheet: a variable, two activities from the price list opened over it, each with a
         ' formula on the variable, and a schema. The window and what opens over it take clicks.
@@ -185,13 +192,21 @@ Public Class J14_ListeDePrix
                                             J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
                                             J11_Activites.Clic(pf.AjoutActivite)
                                             lu.Add(String.Join("|", wiz.Enabled, pf.Enabled, ai.Visible, ai.Enabled))
+                                            lu.Add(carte(ai))
                                             ajouter("Plinthe")
                                             ajouter("Peinture")
                                             J11_Activites.Clic(pf.PhotoBouton1)
                                             wiz.Close()
                                         End Sub, formule("[//Longueur] * 2"), formule("[//Longueur]"), J11_Activites.Fichier(schema)))
-        Assert.Equal({"True|True|True|True"}, lu)
+        Assert.Equal({"True|True|True|True", "IsViewable"}, lu)
         Assert.True(fen.Enabled)
+        ' Given back to the main window as the sheet closes, the price list opened from there shows.
+        Dim vue As String = ""
+        J11_Activites.Executer(Sub()
+                                   J11_Activites.Clic(fen.AjoutItemBarreBouton)
+                                   vue = carte(ai)
+                               End Sub)
+        Assert.Equal("IsViewable", vue)
         ' Opened again, it has its variable, its totals and its schema; the checked activity goes
         ' into the room and the window closes.
         lu.Clear()
