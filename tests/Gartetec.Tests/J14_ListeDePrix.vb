@@ -187,8 +187,9 @@ Public Class J14_ListeDePrix
         ' A new sheet: a variable, two activities from the price list opened over it, each with a
         ' formula on the variable, and a schema. The window and what opens over it take clicks.
         Assert.False(DansLaFeuille(fen, Sub()
-                                            ' The sheet fills the sheet window's MDI area.
-                                            Assert.Equal(wiz.Controls.OfType(Of MdiClient).Single().ClientRectangle, pf.Bounds)
+                                            ' The sheet fills the sheet window's MDI area below its tab (20 pixels high).
+                                            Dim mdi As MdiClient = wiz.Controls.OfType(Of MdiClient).Single()
+                                            Assert.Equal(Rectangle.FromLTRB(0, 20, mdi.ClientSize.Width, mdi.ClientSize.Height), pf.Bounds)
                                             J11_Activites.Clic(wiz.AjoutDivision)
                                             SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
                                             J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
