@@ -104,15 +104,16 @@ Namespace Infragistics.Win.UltraWinTabControl
         ''' <summary>Shows the selected tab's page (or the shared controls page) with the shared controls on it.</summary>
         Friend Sub UpdatePages()
             Dim page As Control = If(_selected IsNot Nothing AndAlso _selected.TabPage IsNot Nothing, _selected.TabPage, SharedControlsPage)
+            For Each c As Control In Controls
+                If TypeOf c Is UltraTabPageControl OrElse TypeOf c Is UltraTabSharedControlsPage Then c.Visible = c Is page
+            Next
+            ' The page takes its size first: the shared controls keep their anchors' distances to it.
+            PerformLayout()
             If page IsNot Nothing Then
                 For Each c In SharedControls
                     If c.Parent IsNot page Then page.Controls.Add(c)
                 Next
             End If
-            For Each c As Control In Controls
-                If TypeOf c Is UltraTabPageControl OrElse TypeOf c Is UltraTabSharedControlsPage Then c.Visible = c Is page
-            Next
-            PerformLayout()
             Invalidate()
         End Sub
 
