@@ -181,6 +181,10 @@ Public Class J14_ListeDePrix
         ' formula on the variable, and a schema. The window and what opens over it take clicks.
         Assert.False(DansLaFeuille(fen, Sub()
                                             J11_Activites.Clic(wiz.AjoutDivision)
+                                            ' The variables grid shows in its expanded group, "Références", from its top across its width
+                                            ' (the designer's 383-pixel group cuts off the grid's bottom).
+                                            Dim grille As Rectangle = pf.TableauVariables.RectangleToScreen(pf.TableauVariables.ClientRectangle)
+                                            lu.Add(CStr(pf.schemaGrp.RectangleToScreen(pf.schemaGrp.ClientRectangle).Contains(New Rectangle(grille.Location, New Size(grille.Width, 1)))))
                                             SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
                                             J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
                                             J11_Activites.Clic(pf.AjoutActivite)
@@ -190,7 +194,7 @@ Public Class J14_ListeDePrix
                                             J11_Activites.Clic(pf.PhotoBouton1)
                                             wiz.Close()
                                         End Sub, formule("[//Longueur] * 2"), formule("[//Longueur]"), J11_Activites.Fichier(schema)))
-        Assert.Equal({"True|True|True|True"}, lu)
+        Assert.Equal({"True", "True|True|True|True"}, lu)
         Assert.True(fen.Enabled)
         ' Opened again, it has its variable, its totals and its schema; the checked activity goes
         ' into the room and the window closes.

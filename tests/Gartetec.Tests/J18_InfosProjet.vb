@@ -103,8 +103,12 @@ Public Class J18_InfosProjet
     <Fact>
     Public Sub J18_deux_fiches_client_garde_chacune_ses_champs_d_un_onglet_a_l_autre()
         Dim fen As MainBase = Programme.Demarrer()
+        Dim places As Boolean() = Nothing
         Programme.Cliquer(fen, "InfoProjet", Sub(f)
                                                  Dim i As InfosProjet = CType(f, InfosProjet)
+                                                 ' "Client:" comes expanded: its fields lie inside it, the first one (above the fold) inside the window too.
+                                                 Dim dans = Function(c As Control, p As Control) p.RectangleToScreen(p.ClientRectangle).Contains(c.RectangleToScreen(c.ClientRectangle))
+                                                 places = {dans(i.NomFicheClient, i.GroupClient), dans(i.VilleClient, i.GroupClient), dans(i.NomFicheClient, i)}
                                                  i.NomFicheClient.Text = "Tremblay"
                                                  i.VilleClient.Text = "Laval"
                                                  Geste(i.InsererClient, "OnClick", EventArgs.Empty)
@@ -113,6 +117,7 @@ Public Class J18_InfosProjet
                                                  i.TabsClient.Tabs(0).Selected = True
                                                  i.BoutonOK.PerformClick()
                                              End Sub)
+        Assert.Equal({True, True, True}, places)
         Assert.Equal("Gagnon:Lévis, Tremblay:Laval", Sql("projet.db", "SELECT group_concat(NomFiche || ':' || Ville, ', ') FROM (SELECT * FROM Contacts WHERE Classification = 'Client' ORDER BY NomFiche)"))
     End Sub
 End Class

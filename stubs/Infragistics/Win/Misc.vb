@@ -288,9 +288,20 @@ Namespace Infragistics.Win.Misc
             End Get
         End Property
 
+        ''' <summary>The content area, where the panel lies: below the header, inside the border.</summary>
+        Public Overrides ReadOnly Property DisplayRectangle As Rectangle
+            Get
+                Return New Rectangle(2, HeaderHeight - 2, Math.Max(Width - 4, 0), Math.Max(Height - HeaderHeight, 0))
+            End Get
+        End Property
+
+        ''' <summary>Shows the panel, filling the content area, when expanded; hides it when collapsed.</summary>
         Private Sub ShowPanels()
             For Each c As Control In Controls
-                If TypeOf c Is UltraExpandableGroupBoxPanel Then c.Visible = _expanded
+                If TypeOf c Is UltraExpandableGroupBoxPanel Then
+                    c.Dock = DockStyle.Fill
+                    c.Visible = _expanded
+                End If
             Next
         End Sub
 
