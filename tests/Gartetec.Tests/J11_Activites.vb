@@ -328,12 +328,15 @@ Public Class J11_Activites
         AjouterDivision(fen, "Niveau", "Étage")
         Dim salon As UltraTreeNode = AjouterDivision(fen, "Pièce", "Salon")
         Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        Dim sources As IEnumerable(Of Boolean) = Nothing
         Executer(Sub()
                      fen.Pieces.ActiveNode = salon
                      Clic(pp.TransferButton)
                  End Sub,
                  Sub(f)
                      Dim imp As ImporterActivites = CType(f, ImporterActivites)
+                     ' Both choices of the source lie inside the option set.
+                     sources = imp.SourceOption.Controls.Cast(Of RadioButton).Select(Function(r) imp.SourceOption.ClientRectangle.Contains(r.Bounds)).ToList()
                      imp.SourceOption.CheckedIndex = 1
                      Clic(imp.ChoisirBouton)
                      imp.Pieces.ActiveNode = Noeuds(imp.Pieces.Nodes).First(Function(n) n.Text = "Cuisine")
@@ -344,6 +347,7 @@ Public Class J11_Activites
                      ouv.TableauProjets.Rows(0).Activate()
                      Clic(ouv.OK)
                  End Sub)
+        Assert.Equal({True, True}, sources)
         Assert.Equal({"Gypse 1/2"}, pp.TableauActivites.Rows.Cast(Of UltraGridRow).Select(Function(r) CStr(r.Cells("NomItem").Value)))
         Assert.Equal({"Salon|Gypse 1/2|35"}, Lire(fen, "SELECT p.Nom, a.NomItem, a.CoutUniMD FROM Activites a JOIN PiecesEtNiveaux p ON p.NoPiece = a.NoPiece").Select(Function(l) String.Join("|", l)))
     End Sub

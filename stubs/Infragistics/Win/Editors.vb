@@ -599,7 +599,7 @@ Namespace Infragistics.Win.UltraWinEditors
     End Class
 
     ''' <summary>
-    ''' A set of radio buttons, one per item (stacked, or side by side when the set is too low for a stack).
+    ''' A set of radio buttons, one per item, stacked in rows as tall as their text and as wide as the set.
     ''' CheckedIndex/CheckedItem/Text give the chosen one (-1/Nothing for none); ValueChanged follows a change
     ''' made after initialization.
     ''' </summary>
@@ -661,7 +661,7 @@ Namespace Infragistics.Win.UltraWinEditors
             _radios.Clear()
             For i = 0 To Items.Count - 1
                 Dim index = i
-                Dim r As New RadioButton With {.Text = Items(i).DisplayText, .AutoSize = True, .Checked = (i = _checkedIndex)}
+                Dim r As New RadioButton With {.Text = Items(i).DisplayText, .Checked = (i = _checkedIndex)}
                 AddHandler r.CheckedChanged, Sub() If r.Checked Then CheckedIndex = index
                 _radios.Add(r)
                 Controls.Add(r)
@@ -670,17 +670,15 @@ Namespace Infragistics.Win.UltraWinEditors
         End Sub
 
         Private Sub PlaceRadios()
-            Dim rowHeight = Font.Height + 4 + ItemSpacingVertical
-            Dim stacked = Height >= rowHeight * _radios.Count
-            Dim x = 2, y = 2
+            Dim y = 2
             For Each r In _radios
-                r.Location = New Point(x, y)
-                If stacked Then y += rowHeight Else x += r.PreferredSize.Width + 8
+                r.SetBounds(2, y, ClientSize.Width - 2, TextRenderer.MeasureText(r.Text, Font).Height)
+                y += r.Height + ItemSpacingVertical
             Next
         End Sub
 
-        Protected Overrides Sub OnResize(e As EventArgs)
-            MyBase.OnResize(e)
+        Protected Overrides Sub OnLayout(e As LayoutEventArgs)
+            MyBase.OnLayout(e)
             PlaceRadios()
         End Sub
 
