@@ -195,6 +195,8 @@ Public Class J14_ListeDePrix
                                             ' (the designer's 383-pixel group cuts off the grid's bottom).
                                             Dim grille As Rectangle = pf.TableauVariables.RectangleToScreen(pf.TableauVariables.ClientRectangle)
                                             lu.Add(CStr(pf.schemaGrp.RectangleToScreen(pf.schemaGrp.ClientRectangle).Contains(New Rectangle(grille.Location, New Size(grille.Width, 1)))))
+                                            ' The first schema's check box and button lie in the sheet window.
+                                            lu.Add(CStr({pf.PhotoCheck1, pf.PhotoBouton1}.All(Function(c) wiz.RectangleToScreen(wiz.ClientRectangle).Contains(c.RectangleToScreen(c.ClientRectangle)))))
                                             SaisirNouvelleLigne(pf.TableauVariables, "Description", "Longueur")
                                             J11_Activites.Saisir(pf.TableauVariables, pf.TableauVariables.Rows(0), "Valeur", "12")
                                             J11_Activites.Clic(pf.AjoutActivite)
@@ -205,7 +207,7 @@ Public Class J14_ListeDePrix
                                             J11_Activites.Clic(pf.PhotoBouton1)
                                             wiz.Close()
                                         End Sub, formule("[//Longueur] * 2"), formule("[//Longueur]"), J11_Activites.Fichier(schema)))
-        Assert.Equal({"True", "True|True|True|True", "IsViewable"}, lu)
+        Assert.Equal({"True", "True", "True|True|True|True", "IsViewable"}, lu)
         Assert.True(fen.Enabled)
         ' Given back to the main window as the sheet closes, the price list opened from there shows.
         Dim vue As String = ""
