@@ -7,7 +7,7 @@ Imports Infragistics.Win.UltraWinTabs
 
 Namespace Infragistics.Win.UltraWinTabbedMdi
 
-    ''' <summary>Keeps the tabbed-MDI settings of its form and lays its MDI children over the whole MDI area.</summary>
+    ''' <summary>Keeps the tabbed-MDI settings of its form and lays its MDI children over the MDI area, below their tab.</summary>
     Public Class UltraTabbedMdiManager
         Inherits Component
         Implements ISupportInitialize
