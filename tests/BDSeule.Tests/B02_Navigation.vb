@@ -30,8 +30,10 @@ Public Class B02_Navigation
             Assert.Contains("Notes" & vbLf & " Urgences le soir", fiche)
             Assert.DoesNotContain("<", fiche)
             Assert.True(fen.ImprimerBouton.Visible)
-            ' A click on the card's web link opens it in the system's browser.
-            Assert.Equal("www.electrolaval.ca", Navigateur.LienOuvert(Sub() Ui.Executer(Sub() GetType(RichTextBox).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fen.Colonne1, {New LinkClickedEventArgs("www.electrolaval.ca")}))))
+            ' A click on the card's web link opens it in the system's browser, as a web page where it has no scheme.
+            Dim clicLien = Function(lien As String) Navigateur.LienOuvert(Sub() Ui.Executer(Sub() GetType(RichTextBox).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(fen.Colonne1, {New LinkClickedEventArgs(lien)})))
+            Assert.Equal("http://www.electrolaval.ca", clicLien("www.electrolaval.ca"))
+            Assert.Equal("mailto:luc@electrolaval.ca", clicLien("mailto:luc@electrolaval.ca"))
 
             ' The category itself holds no contacts; Personnel has its own (empty) tree.
             Carnet.Choisir(fen, cle.Split("."c)(0))
