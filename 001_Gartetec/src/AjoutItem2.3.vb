@@ -144,7 +144,7 @@ Partial Public Class AjoutItem2
                     Me.TableauCouts.Rows(i).Delete(False)
                     ' Only the first selected saved line is deleted per click. Rows without a
                     ' NoLigne are never sent to the database.
-                    Exit Sub
+                    Exit For
                 Else
                     'L'utilisateur ne veut pas supprimer la ligne
                 End If
@@ -291,7 +291,7 @@ Partial Public Class AjoutItem2
         'Fonction de bouton Ajouter dans la barre d'objet
         'Avant d'ajouter l'item, je vérifie s'il y a un item de sélectionné
         'Et une catégorie de sélectionné
-        If Me.ItemsList.Selected.Rows.Count > 0 And Me.CategoriesList.Rows.Count > 0 Then
+        If Me.ItemsList.Selected.Rows.Count > 0 And Me.CategoriesList.Selected.Rows.Count > 0 Then
             ' The call reads the first selected row of ItemsList, CategoriesList and
             ' SousCategList. Afterwards the main window's item bar is resized, its pane is
             ' activated for keyboard resizing, and Save is enabled even when nothing was added.
@@ -370,11 +370,11 @@ Partial Public Class AjoutItem2
                     'Je récupère maintenant l'ultragrid autour de la dropRow
                     Dim grid As UltraGrid = DirectCast(uie.GetContext(GetType(UltraGrid)), UltraGrid)
                     If Not grid Is Nothing Then
-                        ' While the pointer stays within 35 pixels of the grid's bottom edge, or
-                        ' above its top edge, the grid scrolls one line on each DragOver event.
-                        If pt.Y > grid.Bounds.Bottom - 35 Then
+                        ' While the pointer stays within 35 pixels of the grid's bottom or top edge,
+                        ' the grid scrolls one line on each DragOver event.
+                        If pt.Y > grid.ClientRectangle.Bottom - 35 Then
                             grid.ActiveRowScrollRegion.Scroll(RowScrollAction.LineDown)
-                        ElseIf pt.Y < grid.Bounds.Top Then
+                        ElseIf pt.Y < grid.ClientRectangle.Top + 35 Then
                             grid.ActiveRowScrollRegion.Scroll(RowScrollAction.LineUp)
                         End If
                     End If
@@ -543,7 +543,7 @@ Partial Public Class AjoutItem2
             If Not draggedRow Is Nothing And Not dropRow Is Nothing Then
                 'Je vérifie que l'objet que j'essaie de dropper est de la bonne entité
                 'Si c'est une sous-catégorie qui est draggée
-                If draggedRow.Cells.Count = 5 Then
+                If draggedRow.Cells.Count = 5 AndAlso draggedRow.Band.Columns.Exists("NumeroSansPrefixe") Then
                     'Je détermine si le drop sera en haut (première moitié) ou dans le bas
                     Dim BottomOfRow As Integer = dropRow.GetUIElement().ClipRect.Bottom
                     Dim RowHeight As Integer = dropRow.GetUIElement().ClipRect.Bottom - dropRow.GetUIElement().ClipRect.Top
@@ -562,9 +562,9 @@ Partial Public Class AjoutItem2
                     'Je récupère maintenant l'ultragrid autour de la dropRow
                     Dim grid As UltraGrid = DirectCast(uie.GetContext(GetType(UltraGrid)), UltraGrid)
                     If Not grid Is Nothing Then
-                        If pt.Y > grid.Bounds.Bottom - 35 Then
+                        If pt.Y > grid.ClientRectangle.Bottom - 35 Then
                             grid.ActiveRowScrollRegion.Scroll(RowScrollAction.LineDown)
-                        ElseIf pt.Y < grid.Bounds.Top Then
+                        ElseIf pt.Y < grid.ClientRectangle.Top + 35 Then
                             grid.ActiveRowScrollRegion.Scroll(RowScrollAction.LineUp)
                         End If
                     End If
