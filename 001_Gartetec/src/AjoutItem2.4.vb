@@ -90,11 +90,10 @@ Partial Public Class AjoutItem2
 
                     If UltraGrid IsNot Nothing Then
                         ' Auto-scrolls one line while the pointer is within 35 pixels of the
-                        ' grid's bottom or above its top, so drops can reach rows outside the
-                        ' view.
-                        If p.Y > UltraGrid.Bounds.Bottom - 35 Then
+                        ' grid's bottom or top, so drops can reach rows outside the view.
+                        If p.Y > UltraGrid.ClientRectangle.Bottom - 35 Then
                             UltraGrid.ActiveRowScrollRegion.Scroll(RowScrollAction.LineDown)
-                        ElseIf p.Y < UltraGrid.Bounds.Top Then
+                        ElseIf p.Y < UltraGrid.ClientRectangle.Top + 35 Then
                             UltraGrid.ActiveRowScrollRegion.Scroll(RowScrollAction.LineUp)
                         End If
                     End If
@@ -222,8 +221,10 @@ Partial Public Class AjoutItem2
     End Sub
 
     Private Sub FournitUnites_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles FournitUnites.Validated
-        ItemsList.Selected.Rows(0).Cells("FournitUnites").Value = FournitUnites.Text
-        facade.fournitItem(ItemsList.Selected.Rows(0).Cells("Numero").Value, FournitQte.Tag, FournitUnites.Text)
+        If ItemsList.Selected.Rows.Count > 0 Then
+            ItemsList.Selected.Rows(0).Cells("FournitUnites").Value = FournitUnites.Text
+            facade.fournitItem(ItemsList.Selected.Rows(0).Cells("Numero").Value, FournitQte.Tag, FournitUnites.Text)
+        End If
 
     End Sub
 
