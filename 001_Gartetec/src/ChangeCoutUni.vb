@@ -20,7 +20,7 @@ Public Class ChangeCoutUni
 		For i As Integer = 0 To Me.ItemsDataCategOnly.Rows.Count - 1
 			' Clamp to the last icon. For example, with 12 images, Numero 15 uses image 11.
 			Dim numIcone As Integer = Math.Min(CInt(Me.ItemsDataCategOnly.Rows(i).GetCellValue("Numero")), fenetrePrin.IconesBarreItem.Images.Count - 1)
-			Me.ItemsDataCategOnly.Rows(i).SetCellValue("Icone", fenetrePrin.IconesBarreItem.Images(numIcone))
+			Me.ItemsDataCategOnly.Rows(i).SetCellValue("Icone", fenetrePrin.IconesBarreItem.Images(numIcone), False)
 		Next
 		Me.ItemsTreeGrid.DataBind()
 	End Sub
