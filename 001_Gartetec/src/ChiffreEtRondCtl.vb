@@ -31,6 +31,7 @@ Public Class ChiffreEtRondCtl
 
         Dim pen As New Pen(Color.Black)
         Dim format As New StringFormat
+        Dim police As New Font("Arial", 8, FontStyle.Bold)
 
         format.Alignment = StringAlignment.Center
         format.LineAlignment = StringAlignment.Center
@@ -47,11 +48,11 @@ Public Class ChiffreEtRondCtl
         If Tag Is Nothing Then
             ' The text box is 19 + 2.1 = 21.1 wide against the 19-pixel circle, which moves
             ' the centred text about 1 pixel right.
-            e.Graphics.DrawString("23", New Font("Arial", 8, FontStyle.Bold) _
+            e.Graphics.DrawString("23", police _
                         , Brushes.Black, New RectangleF(myrectangleEllipse.X, myrectangleEllipse.Y, myrectangleEllipse.Width + 2.1, myrectangleEllipse.Height) _
                         , format)
         Else
-            e.Graphics.DrawString(Convert.ToString(Tag), New Font("Arial", 8, FontStyle.Bold) _
+            e.Graphics.DrawString(Convert.ToString(Tag), police _
                         , Brushes.Black, New RectangleF(myrectangleEllipse.X, myrectangleEllipse.Y, myrectangleEllipse.Width + 2.1, myrectangleEllipse.Height) _
                         , format)
         End If
@@ -65,6 +66,11 @@ Public Class ChiffreEtRondCtl
         ' Clipping to the circle keeps the corners undrawn and limits mouse hits to the round
         ' area. The region is rebuilt on every paint.
         Me.Region = New Region(path)
+
+        path.Dispose()
+        police.Dispose()
+        format.Dispose()
+        pen.Dispose()
 
     End Sub
 
@@ -194,6 +200,7 @@ Public Class ChiffreEtRondUI
 
         Dim pen As New Pen(Color.Black)
         Dim format As New StringFormat
+        Dim police As New Font("Arial", 8, FontStyle.Bold)
         Dim myrectangleEllipse As Rectangle
         ' The circle is a square of side cell Height - 5, starting at Y + 2. Example: X 0,
         ' Right 40, Height 20 gives (0 + 40 - 19) / 2 = 10.5, which CInt rounds to 10, so the
@@ -219,9 +226,13 @@ Public Class ChiffreEtRondUI
         drawParams.Graphics.SmoothingMode = Drawing2D.SmoothingMode.None
 
         ' The row number is one-based: Index 0 draws "1".
-        drawParams.Graphics.DrawString(CStr(row.Index + 1), New Font("Arial", 8, FontStyle.Bold) _
+        drawParams.Graphics.DrawString(CStr(row.Index + 1), police _
                     , Brushes.Black, New RectangleF(myrectangleEllipse.X, myrectangleEllipse.Y, myrectangleEllipse.Width + 2.1, myrectangleEllipse.Height) _
                     , format)
+
+        police.Dispose()
+        format.Dispose()
+        pen.Dispose()
     End Sub
 End Class
 
