@@ -129,7 +129,7 @@ Public Class CombinerRapports
     End Sub
 
     Private Sub ChooseRapport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChooseRapport.Click, AvailableRapportsList.DoubleClick
-        For Each row In AvailableRapportsList.Selected.Rows
+        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In AvailableRapportsList.Selected.Rows.All
             Dim rtfFileName As String = ""
             ' The rtffile entry stays available so several RTF files can be added. Cancelling the
             ' dialog stops the remaining selections too.
@@ -160,7 +160,7 @@ Public Class CombinerRapports
     End Sub
 
     Private Sub UnchooseRapport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UnchooseRapport.Click, ChosenRapportsList.DoubleClick
-        For Each row In ChosenRapportsList.Selected.Rows
+        For Each row As Infragistics.Win.UltraWinGrid.UltraGridRow In ChosenRapportsList.Selected.Rows.All
             ' RTF rows are not put back because their entry never left the list.
             If row.Cells(1).Value <> "rtffile" Then
                 AvailableRapports.Rows.Add(New Object() {row.Cells(0).Value, row.Cells(1).Value, row.Cells(2).Value})

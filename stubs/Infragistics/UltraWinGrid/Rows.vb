@@ -478,6 +478,13 @@ Namespace Infragistics.Win.UltraWinGrid
             Return List.Contains(row)
         End Function
 
+        ''' <summary>A copy of the selected rows, to walk while rows are deleted.</summary>
+        Public ReadOnly Property All As Object()
+            Get
+                Return List.ToArray()
+            End Get
+        End Property
+
         Public Function GetEnumerator() As RowEnumerator
             Return New RowEnumerator(List.ToArray())
         End Function
