@@ -394,6 +394,7 @@ Public Class Compatibility
                 ' This check is separate from the column add, so it also fills files where the
                 ' columns exist but hold nothing.
                 projetChecked = False
+                objVideCommand.Dispose()
                 objVideCommand = videConn.CreateCommand
                 ' Defaults are written only when no row has a non-null PourcentVersementSignature.
                 ' An empty table reads nothing and the UPDATEs then touch no row.
@@ -442,6 +443,7 @@ Public Class Compatibility
                 End If
 
                 projetChecked = False
+                objCommand.Dispose()
                 objCommand = projetConn.CreateCommand
                 objCommand.CommandText = "select * from autresproprietes where PourcentVersementSignature is not null"
                 DataReader = objCommand.ExecuteReader()
@@ -663,10 +665,10 @@ COMMIT;"
                     ' becomes three. A "\(" at the very start of the text has no preceding
                     ' character and is left unchanged. Text already converted has a backslash
                     ' before "\(", so it no longer matches and a rerun changes nothing.
-                    formule = Regex.Replace(formule, "([^\\])\\\(", "$1\\\(")
+                    formule = Regex.Replace(formule, "(?<=[^\\])\\\(", "\\\(")
                     ' Closing brackets get the same change, but only in rows selected for an
                     ' escaped opening bracket. A row with only "\)" is never read.
-                    formule = Regex.Replace(formule, "([^\\])\\\)", "$1\\\)")
+                    formule = Regex.Replace(formule, "(?<=[^\\])\\\)", "\\\)")
 
                     objCommand.Dispose()
                     objCommand = itemsConn.CreateCommand
@@ -675,6 +677,8 @@ COMMIT;"
                     objCommand.Parameters.AddWithValue("@noActivite", noActivite)
                     objCommand.ExecuteNonQuery()
                 End While
+
+                dataReader.Close()
 
                 objCommand.Dispose()
                 objCommand = itemsConn.CreateCommand
@@ -689,8 +693,8 @@ COMMIT;"
                     description = dataReader("Description")
                     valeur = dataReader("Valeur")
 
-                    valeur = Regex.Replace(valeur, "([^\\])\\\(", "$1\\\(")
-                    valeur = Regex.Replace(valeur, "([^\\])\\\)", "$1\\\)")
+                    valeur = Regex.Replace(valeur, "(?<=[^\\])\\\(", "\\\(")
+                    valeur = Regex.Replace(valeur, "(?<=[^\\])\\\)", "\\\)")
 
                     objCommand.Dispose()
                     objCommand = itemsConn.CreateCommand
