@@ -271,7 +271,7 @@ Public Class Contacts
                 Trouver(tabAdresse(i))
             End If
             '<Adresse2> Ville (Province)
-            If Convert.ToString(c.Cells("Ville").Value) <> "" Or Convert.ToString(c.Cells("Province").Value) <> "Québec" Then
+            If Convert.ToString(c.Cells("Ville").Value) <> "" Or (Convert.ToString(c.Cells("Province").Value) <> "" And Convert.ToString(c.Cells("Province").Value) <> "Québec") Then
                 Dim province As String = " (" & Convert.ToString(c.Cells("Province").Value) & ")"
                 If province = " ()" Then
                     province = ""
@@ -316,7 +316,7 @@ Public Class Contacts
 
             'INFO1 TelTravail
             Trouver(tabInfos(i))
-            If c.Cells("TelTravail").Value <> "" Then
+            If Convert.ToString(c.Cells("TelTravail").Value) <> "" Then
                 Colonne1.SelectedText = "Tel. travail: " + c.Cells("TelTravail").Value
                 If Convert.ToString(c.Cells("PosteTravail").Value) <> "" Then
                     ' After the assignment the selection is empty at the end of the inserted text,
@@ -328,7 +328,7 @@ Public Class Contacts
             End If
 
             'INFO2 TelTravail2
-            If c.Cells("TelTravail2").Value <> "" Then
+            If Convert.ToString(c.Cells("TelTravail2").Value) <> "" Then
                 Colonne1.SelectedText = "Tel. travail 2: " + c.Cells("TelTravail2").Value
                 If Convert.ToString(c.Cells("PosteTravail2").Value) <> "" Then
                     Colonne1.SelectedText = Colonne1.SelectedText + " ext. " + Convert.ToString(c.Cells("PosteTravail2").Value)
@@ -338,14 +338,14 @@ Public Class Contacts
             End If
 
             'INFO3 TelMaison
-            If c.Cells("TelMaison").Value <> "" Then
+            If Convert.ToString(c.Cells("TelMaison").Value) <> "" Then
                 Colonne1.SelectedText = "Tel. maison: " + c.Cells("TelMaison").Value
                 i += 1
                 Trouver(tabInfos(i))
             End If
 
             'INFO4 Cell
-            If c.Cells("Cell").Value <> "" Then
+            If Convert.ToString(c.Cells("Cell").Value) <> "" Then
                 Colonne1.SelectedText = "Cellulaire: " + c.Cells("Cell").Value
                 i += 1
                 Trouver(tabInfos(i))
@@ -353,14 +353,14 @@ Public Class Contacts
 
 
             'INFO5 Fax
-            If c.Cells("Fax").Value <> "" Then
+            If Convert.ToString(c.Cells("Fax").Value) <> "" Then
                 Colonne1.SelectedText = "Fax: " + c.Cells("Fax").Value
                 i += 1
                 Trouver(tabInfos(i))
             End If
 
             'INFO6 Courriel
-            If c.Cells("Courriel").Value <> "" Then
+            If Convert.ToString(c.Cells("Courriel").Value) <> "" Then
                 Colonne1.SelectedText = "Courriel: " + c.Cells("Courriel").Value
                 i += 1
             End If
@@ -376,7 +376,7 @@ Public Class Contacts
             Colonne1.SelectedText = " " + Convert.ToString(c.Cells("Notes").Value)
             Trouver("<NotesTitre>")
             ' The "Notes" title is shown only when there are notes.
-            If c.Cells("Notes").Value = "" Then
+            If Convert.ToString(c.Cells("Notes").Value) = "" Then
                 Colonne1.SelectedText = " "
             Else
                 Colonne1.SelectedText = "Notes"
@@ -572,24 +572,28 @@ Public Class Contacts
             Dim c As UltraGridRow = TableauPersonnes.Selected.Rows(0)
 
             Dim expediteur As String = "123 rue Principale" & vbCrLf & "Exempleville (QC)" & vbCrLf & "A1A 1A1"
-            e.Graphics.DrawString(expediteur, New System.Drawing.Font("Arial", 10), Brushes.Black, e.MarginBounds.Left + 20, e.MarginBounds.Top + 65)
+            Using fontExp As New System.Drawing.Font("Arial", 10)
+                e.Graphics.DrawString(expediteur, fontExp, Brushes.Black, e.MarginBounds.Left + 20, e.MarginBounds.Top + 65)
+            End Using
 
             e.Graphics.DrawImage(MiniLogo.Images(0), e.MarginBounds.Left + 20, e.MarginBounds.Top + 20)
 
             Dim adresseDestin As String
 
             ' With no province only the city is printed, without parentheses.
-            If c.Cells("Province").Value = "" Then
+            If Convert.ToString(c.Cells("Province").Value) = "" Then
                 adresseDestin = c.Cells("Ville").Value
             Else
                 adresseDestin = c.Cells("Ville").Value + " (" + c.Cells("Province").Value + ")"
             End If
 
 
-            e.Graphics.DrawString(CStr(c.Cells("NomFiche").Value), New System.Drawing.Font("Arial Black", 12), Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150)
-            e.Graphics.DrawString(CStr(c.Cells("NoRue").Value), New System.Drawing.Font("Arial", 11), Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 30)
-            e.Graphics.DrawString(adresseDestin, New System.Drawing.Font("Arial", 11), Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 50)
-            e.Graphics.DrawString(CStr(c.Cells("CodePostal").Value), New System.Drawing.Font("Arial", 11), Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 70)
+            Using fontNom As New System.Drawing.Font("Arial Black", 12), fontAdr As New System.Drawing.Font("Arial", 11)
+                e.Graphics.DrawString(CStr(c.Cells("NomFiche").Value), fontNom, Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150)
+                e.Graphics.DrawString(CStr(c.Cells("NoRue").Value), fontAdr, Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 30)
+                e.Graphics.DrawString(adresseDestin, fontAdr, Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 50)
+                e.Graphics.DrawString(CStr(c.Cells("CodePostal").Value), fontAdr, Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 70)
+            End Using
 
 
             c = Nothing
