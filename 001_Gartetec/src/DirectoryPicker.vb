@@ -182,6 +182,7 @@ Public Class DirectoryPicker
 
             Catch ex As System.Exception
                 MessageBox.Show("Impossible de créer le répertoire")
+                Exit Sub
             End Try
 
             Dim projectNode As Infragistics.Win.UltraWinTree.UltraTreeNode
@@ -214,15 +215,15 @@ Public Class DirectoryPicker
 
         If Directory.Exists(e.Node.DataKey) Then
             Dim fichier$ = e.LabelEditText
-            fichier$.Replace("\", "")
-            fichier$.Replace("/", "")
-            fichier$.Replace(":", "")
-            fichier$.Replace("?", "")
-            fichier$.Replace("*", "")
-            fichier$.Replace(Chr(34), "")
-            fichier$.Replace("<", "")
-            fichier$.Replace(">", "")
-            fichier$.Replace("|", "")
+            fichier$ = fichier$.Replace("\", "")
+            fichier$ = fichier$.Replace("/", "")
+            fichier$ = fichier$.Replace(":", "")
+            fichier$ = fichier$.Replace("?", "")
+            fichier$ = fichier$.Replace("*", "")
+            fichier$ = fichier$.Replace(Chr(34), "")
+            fichier$ = fichier$.Replace("<", "")
+            fichier$ = fichier$.Replace(">", "")
+            fichier$ = fichier$.Replace("|", "")
             Try
                 ' Old and new paths share the parent, e.g. "C:\Photos\Nouveau dossier" moves to
                 ' "C:\Photos\Chantier".
@@ -230,6 +231,7 @@ Public Class DirectoryPicker
                 e.Node.DataKey = Directory.GetParent(e.Node.DataKey).ToString & "\" & fichier$
                 e.Node.Selected = True
                 e.Node.Text = fichier$
+                e.LabelEditText = fichier$
                 ' Re-runs the selection handler so NomRepertoire and repertoireChoisi take the new
                 ' path.
                 UltraTree1_AfterSelect(ArbreRepertoires, New SelectEventArgs(ArbreRepertoires.SelectedNodes))
