@@ -100,6 +100,7 @@ Public Class FacadeControleur
         Dim appA As Infragistics.Win.Appearance
         Dim iteration As Integer = 0
         Dim indice As Integer = 0
+        Dim sautsConsecutifs As Integer = 0
         ' Nodes are placed only once their parent is in the tree, so listeNoeuds need not list
         ' parents first. A node whose parent is not placed yet is skipped and retried later, with
         ' indice moving round-robin through the list. Example with C under B, B under A and A a
@@ -140,22 +141,25 @@ Public Class FacadeControleur
             Else
                 'recherche parent
                 If arbre.GetNodeByKey(CType(listeNoeuds(indice), Node).NoParent) Is Nothing Then
-                    ' The parent counts as lost only when this is the last node left. While other
-                    ' nodes remain, the parent may still be placed, so the node is skipped
-                    ' instead.
-                    If listeNoeuds.Count = 1 Then  'donc noeud est le dernier, et son parent n'est pas trouvable...
+                    ' The parent counts as lost when this is the last node left, or when every
+                    ' remaining node has been skipped in a row. Otherwise the parent may still be
+                    ' placed, so the node is skipped instead.
+                    If listeNoeuds.Count = 1 OrElse sautsConsecutifs >= listeNoeuds.Count Then  'donc noeud est le dernier, et son parent n'est pas trouvable...
                         MessageBox.Show("Erreur: Impossible de trouver ou placer la pièce " & CType(listeNoeuds(indice), Node).Nom & ". Elle sera ajoutée à la fin du projet. SVP contacter le support technique si vous avez besoin d'aide")
                         ' The Node in Tag is retagged as a building, but DataKey above still holds
-                        ' the type read from the file. Exit While then skips the spreadsheet check
-                        ' and the RemoveAt below.
+                        ' the type read from the file. For the last node, Exit While then skips the
+                        ' spreadsheet check and the RemoveAt below; otherwise it is removed below.
                         CType(listeNoeuds(indice), Node).Type = "Bâtiment"
                         ' This needs a node keyed "0" to be in the tree already.
                         arbre.GetNodeByKey("0").Nodes.Add(nouvNoeud)
-                        Exit While
+                        If listeNoeuds.Count = 1 Then
+                            Exit While
+                        End If
                     Else
                         ' Skip this node for now. The Mod wraps back to the start after the last
                         ' entry.
                         indice = (indice + 1) Mod listeNoeuds.Count
+                        sautsConsecutifs = sautsConsecutifs + 1
                         Continue While
                     End If
 
@@ -163,6 +167,8 @@ Public Class FacadeControleur
                     arbre.GetNodeByKey(CType(listeNoeuds(indice), Node).NoParent).Nodes.Add(nouvNoeud)
                 End If
             End If
+
+            sautsConsecutifs = 0
 
             'cas ou la piece courrante est une feuille de calcul
             If CType(listeNoeuds(indice), Node).Type = "Feuille de calcul" Then
@@ -884,9 +890,11 @@ Public Class FacadeControleur
         'Connection
         Dim connection As SqliteConnection
         connection = New SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\db\projet.db,version=3")
+        Dim command As SqliteCommand = Nothing
+        Dim dataReader As SqliteDataReader = Nothing
+        Try
         connection.Open()
-        Dim command As SqliteCommand = connection.CreateCommand
-        Dim dataReader As SqliteDataReader
+        command = connection.CreateCommand
 
         command.CommandText = "SELECT * FROM Contacts WHERE Classification = 'Client'"
         dataReader = command.ExecuteReader()
@@ -1008,11 +1016,13 @@ Public Class FacadeControleur
         'enregistrer
         fenetrePrin.UltraToolbarsManager1.Tools.Item("Enregistrer").SharedProps.Enabled = True
 
+        Finally
         'clean up
         connection.Close()
-        dataReader.Dispose()
-        command.Dispose()
+        If dataReader IsNot Nothing Then dataReader.Dispose()
+        If command IsNot Nothing Then command.Dispose()
         connection.Dispose()
+        End Try
     End Sub
 
     Public Sub getInfosProj(ByRef noProjet As String, ByRef noProjetExt As String, ByRef description As String, ByRef typeProjet As String, ByRef typeBatiment As String, ByRef noRueProjet As String, ByRef villeProjet As String, ByRef provinceProjet As String, ByRef paysProjet As String, ByRef codePostalProjet As String, ByRef preparePar As String)
