@@ -26,6 +26,8 @@ Public Class Facturation
             SQLDBPath.Open()
 
             SQLComm = SQLDBPath.CreateCommand()
+            SQLRead = Nothing
+            Try
             If looseMatch Then
                 ' Loose mode adds a trailing % for a prefix search. Quotes are doubled and any %
                 ' typed by the user is stripped, so the name stays inside the literal.
@@ -53,9 +55,14 @@ Public Class Facturation
                 End If
             End If
 
-            SQLRead.Close()
-            SQLRead.Dispose()
-            SQLDBPath.Close()
+            Finally
+                If SQLRead IsNot Nothing Then
+                    SQLRead.Close()
+                    SQLRead.Dispose()
+                End If
+                SQLComm.Dispose()
+                SQLDBPath.Close()
+            End Try
         End If
 
     End Sub
