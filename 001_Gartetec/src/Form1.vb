@@ -24,6 +24,8 @@ Public Class Form1
         Dim RptBlanc As New RptBlank
         CrystalReportViewer1.ReportSource = RptBlanc
         Application.DoEvents()
+        CrystalReportViewer1.ReportSource = Nothing
+        RptBlanc.Dispose()
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.HandleCreated
