@@ -63,17 +63,19 @@ Partial Public Class FormePiece
                 ajusteCamera()
 
             Case "ImporterShape"
-                Dim importer As New ImporterShape
-                importer.fenetrePrin = Me.fenetrePrin
-                ' Walls are reloaded only when the import is confirmed.
-                If importer.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                    loadlistemurs(False)
-                End If
+                Using importer As New ImporterShape
+                    importer.fenetrePrin = Me.fenetrePrin
+                    ' Walls are reloaded only when the import is confirmed.
+                    If importer.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                        loadlistemurs(False)
+                    End If
+                End Using
                 ajusteCamera()
 
             Case "Aide"
-                Dim fenAide As New Aide
-                fenAide.ShowDialog()
+                Using fenAide As New Aide
+                    fenAide.ShowDialog()
+                End Using
 
         End Select
 
