@@ -49,6 +49,8 @@ Partial Public Class FormePiece
             GImage.CopyFromScreen(New Point(position.X, position.Y), _
                                   New Point(0, 0), _
                                   New Size(PanelD3D.Width, PanelD3D.Height))
+            GImage.Dispose()
+            G.Dispose()
             ' The second capture reuses the same screen position, so the panel must not move
             ' between the two captures.
             zoom(False)
@@ -61,15 +63,21 @@ Partial Public Class FormePiece
             GImage.CopyFromScreen(New Point(position.X, position.Y), _
                                     New Point(0, 0), _
                                     New Size(PanelD3D.Width, PanelD3D.Height))
+            GImage.Dispose()
+            G.Dispose()
 
             pb.Show()
             Application.DoEvents()
 
             'redimensionne le screen shot pour 194x144
-            screenshot = New Bitmap(screenshot, 194, 144)
+            Dim screenshotOriginal As Image = screenshot
+            screenshot = New Bitmap(screenshotOriginal, 194, 144)
+            screenshotOriginal.Dispose()
             ' The black-and-white image is copied at the full panel size, unlike the colour image,
             ' which is scaled down.
-            screenshotBW = New Bitmap(screenshotBW, screenshotBW.Width, screenshotBW.Height)
+            Dim screenshotBWOriginal As Image = screenshotBW
+            screenshotBW = New Bitmap(screenshotBWOriginal, screenshotBWOriginal.Width, screenshotBWOriginal.Height)
+            screenshotBWOriginal.Dispose()
             pb.UltraProgressBar1.Value = 38
             pb.UltraProgressBar1.Value = 47
             PanelD3D.Focus()
@@ -315,7 +323,11 @@ Partial Public Class FormePiece
         listeMursOffset.Clear()
         MurConstruction = Nothing
 
+        If vbufSurfaceInt2 IsNot Nothing Then
+            vbufSurfaceInt2.Dispose()
+        End If
         vbufSurfaceInt2 = Nothing
+        If vbufsurfaceFond IsNot Nothing Then vbufsurfaceFond.Dispose()
         vbufsurfaceFond = Nothing
 
         'efface les donn?es dans le tableau
@@ -362,6 +374,9 @@ Partial Public Class FormePiece
                     Drawing.Color.FromArgb(0, 107, 164, 200).ToArgb)
             Next
             tess = Nothing
+            If vbufSurfaceInt2 IsNot Nothing Then
+                vbufSurfaceInt2.Dispose()
+            End If
             vbufSurfaceInt2 = New VertexBuffer(GetType(CustomVertex.PositionColored), primCountSurfaceInt2 * 3, myDevice, Usage.WriteOnly Or Usage.SoftwareProcessing, _
                             CustomVertex.PositionColored.Format, Pool.Managed)
             vbufSurfaceInt2.SetData(listepoints2, 0, LockFlags.None)
@@ -550,6 +565,9 @@ Partial Public Class FormePiece
         If listeMurs.Count > 0 Then
             mode = "FormePiece"
             fini = False
+            If vbufSurfaceInt2 IsNot Nothing Then
+                vbufSurfaceInt2.Dispose()
+            End If
             vbufSurfaceInt2 = Nothing
             ' The last wall becomes the wall under construction again, with its end following the
             ' mouse converted to space coordinates.
