@@ -26,7 +26,7 @@ Partial Public Class FormePiece
             mur = Nothing
         Else
             Dim mur As Mur = CType(listeMurs(indexMur), Mur)
-            MursData.Rows.Insert(indexMur, False, Not CType(listeMurs(indexMur), Mur).supprime, Nothing, mur.locked, mur.nom, mur.longueur, mur.longueurM, Math.Round(mur.longueurPi), Math.Round(mur.longueurPo, 1), mur.angle * 180 / Math.PI)
+            MursData.Rows.Insert(indexMur, False, Not CType(listeMurs(indexMur), Mur).supprime, Nothing, mur.locked, mur.nom, mur.longueur, convertitLong(mur.longueurM, "P.L.", "M."), Math.Round(mur.longueurPi), Math.Round(mur.longueurPo, 1), mur.angle * 180 / Math.PI)
             mur = Nothing
         End If
 
