@@ -107,6 +107,7 @@ Partial Public Class FormePiece
                 tesselationOffset = Nothing
                 ' The buffer is only built when there is at least one vertex to store.
                 If tabVertexOffset.Length > 0 Then
+                    If vbufsurfaceFond IsNot Nothing Then vbufsurfaceFond.Dispose()
                     vbufsurfaceFond = New VertexBuffer(GetType(CustomVertex.PositionColored), primCountSurfaceFondation * 3, myDevice, Usage.WriteOnly Or Usage.SoftwareProcessing, CustomVertex.PositionColored.Format, Pool.Managed)
                     vbufsurfaceFond.SetData(tabVertexOffset, 0, LockFlags.None)
                 End If
@@ -162,7 +163,7 @@ Partial Public Class FormePiece
                     ElseIf Math.Round(mur1.debut.y, 3) = Math.Round(mur1.fin.y, 3) And Math.Round(mur1.debut.y, 3) = Math.Round(mur2.debut.y, 3) And Math.Round(mur1.debut.y, 3) = Math.Round(mur2.fin.y, 3) Then
                         'cas ou les lignes sont horizontales et superposées
                         pointIntersection.Y = CType(mur1.fin.y, Single)
-                        pointIntersection.X = CType((mur1.fin.x + (mur2.fin.x)) / 2, Single)
+                        pointIntersection.X = CType((mur1.fin.x + (mur2.debut.x)) / 2, Single)
 
                         mur1.modifiePointFin(New Vector2double(pointIntersection.X, pointIntersection.Y))
                         mur2.modifiePointDebut(New Vector2double(pointIntersection.X, pointIntersection.Y))
