@@ -160,6 +160,7 @@ Public Class FraisEtProfit
             ' Writes to the template file used for new projects, not to the open project. The
             ' current project was already updated through facade above.
             SQLConnVide = New SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\templates\vide.bft,version=3")
+            Try
             SQLConnVide.Open()
             SQLCommVide = SQLConnVide.CreateCommand
             ' There is no WHERE clause, so every row of AutresProprietes receives these values.
@@ -172,6 +173,10 @@ Public Class FraisEtProfit
 
             SQLCommVide.Prepare()
             SQLCommVide.ExecuteNonQuery()
+            Finally
+                If SQLCommVide IsNot Nothing Then SQLCommVide.Dispose()
+                SQLConnVide.Close()
+            End Try
         End If
     End Sub
 
