@@ -85,6 +85,7 @@ Public Class GestionCoutsAdd
                 ' then refreshes the total.
                 Me.TableauFactures.Selected.Rows(0).Delete(False)
             End If
+            cd.Dispose()
         End If
     End Sub
     ' on a clique OK pour sauvegarder les couts dans la base de donnee
