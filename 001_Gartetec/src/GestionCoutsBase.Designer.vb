@@ -461,7 +461,7 @@ Partial Class GestionCoutsBase
         Appearance39.BackGradientStyle = Infragistics.Win.GradientStyle.BackwardDiagonal
         Appearance39.BorderColor = System.Drawing.SystemColors.ControlDark
         Me.PrintButton.Appearance = Appearance39
-        Me.PrintButton.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.PrintButton.DialogResult = System.Windows.Forms.DialogResult.None
         Appearance40.BackColor = System.Drawing.SystemColors.ControlLightLight
         Appearance40.BackColor2 = System.Drawing.SystemColors.ControlLightLight
         Me.PrintButton.HotTrackAppearance = Appearance40
