@@ -96,6 +96,7 @@ Public Class GestionCoutsBase
                 TableauCouts.ActiveCell.Value = petiteFenetre.totalFactures
             End If
         End If
+        petiteFenetre.Dispose()
     End Sub
 
     Private Sub Couts_CellDataUpdated(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinDataSource.CellDataUpdatedEventArgs) Handles Couts.CellDataUpdated
@@ -224,6 +225,7 @@ Public Class GestionCoutsBase
             ' The export overwrites any existing file, and accented category names are written in
             ' ISO-8859-1.
             strwriter = New StreamWriter(SaveFileDialog1.FileName, False, Encoding.GetEncoding("ISO-8859-1"))
+            Try
 
             'Exportation Noms de colonnes
             For Each column In Couts.Band.Columns
@@ -284,8 +286,10 @@ Public Class GestionCoutsBase
             Next row
 
             'fermer et flusher le stream
-            strwriter.Close()
-            strwriter.Dispose()
+            Finally
+                strwriter.Close()
+                strwriter.Dispose()
+            End Try
             MessageBox.Show("Exportation terminée avec succès")
 
         End If
