@@ -26,9 +26,10 @@ Public Class ImporterShape
         If Not fenetrePrin.Pieces.ActiveNode Is Nothing And Not Pieces.ActiveNode Is Nothing Then
             Dim nodesource As Node = Pieces.ActiveNode.Tag
             Dim nodedest As Node = fenetrePrin.Pieces.ActiveNode.Tag
+            Dim mursSource As ArrayList = nodesource.listeMurs
             'Copie
             nodedest.listeMurs = New ArrayList
-            For Each m As Mur In nodesource.listeMurs
+            For Each m As Mur In mursSource
                 nodedest.listeMurs.Add(New Mur(New Vector2double(m.debut.x, m.debut.y), New Vector2double(m.fin.x, m.fin.y), m.nom, m.murExterieur, m.supprime, m.murInsono, m.murIntNC, Nothing, 0.1F))
             Next
             nodedest.Dimensions = nodesource.Dimensions.Clone
