@@ -54,6 +54,7 @@ Partial Public Class InfosProjet
         ' nothing below runs, including the tab rename and refreshGroups.
         If nomFiche.Tag <> nomFiche.Text Then
             SQLConn.Open()
+            Try
             SQLComm = SQLConn.CreateCommand
             Dim nomFicheParam = SQLComm.CreateParameter()
             nomFicheParam.ParameterName = "@nomFiche"
@@ -105,10 +106,14 @@ Partial Public Class InfosProjet
 
 
             End If
+            Finally
             ' The reader is closed before the connection it reads from.
-            SQLRead.Close()
-            SQLRead.Dispose()
+            If SQLRead IsNot Nothing Then
+                SQLRead.Close()
+                SQLRead.Dispose()
+            End If
             SQLConn.Close()
+            End Try
 
             ' For the supplier, subcontractor and professional tabs, a non-empty type field names
             ' the tab. Otherwise the file name does. This runs whether or not a record was found.
