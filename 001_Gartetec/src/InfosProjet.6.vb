@@ -18,7 +18,7 @@ Partial Public Class InfosProjet
     ''' chooses which card group receives the chosen contact.
     ''' </summary>
     Private Sub OuvrirFenContact_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim frmContact As New Contacts
+        Using frmContact As New Contacts
         frmContact.modeInsertionProjet = True
         frmContact.ShowDialog()
 
@@ -54,6 +54,7 @@ Partial Public Class InfosProjet
                     rechercheContact(False, NomFichePro, NomCompagniePro, PrenomPersonnePro, NomPersonnePro, PostePro, NoRuePro, VillePro, ProvincePro, PaysPro, CodePostalPro, TelTravailPro, TelMaisonPro, CellPro, FaxPro, CourrielPro, NotesPro, wwwPro, TelTravail2Pro, PosteTravailPro, PosteTravail2Pro, TabsPro)
             End Select
         End If
+        End Using
     End Sub
 
 #End Region
