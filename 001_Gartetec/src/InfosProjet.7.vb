@@ -329,10 +329,15 @@ Partial Public Class InfosProjet
             ' 300 plus LargeChange, so the thumb's last position still reaches that offset.
             UltraScrollBar1.Maximum = Panel1.Size.Height - Me.Size.Height
             UltraScrollBar1.Maximum += UltraScrollBar1.LargeChange
+            If UltraScrollBar1.Value > Panel1.Size.Height - Me.Size.Height Then
+                UltraScrollBar1.Value = Panel1.Size.Height - Me.Size.Height
+            End If
+            Panel1.Location = New Point(Panel1.Location.X, 0 - UltraScrollBar1.Value)
         Else
             ' This resets the panel to the top, so no offset from earlier scrolling is left once
             ' the scrollbar is disabled.
             Panel1.Location = New Point(0, 0)
+            UltraScrollBar1.Value = UltraScrollBar1.Minimum
             UltraScrollBar1.Enabled = False
         End If
     End Sub
