@@ -300,6 +300,7 @@ Partial Public Class MainBase
                     toutesLesNodes(noeud1, listeTemp)
                 Loop
                 facade.setOrdreEtAncetres(listeTemp)
+                VarGlob.pb.Hide()
                 ' This report gets Nothing instead of the built list. The hierarchy still reaches
                 ' the facade through setOrdreEtAncetres.
                 facade.afficherRapport(e.Tool.Key, VerificationErreurs, Nothing, False, "", "")
@@ -523,9 +524,11 @@ Partial Public Class MainBase
             Case "Nettoyage"
                 Dim nettoyage As New Nettoyage
                 nettoyage.facade = facade
-                ' This reads the active node's Tag before any null check, so it expects a node to
-                ' be active when Nettoyage is chosen.
-                facade.setListeActivites(CType(Pieces.ActiveNode.Tag, Node).Activites, fenetreProprietesPiece.TableauActivites)
+                ' This reads the active node's Tag only when a node is active when Nettoyage is
+                ' chosen.
+                If Not Pieces.ActiveNode Is Nothing Then
+                    facade.setListeActivites(CType(Pieces.ActiveNode.Tag, Node).Activites, fenetreProprietesPiece.TableauActivites)
+                End If
                 nettoyage.ShowDialog()
                 ' The cleanup dialog can leave no node active. The first root node is then
                 ' activated, which needs at least one root node.
