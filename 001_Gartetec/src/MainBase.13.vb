@@ -204,9 +204,11 @@ Partial Public Class MainBase
 
     Friend Sub VerificationBouton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles VerificationBouton.Click
 
-        ' ActiveNode must be set, because the cast reads its Tag. The active node's activities are
-        ' pushed into the activity table before the whole tree is checked.
-        facade.setListeActivites(CType(Me.Pieces.ActiveNode.Tag, Node).Activites, Me.fenetreProprietesPiece.TableauActivites)
+        ' When a node is active, the cast reads its Tag and its activities are pushed into the
+        ' activity table before the whole tree is checked.
+        If Not Me.Pieces.ActiveNode Is Nothing Then
+            facade.setListeActivites(CType(Me.Pieces.ActiveNode.Tag, Node).Activites, Me.fenetreProprietesPiece.TableauActivites)
+        End If
         Dim lesNodes As New ArrayList
         Dim nodeP As Infragistics.Win.UltraWinTree.UltraTreeNode
         ' Each root node is added to the list first, and then passed with the same list to
@@ -353,6 +355,7 @@ Partial Public Class MainBase
             Dim clear As Pen
             clear = New Pen(Color.Black, 2)
             e.Graphics.DrawImageUnscaled(Me.IconesOutils.Images(10), New Point(2, 3))
+            clear.Dispose()
         End If
     End Sub
 
