@@ -165,6 +165,7 @@ Partial Public Class MainBase
         ' Count and shows the end message with the count.
         nouvelleRecherche = True
         BoutonSuivant_Click(Nothing, Nothing)
+        If resultatsRecherche Is Nothing Then Exit Sub
         For i As Integer = 0 To resultatsRecherche.Count - 1
             BoutonRemplacer_Click(Nothing, Nothing)
         Next
@@ -187,6 +188,7 @@ Partial Public Class MainBase
     End Sub
 
     Friend Sub BoutonSuivantQte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoutonSuivantQte.Click
+        If Pieces.ActiveNode Is Nothing Then Exit Sub
 
         If nouvelleRechercheQte Then
             facade.setListeActivites(CType(Pieces.ActiveNode.Tag, Node).Activites, fenetreProprietesPiece.TableauActivites)
@@ -358,6 +360,7 @@ Partial Public Class MainBase
     End Sub
 
     Friend Sub BoutonRemplacerToutQte_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BoutonRemplacerToutQte.Click
+        If Pieces.ActiveNode Is Nothing Then Exit Sub
         pb.Message.Text = "Remplacement en cours..."
         pb.UltraProgressBar1.Value = 0
         pb.Show()
@@ -385,7 +388,9 @@ Partial Public Class MainBase
 
         pb.Hide()
 
-        BoutonRemplacerQte_Click(Nothing, Nothing)
+        If Not resultatsRechercheQte Is Nothing AndAlso resultatsRechercheQte.Count > 0 Then
+            BoutonRemplacerQte_Click(Nothing, Nothing)
+        End If
 
 
     End Sub
