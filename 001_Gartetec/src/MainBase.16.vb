@@ -35,11 +35,11 @@ Partial Public Class MainBase
     Private Sub BarreCalcul_ItemDropped(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinExplorerBar.ItemDroppedEventArgs) Handles BarreCalcul.ItemDropped
         Dim nodeADeplacer As UltraTreeNode
         ' The tree order follows the bar order. An item dropped first has no item above it, so its
-        ' node goes before the node of the item now second. This needs at least two items in group
-        ' 0. Any other item's node goes after the node of the item just above it.
+        ' node goes before the node of the item now second. With a single item in group 0 there is
+        ' nothing to reorder. Any other item's node goes after the node of the item just above it.
         If e.Item.Index = 0 Then
             'aka vite
-            Pieces.GetNodeByKey(e.Item.Key).Reposition(Pieces.GetNodeByKey(BarreCalcul.Groups(0).Items(1).Key), NodePosition.Previous)
+            If BarreCalcul.Groups(0).Items.Count > 1 Then Pieces.GetNodeByKey(e.Item.Key).Reposition(Pieces.GetNodeByKey(BarreCalcul.Groups(0).Items(1).Key), NodePosition.Previous)
         Else
             Pieces.GetNodeByKey(e.Item.Key).Reposition(Pieces.GetNodeByKey(BarreCalcul.Groups(0).Items(e.Item.Index - 1).Key), NodePosition.Next)
         End If
@@ -64,6 +64,7 @@ Partial Public Class MainBase
             ' An empty category also gets a condition on "Accessoires Divers", next to the
             ' condition on the empty text.
             If nouvelleCategorie = "" Then
+                fenetreProprietesPiece.TableauActivites.DisplayLayout.Bands(0).ColumnFilters("CategItem").LogicalOperator = Infragistics.Win.UltraWinGrid.FilterLogicalOperator.Or
                 fenetreProprietesPiece.TableauActivites.DisplayLayout.Bands(0).ColumnFilters("CategItem").FilterConditions.Add(Infragistics.Win.UltraWinGrid.FilterComparisionOperator.Equals, "Accessoires Divers")
             End If
         End If

@@ -185,6 +185,12 @@ Namespace Infragistics.Win.UltraWinGrid
         GroupLayout
     End Enum
 
+    ''' <summary>How the conditions on one column combine.</summary>
+    Public Enum FilterLogicalOperator
+        [And]
+        [Or]
+    End Enum
+
     ''' <summary>How a filter condition compares a cell's value with its operand.</summary>
     Public Enum FilterComparisionOperator
         Equals

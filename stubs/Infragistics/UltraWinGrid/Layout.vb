@@ -504,9 +504,10 @@ Namespace Infragistics.Win.UltraWinGrid
         End Function
     End Class
 
-    ''' <summary>The conditions on one column; a row passes when it meets all of them.</summary>
+    ''' <summary>The conditions on one column; a row passes when it meets all of them (any of them with Or).</summary>
     Public Class ColumnFilter
         Public ReadOnly Property FilterConditions As FilterConditionsCollection
+        Public Property LogicalOperator As FilterLogicalOperator = FilterLogicalOperator.And
         Private ReadOnly _key As String
 
         Friend Sub New(band As UltraGridBand, key As String)
@@ -517,10 +518,11 @@ Namespace Infragistics.Win.UltraWinGrid
         Friend Function Passes(row As UltraGridRow) As Boolean
             If FilterConditions.Count = 0 Then Return True
             Dim value As Object = row.Cells(_key).Value
+            Dim ou As Boolean = (LogicalOperator = FilterLogicalOperator.Or)
             For Each c As FilterCondition In FilterConditions
-                If Not c.Meets(value) Then Return False
+                If c.Meets(value) = ou Then Return ou
             Next
-            Return True
+            Return Not ou
         End Function
     End Class
 
