@@ -16,12 +16,15 @@ Partial Public Class MainBase
             MessageBox.Show("Une erreur s'est produite, il est recommandé de sauvegarder votre projet sous un autre nom et de redémarrer le programme" & vbNewLine & vbNewLine & e.Exception.ToString.Substring(0, e.Exception.ToString.Length))
 
 
-            Dim fichierRec As IO.StreamWriter
-            ' AppendText creates Erreurs.txt if missing and appends otherwise. This write sits
-            ' outside the Try below, so the online report is attempted only after it succeeds.
-            fichierRec = IO.File.AppendText(VarGlob.currentDirectory & "\Erreurs.txt")
-            fichierRec.Write(e.Exception.ToString & vbNewLine & vbNewLine)
-            fichierRec.Close()
+            ' AppendText creates Erreurs.txt if missing and appends otherwise. The online report
+            ' below is attempted only after this write succeeds.
+            Try
+                Using fichierRec As IO.StreamWriter = IO.File.AppendText(VarGlob.currentDirectory & "\Erreurs.txt")
+                    fichierRec.Write(e.Exception.ToString & vbNewLine & vbNewLine)
+                End Using
+            Catch exLog As Exception
+                Exit Sub
+            End Try
 
             Try
                 Dim ws As New OnlineLicenceRef.OnlineLicenceWSSoapClient
