@@ -65,6 +65,9 @@ Partial Public Class MainBase
                     mursInsonoVal = CType(Pieces.ActiveNode.Tag, Node).MursInsono
                     mursIsolVal = CType(Pieces.ActiveNode.Tag, Node).MursIsol
                 Else
+                    mursIntVal = 0
+                    mursInsonoVal = 0
+                    mursIsolVal = 0
                     For cpt As Integer = 0 To CType(Pieces.ActiveNode.Tag, Node).Dimensions.Count - 1
                         mursIntVal += CType(CType(Pieces.ActiveNode.Tag, Node).Dimensions(cpt), longLargHaut).mursInt
                         ' hauteurVal ends with the height of the last dimension row.
