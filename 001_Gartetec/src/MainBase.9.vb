@@ -107,8 +107,10 @@ Partial Public Class MainBase
                 maBoxAreYouSure = New CustomDialog
                 maBoxAreYouSure.Message().Text = "Désirez-vous vraiment supprimer """ + Pieces.ActiveNode.Text + """ et toutes ses dépendances ?"
                 maBoxAreYouSure.ShowDialog()
+                resultat = maBoxAreYouSure.DialogResult
+                maBoxAreYouSure.Dispose()
 
-                If maBoxAreYouSure.DialogResult = Windows.Forms.DialogResult.Yes Then
+                If resultat = Windows.Forms.DialogResult.Yes Then
                     ' Taken before removal, so focus can go back to the parent once the node is
                     ' gone.
                     If Not Pieces.ActiveNode.Parent Is Nothing Then
@@ -141,8 +143,8 @@ Partial Public Class MainBase
                     nodesDeletees.Add(Pieces.ActiveNode.Key)
 
                     ' Children go before the node itself, each subtree bottom-up.
-                    For Each noeudTemp In Pieces.ActiveNode.Nodes
-                        supprToutesLesNodes(noeudTemp)
+                    For i As Integer = Pieces.ActiveNode.Nodes.Count - 1 To 0 Step -1
+                        supprToutesLesNodes(Pieces.ActiveNode.Nodes(i))
                     Next
 
                     If Not Pieces.ActiveNode Is Nothing Then
@@ -212,7 +214,8 @@ Partial Public Class MainBase
     Public Sub supprToutesLesNodes(ByVal node As UltraTreeNode)
         Dim noeudTemp As UltraTreeNode
 
-        For Each noeudTemp In node.Nodes
+        For i As Integer = node.Nodes.Count - 1 To 0 Step -1
+            noeudTemp = node.Nodes(i)
             supprToutesLesNodes(noeudTemp)
         Next
 
