@@ -90,7 +90,7 @@ Partial Public Class MainBase
 
          ' A new level inherits the parent's geometry. Each wall gets new vectors, so moving a
          ' wall on one node does not move it on the other.
-         If TypeData = "Niveau" And Not Pieces.ActiveNode Is Nothing Then
+         If TypeData = "Niveau" Then
             Dim oldNode As Node = NodeParent.Tag
             NewNode.listeMurs = New ArrayList
             For Each unMur As Mur In oldNode.listeMurs
@@ -463,7 +463,7 @@ Partial Public Class MainBase
 
    Friend Sub ComboNom_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles ComboNom.KeyDown
       ' Enter submits like OK. OK_Click does not use its sender or event arguments.
-      If e.KeyCode = Keys.Enter Then
+      If e.KeyCode = Keys.Enter AndAlso OK.Enabled Then
          OK_Click(Nothing, Nothing)
       End If
    End Sub
