@@ -91,7 +91,7 @@ Public Class NodeCompare
             End If
         Next j
 
-        If Not Regex.IsMatch(companxi(companxi.GetUpperBound(0)), "[^0-9]") And Not Regex.IsMatch(compaieme(compaieme.GetUpperBound(0)), "[^0-9]") Then
+        If Regex.IsMatch(companxi(companxi.GetUpperBound(0)), "^[0-9]+$") And Regex.IsMatch(compaieme(compaieme.GetUpperBound(0)), "^[0-9]+$") Then
             Return (Convert.ToInt32(companxi(companxi.GetUpperBound(0))).CompareTo(Convert.ToInt32(compaieme(compaieme.GetUpperBound(0)))))
         End If
 
