@@ -55,7 +55,7 @@ ByVal dwRop As Integer) As Boolean
     End Sub
 
     Private Sub thumbsImages_AfterRowActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles thumbsImages.AfterRowActivate
-        DescriptionText.Text = CStr(thumbsImages.ActiveRow.Cells("Description").Value)
+        DescriptionText.Text = Convert.ToString(thumbsImages.ActiveRow.Cells("Description").Value)
 
 
         If thumbsImages.ActiveRow.Cells("TextNote").Value Is System.DBNull.Value Then
@@ -195,7 +195,9 @@ ByVal dwRop As Integer) As Boolean
         While i < total = True
             ' A note is dropped when its text is still the placeholder, or when it has no text and
             ' its ink is the same 2-byte length that appliqueModif treats as having no strokes.
-            If thumbsImages.Rows.Item(i).Cells("TextNote").Value = "Nouvelle note" Or (thumbsImages.Rows.Item(i).Cells("TextNote").Value = "" And thumbsImages.Rows.Item(i).Cells("NoteBig").Value.Length = 2) Then
+            Dim texteNote As Object = thumbsImages.Rows.Item(i).Cells("TextNote").Value
+            If texteNote Is System.DBNull.Value Then texteNote = ""
+            If texteNote = "Nouvelle note" Or (texteNote = "" And thumbsImages.Rows.Item(i).Cells("NoteBig").Value.Length = 2) Then
                 thumbsImages.Rows.Item(i).Delete(False)
                 i -= 1
                 total -= 1
@@ -287,8 +289,11 @@ ByVal dwRop As Integer) As Boolean
             End Try
             Graphic.ReleaseHdc(destDeviceContext)
             G2.ReleaseHdc(srcDeviceContext)
+            G2.Dispose()
+            Graphic.Dispose()
             ' The fixed 134 x 128 size does not keep the editor's aspect ratio.
             Dim imageAdapter As Bitmap = New Bitmap(BMP, 134, 128)
+            BMP.Dispose()
             thumbsImages.ActiveRow.Cells("NoteSmall").Value = imageAdapter
 
         Else
@@ -304,8 +309,6 @@ ByVal dwRop As Integer) As Boolean
             Dim bleu As Byte() = oInk.Ink.Save(Microsoft.Ink.PersistenceFormat.Gif)
             gr.Write(bleu, 0, bleu.Length)
                 imageNoteBig = New Bitmap(gr)
-            gr.Close()
-            gr.Dispose()
 
             Dim newBitmap As Bitmap = New Bitmap(imageNoteBig.Width, imageNoteBig.Height)
             Dim rect As New Rectangle(Point.Empty, imageNoteBig.Size)
@@ -317,6 +320,8 @@ ByVal dwRop As Integer) As Boolean
                 ' Draw the scaled image onto it. 
                 thisGraphics.DrawImageUnscaledAndClipped(imageNoteBig, rect)
             End Using
+            gr.Close()
+            gr.Dispose()
                 imageNoteBig = newBitmap
 
                 'Redimensionner
