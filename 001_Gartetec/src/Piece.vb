@@ -409,7 +409,7 @@ Public Class Piece
             ' Saving leaves the stream positioned at its end. It must be rewound before it is read
             ' into contents.
             ms.Position = 0
-            Dim contents(ms.Length) As Byte
+            Dim contents(ms.Length - 1) As Byte
             ms.Read(contents, 0, ms.Length)
 
             ' The image bytes go through a parameter and are not concatenated into the SQL.
