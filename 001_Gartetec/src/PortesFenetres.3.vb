@@ -242,6 +242,7 @@ Partial Public Class PortesFenetres
                 If TableauItem.ActiveCell.Text = "" Then
                     TableauItem.ActiveCell.CancelUpdate()
                     TableauItem.ActiveCell.Value = 0
+                    If VarGlob.calcuGlob.Visible = True Then VarGlob.calcuGlob.Hide()
                     Exit Sub
                 Else
                     If Not ValideEntree.ValideEditor(TableauItem.ActiveCell) Then
@@ -249,6 +250,7 @@ Partial Public Class PortesFenetres
                         If e.ForceExit Then
                             TableauItem.ActiveCell.CancelUpdate()
                             TableauItem.ActiveCell.Value = TableauItem.ActiveCell.OriginalValue
+                            If VarGlob.calcuGlob.Visible = True Then VarGlob.calcuGlob.Hide()
                             Exit Sub
                         Else
                             TableauItem.ActiveCell.CancelUpdate()
@@ -293,6 +295,7 @@ Partial Public Class PortesFenetres
                 If TableauAccessoires.ActiveCell.Text = "" Then
                     TableauAccessoires.ActiveCell.CancelUpdate()
                     TableauAccessoires.ActiveCell.Value = 0
+                    If VarGlob.calcuGlob.Visible = True Then VarGlob.calcuGlob.Hide()
                     Exit Sub
                 Else
 
@@ -301,6 +304,7 @@ Partial Public Class PortesFenetres
                         If e.ForceExit Then
                             TableauAccessoires.ActiveCell.CancelUpdate()
                             TableauAccessoires.ActiveCell.Value = TableauAccessoires.ActiveCell.OriginalValue
+                            If VarGlob.calcuGlob.Visible = True Then VarGlob.calcuGlob.Hide()
                             Exit Sub
                         Else
                             TableauAccessoires.ActiveCell.CancelUpdate()
@@ -367,8 +371,8 @@ Partial Public Class PortesFenetres
             e.Cancel = True
         Else
             calculeQuantiteFromDimensions()
+            CoutPOC.ButtonsRight.Item(0).Visible = False
         End If
-        CoutPOC.ButtonsRight.Item(0).Visible = False
     End Sub
 
     ''' <summary>
