@@ -194,7 +194,7 @@ Partial Public Class Projet
                     scForme.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
                     'Remets a l'origine
                     ms.Position = 0
-                    Dim binaryData(ms.Length) As Byte
+                    Dim binaryData(ms.Length - 1) As Byte
                     ms.Read(binaryData, 0, ms.Length)
 
                     ' ecrit dans la database 
@@ -212,7 +212,7 @@ Partial Public Class Projet
                     scBWForme.Save(ms, System.Drawing.Imaging.ImageFormat.Png)
                     'Remets a l'origine
                     ms.Position = 0
-                    Dim binaryData(ms.Length) As Byte
+                    Dim binaryData(ms.Length - 1) As Byte
                     ms.Read(binaryData, 0, ms.Length)
 
                     ' ecrit dans la database 
