@@ -17,6 +17,7 @@ Partial Public Class Projet
         Dim databaseConnection As New SqliteConnection("URI=file:" & filepath & ",version=3")
         databaseConnection.Open()
         Dim requete As SqliteCommand = databaseConnection.CreateCommand
+        Try
         ' The LEFT OUTER JOIN gives one row per cost line, or one row with null cost columns for
         ' an activity without costs. The ORDER BY keeps all rows of one activity next to each
         ' other, which the grouping loop below depends on.
@@ -266,9 +267,11 @@ Partial Public Class Projet
         Dim maxNoActivite As Object = requete.ExecuteScalar()
 
 
+        Finally
         databaseConnection.Close()
         requete.Dispose()
         databaseConnection.Dispose()
+        End Try
 
         Return listeActivite
     End Function
@@ -287,6 +290,9 @@ Partial Public Class Projet
         Dim dbConnectionSrc As New SqliteConnection("URI=file:" & pathFichier & ",version=3")
 
         Dim dbConnectionDst As New SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\db\projet.db,version=3")
+        Dim reader As SqliteDataReader = Nothing
+        Dim readerRead As SqliteDataReader = Nothing
+        Try
         dbConnectionDst.Open()
 
         Dim requete As SqliteCommand
@@ -308,7 +314,7 @@ Partial Public Class Projet
         ' and description. If nothing matches, noActiviteDst stays 0.
         requete.CommandText = "SELECT NoPiece, Description, NoActivite FROM Activites WHERE NoPiece = '" & pieceKey.Replace("'", "''") & "' AND Description = '" & description.Replace("'", "''") & "'"
         requete.Prepare()
-        Dim reader As SqliteDataReader = requete.ExecuteReader()
+        reader = requete.ExecuteReader()
         Dim noActiviteDst As Integer = 0
         While reader.Read()
             If Convert.ToInt32(reader.Item("NoActivite")) > noActiviteDst Then
@@ -347,7 +353,7 @@ Partial Public Class Projet
         Dim dataCoutsDst As New ArrayList
         Dim requeteRead As SqliteCommand = dbConnectionSrc.CreateCommand()
         requeteRead.CommandText = "SELECT * FROM CoutsActivite WHERE NoActivite = " & noActiviteSrc.ToString
-        Dim readerRead As SqliteDataReader = requeteRead.ExecuteReader()
+        readerRead = requeteRead.ExecuteReader()
         While readerRead.Read()
             ' The source NoLigne is dropped and lines are numbered consecutively in read order.
             ' TotalCout is recomputed as CoutUnitaire × Quantite, parsed with frLocaleGlob, and is
@@ -376,6 +382,12 @@ Partial Public Class Projet
 
         dbConnectionDst.Close()
         dbConnectionDst.Dispose()
+        Finally
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
+            If readerRead IsNot Nothing AndAlso Not readerRead.IsClosed Then readerRead.Close()
+            dbConnectionSrc.Close()
+            dbConnectionDst.Close()
+        End Try
     End Sub
 
 End Class
