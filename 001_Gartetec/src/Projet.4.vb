@@ -325,9 +325,9 @@ Partial Public Class Projet
             myCommand = sqlConnect.CreateCommand
             ' Quantity is the surface times the unit's factor, rounded to 4 places. For example, a
             ' surface of 90 on a "Verg. ca." line gives 90 × 0.111111111111111 = 9.99999999999999,
-            ' which is stored as 10. TotalCout multiplies the surface itself by the unit cost and
+            ' which is stored as 10. TotalCout multiplies that rounded quantity by the unit cost and
             ' rounds to 2 places.
-            myCommand.CommandText = "UPDATE CoutsActivite SET Quantite = " & Math.Round((surfTotale * Convert.ToDouble(listMultSurf(j), VarGlob.frLocaleGlob)), 4).ToString(formatBD) & ", TotalCout = " & Convert.ToString(Math.Round(surfTotale * listCoutSurf(j), 2), formatBD) & " WHERE NoLigne = " & listIdSurf(j).ToString() & " AND NoActivite = " & noActivite.ToString()
+            myCommand.CommandText = "UPDATE CoutsActivite SET Quantite = " & Math.Round((surfTotale * Convert.ToDouble(listMultSurf(j), VarGlob.frLocaleGlob)), 4).ToString(formatBD) & ", TotalCout = " & Convert.ToString(Math.Round(Math.Round((surfTotale * Convert.ToDouble(listMultSurf(j), VarGlob.frLocaleGlob)), 4) * listCoutSurf(j), 2), formatBD) & " WHERE NoLigne = " & listIdSurf(j).ToString() & " AND NoActivite = " & noActivite.ToString()
             executeTransaction(myCommand)
         Next
 
