@@ -261,11 +261,12 @@ Partial Public Class Projet
 
             commande.Dispose()
             commande = connexion.CreateCommand
-            ' When no row is found, surfacePlanchersParents keeps the value of the previous node.
+            ' When no row is found, surfacePlanchersParents stays at 0.
             commande.CommandText = "SELECT SurfacePlancher FROM ResultatsEtAjustements WHERE NoPiece = " & Convert.ToString(listeIntermediaire(i))
             reader.Dispose()
             reader = commande.ExecuteReader
 
+            surfacePlanchersParents = 0
             If reader.Read() Then
                 surfacePlanchersParents = reader.Item("SurfacePlancher")
             End If
@@ -356,7 +357,7 @@ Partial Public Class Projet
                 commande.Dispose()
                 commande = connexion.CreateCommand
 
-                commande.CommandText = "UPDATE PiecesEtNiveaux SET CoutEnfantsMat = " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).coutEnfantsMat.ToString(formatBD) & ", CoutEnfantsMD =" & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).coutEnfantsMD.ToString(formatBD) & ", CoutEnfantsDiv = " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).coutEnfantsDiv.ToString(formatBD) & " WHERE NoPiece = " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).noParent.ToString
+                commande.CommandText = "UPDATE PiecesEtNiveaux SET CoutEnfantsMat = CoutEnfantsMat + " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).coutEnfantsMat.ToString(formatBD) & ", CoutEnfantsMD = CoutEnfantsMD + " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).coutEnfantsMD.ToString(formatBD) & ", CoutEnfantsDiv = CoutEnfantsDiv + " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).coutEnfantsDiv.ToString(formatBD) & " WHERE NoPiece = " & CType(noParents_coutEnfants.Item(no), NoParent_coutEnfants).noParent.ToString
 
                 executeTransaction(commande)
 
@@ -619,7 +620,7 @@ Partial Public Class Projet
                 ' back.
                 streamBig.Position = 0
 
-                Dim imageByteBig(CInt(streamBig.Length)) As Byte
+                Dim imageByteBig(CInt(streamBig.Length) - 1) As Byte
                 streamBig.Read(imageByteBig, 0, CInt(streamBig.Length))
 
                 commande.Dispose()
@@ -684,13 +685,13 @@ Partial Public Class Projet
             ' Both sizes are stored as JPEG, so every save encodes the images again.
             CType(listeImages.Rows(i).GetCellValue("ImageSmall"), Bitmap).Save(streamSmall, System.Drawing.Imaging.ImageFormat.Jpeg)
             streamSmall.Position = 0
-            Dim imageByteSmall(CInt(streamSmall.Length)) As Byte
+            Dim imageByteSmall(CInt(streamSmall.Length) - 1) As Byte
             streamSmall.Read(imageByteSmall, 0, CInt(streamSmall.Length))
 
             streamBig = New MemoryStream()
             CType(listeImages.Rows(i).GetCellValue("ImageBig"), Bitmap).Save(streamBig, System.Drawing.Imaging.ImageFormat.Jpeg)
             streamBig.Position = 0
-            Dim imageByteBig(CInt(streamBig.Length)) As Byte
+            Dim imageByteBig(CInt(streamBig.Length) - 1) As Byte
             streamBig.Read(imageByteBig, 0, CInt(streamBig.Length))
 
             commande.Dispose()
@@ -752,7 +753,7 @@ Partial Public Class Projet
             ' Only NoteSmall is encoded again; NoteBig is stored exactly as it is held in the row.
             CType(listeNotes.Rows(i).GetCellValue("NoteSmall"), Bitmap).Save(streamSmall, System.Drawing.Imaging.ImageFormat.Jpeg)
             streamSmall.Position = 0
-            Dim imageByteSmall(CInt(streamSmall.Length)) As Byte
+            Dim imageByteSmall(CInt(streamSmall.Length) - 1) As Byte
             streamSmall.Read(imageByteSmall, 0, CInt(streamSmall.Length))
 
             commande.Dispose()
