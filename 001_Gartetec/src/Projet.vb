@@ -82,18 +82,18 @@ Partial Public Class Projet
 
         If parentStr = "NULL" Then
             CMD.CommandText = "SELECT NoPiece, Nom, NoParent FROM PiecesEtNiveaux WHERE " & _
-                " deleted is null and Nom = '" & nom.Replace("'", "''") & "' and NoParent is NULL"
+                " deleted is null and Nom = '" & nom.Replace("'", "''") & "' and NoParent is NULL ORDER BY NoPiece DESC"
         Else
             CMD.CommandText = "SELECT NoPiece, Nom, NoParent FROM PiecesEtNiveaux WHERE deleted is null and " & _
-                " Nom = '" & nom.Replace("'", "''") & "' and NoParent = " & parentStr
+                " Nom = '" & nom.Replace("'", "''") & "' and NoParent = " & parentStr & " ORDER BY NoPiece DESC"
         End If
 
         Dim Resultats As Mono.Data.SqliteClient.SqliteDataReader
         Resultats = CMD.ExecuteReader
 
         If Resultats.Read = True Then
-            ' The new key is found again by name and parent, not by row id. This relies on no
-            ' other undeleted sibling having the same name.
+            ' The new key is found again by name and parent, not by row id. The highest NoPiece
+            ' is taken, so a same-named older sibling is not returned.
             key = Resultats("NoPiece")
         Else
             ' When nothing is found, key keeps the value it was given, and the row below is still
@@ -370,6 +370,8 @@ Partial Public Class Projet
             If pathFichier = VarGlob.currentDirectory & "\db\fcalcul.bdf" Then
                 'Charger les variables
                 Dim variables As New ArrayList
+                Resultats.Close()
+                Resultats.Dispose()
                 CMD.CommandText = "SELECT * FROM Variables WHERE NoPiece = " & CInt(arbreTmp(index).NoPiece).ToString(formatBD)
                 ' This reader stays open until the start of the next pass or the final close
                 ' below.
