@@ -503,9 +503,8 @@ Partial Public Class ProprietesBase
 
     Private Sub OKFeuilleCalculBarre_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OKFeuilleCalculBarre.Click
 
-        facade.setListeActivites(DirectCast(fenetrePrin.Pieces.ActiveNode.Tag, Node).Activites, Me.TableauActivites)
-
         If fenetrePrin.Pieces.ActiveNode IsNot Nothing Then
+            facade.setListeActivites(DirectCast(fenetrePrin.Pieces.ActiveNode.Tag, Node).Activites, Me.TableauActivites)
             Dim dialogueNom As New NomFCalcul
             dialogueNom.NomText.Text = fenetrePrin.Pieces.ActiveNode.Text
 
