@@ -214,7 +214,7 @@ Partial Class ProprietesBase
 				ComboAutreLieu.Text = ""
 			End If
 			BoutonNormalExpert.Text = ">> Normal"
-			If Me.GetType Is GetType(MainFCalcul) Then : ' pas en mode BatiCost, l'utilisateur a ainsi la possibilité de cocher ou non l'insertion des unités.
+			If Me.GetType Is GetType(ProprietesFCalcul) Then : ' pas en mode BatiCost, l'utilisateur a ainsi la possibilité de cocher ou non l'insertion des unités.
 				CheckInsertUnites.Visible = True
 				UnitesAlloc.Visible = True
 			End If
@@ -373,9 +373,9 @@ Partial Class ProprietesBase
 
 	Private Sub TableauVariables_BeforeExitEditMode(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.BeforeExitEditModeEventArgs) Handles TableauVariables.BeforeExitEditMode
 		If Not (e.ForceExit Or e.CancellingEditOperation) Then
-			' A value with leading or trailing spaces is rejected. As a name, it would not match
+			' A name with leading or trailing spaces is rejected. It would not match
 			' the trimmed descriptions used when formulas are resolved.
-			If TableauVariables.ActiveCell IsNot Nothing AndAlso (TableauVariables.ActiveCell.Text.StartsWith(" ") Or TableauVariables.ActiveCell.Text.EndsWith(" ")) Then
+			If TableauVariables.ActiveCell IsNot Nothing AndAlso TableauVariables.ActiveCell.Column.Key = "Description" AndAlso (TableauVariables.ActiveCell.Text.StartsWith(" ") Or TableauVariables.ActiveCell.Text.EndsWith(" ")) Then
 				MessageBox.Show("Le nom de la variable ne peut pas commencer ou se terminer par une espace")
 				e.Cancel = True
 			End If
