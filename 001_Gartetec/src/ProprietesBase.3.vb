@@ -412,7 +412,7 @@ Partial Public Class ProprietesBase
             ComboAutreLieu.Enabled = True
             ' An empty AutreLieu gets the default label "Autre lieu" in both the row and the
             ' combo, so a checked Autre never stores an empty place.
-            If Me.TableauActivites.ActiveRow.Cells("AutreLieu").Value = "" Then
+            If Not Me.TableauActivites.ActiveRow Is Nothing AndAlso Me.TableauActivites.ActiveRow.Cells("AutreLieu").Value = "" Then
                 Me.TableauActivites.ActiveRow.Cells("AutreLieu").Value = "Autre lieu"
                 Me.ComboAutreLieu.Text = "Autre lieu"
             End If
