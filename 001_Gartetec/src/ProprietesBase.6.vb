@@ -45,6 +45,9 @@ Partial Public Class ProprietesBase
             'OK,on recalcule le total
             Dim ttlDivers As Double = 0.0
 
+            TableauActivites.ActiveRow.Cells("qteMat").Value = 0 : TableauActivites.ActiveRow.Cells("unitesMat").Value = "" : TableauActivites.ActiveRow.Cells("coutUniMat").Value = 0 : TableauActivites.ActiveRow.Cells("Matériel").Value = 0
+            TableauActivites.ActiveRow.Cells("qteMD").Value = 0 : TableauActivites.ActiveRow.Cells("unitesMD").Value = "" : TableauActivites.ActiveRow.Cells("coutUniMD").Value = 0 : TableauActivites.ActiveRow.Cells("Main d'oeuvre").Value = 0
+
             ' Material and labour cells take the values of the last line of that type. Every other
             ' typed line adds to Divers, and lines with no type are ignored.
             For i As Integer = 0 To DataCouts.Rows.Count - 1
