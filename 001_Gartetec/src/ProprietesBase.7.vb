@@ -444,6 +444,8 @@ Partial Public Class ProprietesBase
                     If rowCouts.GetCellValue("QuantiteAuto") Then
                         If rowCouts.GetCellValue("Unités") = "Heures" Then
                             totalSurf = row.GetCellValue("TempsNbHeures")
+                        Else
+                            totalSurf = 0
                         End If
                         If totalSurf = 0 Then
                             totalSurf = convertitSurf(totalSurfPlancher, UNITESSURFACETXT, rowCouts.GetCellValue("Unités"))
@@ -510,6 +512,7 @@ Partial Public Class ProprietesBase
         facade.setListeActivites(DirectCast(fenetrePrin.Pieces.ActiveNode.Tag, Node).Activites, TableauActivites)
         Dim importerForm As New ImporterActivites With {.fenetrePrin = fenetrePrin, .facade = facade, .fenetreProprietes = Me}
         importerForm.ShowDialog()
+        importerForm.Dispose()
     End Sub
 
 End Class
