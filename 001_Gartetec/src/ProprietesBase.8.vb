@@ -319,8 +319,9 @@ Partial Public Class ProprietesBase
                         targetGrid = CType(targetControl.GetContext(GetType(UltraGrid)), UltraGrid)
                         If rowSource.Index <> targetRow.Index Then
                             ' Rows are moved live while the pointer passes over them; the new
-                            ' order reaches the room's activity list only in
-                            ' TableauActivites_DragDrop.
+                            ' order reaches the room's activity list in
+                            ' TableauActivites_DragDrop, or in TableauActivites_QueryContinueDrag
+                            ' when the drag is cancelled.
                             TableauActivites.Rows.Move(rowSource, targetRow.Index, False)
                             ' Keeps the first visible row consistent after the two rows swap
                             ' places.
@@ -349,9 +350,13 @@ Partial Public Class ProprietesBase
 
         ' arrêter le drag quand touche escape est pressée
         If e.EscapePressed Then
-            ' A cancelled drag raises no DragDrop, so setListeActivites is not called for the rows
-            ' moved so far.
+            ' A cancelled drag raises no DragDrop, so the rows moved so far are written to the
+            ' room's activities here.
             e.Action = DragAction.Cancel
+            If Not fenetrePrin.Pieces.ActiveNode Is Nothing Then
+                facade.setListeActivites(fenetrePrin.Pieces.ActiveNode.Tag.Activites, TableauActivites)
+                fenetrePrin.Pieces.ActiveNode.Tag.dirty = True
+            End If
         End If
 
     End Sub
