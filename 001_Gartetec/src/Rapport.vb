@@ -78,11 +78,13 @@ Public Class Rapport
     End Function
 
     Private Function GetImageData(ByVal fileName As String) As Byte()
-        Dim stream As New FileStream(fileName, FileMode.Open, FileAccess.Read)
-        Dim reader As BinaryReader = New BinaryReader(stream)
-        ' The stream length is converted to Int32, so a file over 2 GB raises an
-        ' OverflowException.
-        Return reader.ReadBytes(Convert.ToInt32(reader.BaseStream.Length))
+        Using stream As New FileStream(fileName, FileMode.Open, FileAccess.Read)
+            Using reader As BinaryReader = New BinaryReader(stream)
+                ' The stream length is converted to Int32, so a file over 2 GB raises an
+                ' OverflowException.
+                Return reader.ReadBytes(Convert.ToInt32(reader.BaseStream.Length))
+            End Using
+        End Using
     End Function
 
     ''' <summary>
