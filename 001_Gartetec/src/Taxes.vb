@@ -59,10 +59,10 @@ Public Class Taxes
         ' Drops the " %" suffix before stepping.
         PourcentTPSCombo.Text = pourcentTPS
         ' The spin buttons step by 1 and keep the rate between 0 and 99. PreviousItem raises it.
-        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.PreviousItem And Not pourcentTPS = 99 Then
+        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.PreviousItem And pourcentTPS + 1 <= 99 Then
             pourcentTPS += 1
             PourcentTPSCombo.Text = pourcentTPS
-        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem And Not pourcentTPS = 0 Then
+        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem And pourcentTPS - 1 >= 0 Then
             pourcentTPS -= 1
             PourcentTPSCombo.Text = pourcentTPS
         End If
@@ -89,10 +89,10 @@ Public Class Taxes
     Private Sub PourcentTVQCombo_EditorSpinButtonClick(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs) Handles PourcentTVQCombo.EditorSpinButtonClick
 
         PourcentTVQCombo.Text = pourcentTVQ
-        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.PreviousItem And Not pourcentTVQ = 99 Then
+        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.PreviousItem And pourcentTVQ + 1 <= 99 Then
             pourcentTVQ += 1
             PourcentTVQCombo.Text = pourcentTVQ
-        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem And Not pourcentTVQ = 0 Then
+        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem And pourcentTVQ - 1 >= 0 Then
             pourcentTVQ -= 1
             PourcentTVQCombo.Text = pourcentTVQ
         End If
@@ -139,6 +139,8 @@ Public Class Taxes
         If AppliquerFutur.Checked Then
             Dim NombreFormat As New Globalization.NumberFormatInfo
             SQLConnVide = New Mono.Data.SqliteClient.SqliteConnection("URI=file:" & VarGlob.currentDirectory & "\templates\vide.bft,version=3")
+            SQLCommVide = Nothing
+            Try
             SQLConnVide.Open()
             SQLCommVide = SQLConnVide.CreateCommand
             ' A fresh NumberFormatInfo always writes rates with a '.' decimal point, whatever the
@@ -157,6 +159,10 @@ Public Class Taxes
             SQLCommVide.Parameters.Add(paramTPS)
             SQLCommVide.Prepare()
             SQLCommVide.ExecuteNonQuery()
+            Finally
+                If SQLCommVide IsNot Nothing Then SQLCommVide.Dispose()
+                SQLConnVide.Dispose()
+            End Try
         End If
     End Sub
 
