@@ -27,6 +27,7 @@ Public Class Tesselation
     Public trianglesPt As ArrayList
 
     Private startList As UInteger
+    Private combinePtrs As New ArrayList
 
     Dim typePrimitive As PrimitiveType
 
@@ -82,6 +83,12 @@ Public Class Tesselation
         CsGL.OpenGL.OpenGL.glEndList()
 
         GLU.gluDeleteTess(tesselateur)
+        CsGL.OpenGL.OpenGL.glDeleteLists(Me.startList, 1)
+
+        For Each p As IntPtr In Me.combinePtrs
+            Marshal.FreeHGlobal(p)
+        Next
+        Me.combinePtrs.Clear()
 
         ' Handles are freed only after gluTessEndPolygon, because the callbacks read the pinned
         ' arrays up to that point.
@@ -207,6 +214,7 @@ Public Class Tesselation
         ' 48 bytes holds the six doubles copied below.
         vertexPtr = Marshal.AllocHGlobal(48)
         Marshal.Copy(newVertex, 0, vertexPtr, 6)
+        Me.combinePtrs.Add(vertexPtr)
 
         dataOut(0) = vertexPtr
 

@@ -46,6 +46,9 @@ Namespace CsGL.OpenGL
         Public Shared Sub glEndList()
         End Sub
 
+        Public Shared Sub glDeleteLists(list As UInteger, range As Integer)
+        End Sub
+
         Public Shared Sub glShadeModel(mode As UInteger)
         End Sub
     End Class
