@@ -63,11 +63,13 @@ Public Class UltraGrid_DropHightLight_DrawFilter_Class
                                     Else
                                         g.DrawLine(pen, 5, rowUI.GetUIElement.ClipRect.Top - 1, 125, rowUI.GetUIElement.ClipRect.Top - 1)
                                     End If
+                                    pen.Dispose()
 
                                 Else
 
                                     Dim pen As New System.Drawing.Pen(Color.Black, 2.0F)
                                     g.DrawLine(pen, 5, rowUI.GetUIElement.ClipRect.Bottom, 125, rowUI.GetUIElement.ClipRect.Bottom)
+                                    pen.Dispose()
 
                                 End If
                             End If
@@ -82,13 +84,15 @@ Public Class UltraGrid_DropHightLight_DrawFilter_Class
                                     If rowUI.Index = 0 Then
                                         g.DrawLine(pen, 5, rowUI.GetUIElement.ClipRect.Top, 125, rowUI.GetUIElement.ClipRect.Top)
                                     Else
-                                        g.DrawLine(pen, 5, rowUI.GetUIElement.ClipRect.Top, 125, rowUI.GetUIElement.ClipRect.Top)
+                                        g.DrawLine(pen, 5, rowUI.GetUIElement.ClipRect.Top - 1, 125, rowUI.GetUIElement.ClipRect.Top - 1)
                                     End If
+                                    pen.Dispose()
 
                                 Else
 
                                     Dim pen As New System.Drawing.Pen(Color.Black, 2.0F)
                                     g.DrawLine(pen, 5, rowUI.GetUIElement.ClipRect.Bottom, 125, rowUI.GetUIElement.ClipRect.Bottom)
+                                    pen.Dispose()
 
                                 End If
                             End If
