@@ -71,7 +71,7 @@ Public Class ValideEntree
         ' the character check below.
         If TexteAff.StartsWith("-") Then
             signe = "- "
-            TexteAff = TexteAff.Replace("-", "") 'TexteAff commence maintenant par un chiffre
+            TexteAff = TexteAff.Substring(1) 'TexteAff commence maintenant par un chiffre
         End If
 
         If TexteAff = "" Then
@@ -169,8 +169,8 @@ Public Class ValideEntree
         Dim TexteAff As String
 
         TexteAff = controle.Text
-        TexteAff = TexteAff.Replace(UNITESLONG, "")
         TexteAff = TexteAff.Replace(UNITESSURFACE, "")
+        TexteAff = TexteAff.Replace(UNITESLONG, "")
         TexteAff = TexteAff.Replace("'", "")
         TexteAff = TexteAff.Replace("""", "")
         TexteAff = TexteAff.Replace(".", ",")
@@ -199,14 +199,14 @@ Public Class ValideEntree
         Dim TexteAff As String
 
         TexteAff = controle.Text
-        TexteAff = TexteAff.Replace(UNITESLONG, "")
         TexteAff = TexteAff.Replace(UNITESSURFACE, "")
+        TexteAff = TexteAff.Replace(UNITESLONG, "")
         TexteAff = TexteAff.Replace(".", ",")
         TexteAff = TexteAff.Replace(" ", "")
         TexteAff = TexteAff.Replace(ChrW(160), "")
         TexteAff = TexteAff.Replace("$", "")
         If Regex.IsMatch(TexteAff, "[^0-9,-]") Or Regex.Matches(TexteAff, ",").Count > 1 Or Regex.Matches(TexteAff, "-").Count > 1 _
-                            Or (Regex.IsMatch(TexteAff, "-") And Not TexteAff.StartsWith("-")) Or TexteAff = "," Then
+                            Or (Regex.IsMatch(TexteAff, "-") And Not TexteAff.StartsWith("-")) Or TexteAff = "," Or TexteAff = "-" Then
             Return False
         Else
             ' Value receives the N2 text, not a Double. For example, 1234.567 is stored as 1234.57
@@ -358,8 +358,8 @@ Public Class ValideEntree
     ''' </summary>
     Public Shared Function ValideDimensionForme(ByRef texteAffiche As String, ByRef valeur As Double) As Boolean
         Dim texte As String = texteAffiche
-        texte = texte.Replace(UNITESLONG, "")
         texte = texte.Replace(UNITESSURFACE, "")
+        texte = texte.Replace(UNITESLONG, "")
         texte = texte.Replace(".", ",")
         texte = texte.Replace(" ", "")
         texte = texte.Replace(ChrW(160), "")
@@ -580,8 +580,8 @@ Public Class ValideEntree
         'Inclusion des caractères "+" et "-" dans l'ajustement
 
         Dim texte As String = texteAffiche
-        texte = texte.Replace(UNITESLONG, "")
         texte = texte.Replace(UNITESSURFACE, "")
+        texte = texte.Replace(UNITESLONG, "")
         texte = texte.Replace("+", "")
         texte = texte.Replace(".", ",")
         texte = texte.Replace(" ", "")
