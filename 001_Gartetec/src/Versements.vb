@@ -107,8 +107,13 @@ Public Class Versements
 #End Region
 
     Private Sub Accept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Accept.Click
-        ' The project always gets the values; the template is written only when AppliquerFutur is
-        ' ticked.
+        ' The project gets the values when their sum is at most 100; the template is written only
+        ' when AppliquerFutur is ticked.
+        If pourcentSignature + pourcentMiTravaux > 100 Then
+            MessageBox.Show("La somme des pourcentages ne doit pas dépasser 100", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Me.DialogResult = DialogResult.None
+            Exit Sub
+        End If
         facade.setVersements(pourcentSignature, pourcentMiTravaux)
 
         If (AppliquerFutur.Checked) Then
@@ -119,16 +124,23 @@ Public Class Versements
 
 
             SQLConnVide = New SqliteConnection("URI=file:" + VarGlob.currentDirectory + "\templates\vide.bft,version=3")
-            SQLConnVide.Open()
-            SQLCommVide = SQLConnVide.CreateCommand
+            SQLCommVide = Nothing
+            Try
+                SQLConnVide.Open()
+                SQLCommVide = SQLConnVide.CreateCommand
 
-            ' There is no WHERE clause, so every row of AutresProprietes receives the two values.
-            SQLCommVide.CommandText = "UPDATE AutresProprietes" _
-                                        + " SET PourcentVersementSignature = " + pourcentSignature.ToString(NbrFormatInfo) _
-                                        + ", PourcentVersementMiTravaux = " + pourcentMiTravaux.ToString(NbrFormatInfo)
+                ' There is no WHERE clause, so every row of AutresProprietes receives the two values.
+                SQLCommVide.CommandText = "UPDATE AutresProprietes" _
+                                            + " SET PourcentVersementSignature = " + pourcentSignature.ToString(NbrFormatInfo) _
+                                            + ", PourcentVersementMiTravaux = " + pourcentMiTravaux.ToString(NbrFormatInfo)
 
-            SQLCommVide.Prepare()
-            SQLCommVide.ExecuteNonQuery()
+                SQLCommVide.Prepare()
+                SQLCommVide.ExecuteNonQuery()
+            Finally
+                If SQLCommVide IsNot Nothing Then SQLCommVide.Dispose()
+                SQLConnVide.Close()
+                SQLConnVide.Dispose()
+            End Try
 
 
         End If
