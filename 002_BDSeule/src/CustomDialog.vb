@@ -11,6 +11,11 @@ Public Class CustomDialog
 
     End Sub
     Private Sub CustomDialog_VisibleChanged(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.VisibleChanged
+        If aTimer IsNot Nothing Then
+            RemoveHandler aTimer.Elapsed, AddressOf Me.onTimerElapsed
+            aTimer.Dispose()
+            aTimer = Nothing
+        End If
         If Me.Visible And timerNon Then
 
             Me.Cancel.Text = "5"
@@ -31,6 +36,7 @@ Public Class CustomDialog
         End If
     End Sub
     Public Sub onTimerElapsed(ByVal source As Object, ByVal e As System.Timers.ElapsedEventArgs)
+        If source IsNot aTimer Then Return
         Cancel.Tag -= 1
 
         Me.Cancel.Text = CInt(Cancel.Tag).ToString
