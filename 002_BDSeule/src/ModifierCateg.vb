@@ -81,6 +81,10 @@ Public Class ModifierCateg
 
             SQLConn.Close()
         Else 'On ajoute un item de 2e génération
+            If InsererSousText.Tag Is Nothing Then
+                MessageBox.Show("Vous devez choisir une catégorie avant d'ajouter", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
             SQLConn.Open()
             SQLComm = SQLConn.CreateCommand
             SQLComm.CommandText = "INSERT INTO SousCategories(NomSousCategorie, NoCategorie) VALUES('" & _
