@@ -308,10 +308,10 @@ Public Class Contacts
 
             End If
 
-            ' The city line shows when Ville is set or Province is anything other than Québec.
+            ' The city line shows when Ville is set or Province is set to anything other than Québec.
             ' Example: Ottawa and Ontario give "Ottawa (Ontario)". An empty province drops the
             ' parentheses.
-            If Convert.ToString(ligneCourante.Cells("Ville").Value) <> "" Or Convert.ToString(ligneCourante.Cells("Province").Value) <> "Québec" Then
+            If Convert.ToString(ligneCourante.Cells("Ville").Value) <> "" Or (Convert.ToString(ligneCourante.Cells("Province").Value) <> "" And Convert.ToString(ligneCourante.Cells("Province").Value) <> "Québec") Then
                 Dim ville As String = " (" & Convert.ToString(ligneCourante.Cells("Province").Value) & ")"
                 If ville = " ()" Then ville = ""
 
@@ -360,7 +360,7 @@ Public Class Contacts
             'First, search the string in the RichTextBox
             Trouver(infosPlaceHolders(pas))
 
-            If ligneCourante.Cells("TelTravail").Value <> "" Then
+            If Convert.ToString(ligneCourante.Cells("TelTravail").Value) <> "" Then
                 Colonne1.SelectedText = "Tel. travail: " + ligneCourante.Cells("TelTravail").Value
                 If Convert.ToString(ligneCourante.Cells("PosteTravail").Value) <> "" Then
                     ' After the first assignment the selection is empty and sits just after the
@@ -371,7 +371,7 @@ Public Class Contacts
                 pas = pas + 1
                 Trouver(infosPlaceHolders(pas))
             End If
-            If ligneCourante.Cells("TelTravail2").Value <> "" Then
+            If Convert.ToString(ligneCourante.Cells("TelTravail2").Value) <> "" Then
                 Colonne1.SelectedText = "Tel. travail 2: " + ligneCourante.Cells("TelTravail2").Value
                 If Convert.ToString(ligneCourante.Cells("PosteTravail2").Value) <> "" Then
                     Colonne1.SelectedText = Colonne1.SelectedText & " ext. " & Convert.ToString(ligneCourante.Cells("PosteTravail2").Value)
@@ -379,22 +379,22 @@ Public Class Contacts
                 pas = pas + 1
                 Trouver(infosPlaceHolders(pas))
             End If
-            If ligneCourante.Cells("TelMaison").Value <> "" Then
+            If Convert.ToString(ligneCourante.Cells("TelMaison").Value) <> "" Then
                 Colonne1.SelectedText = "Tel. maison: " + ligneCourante.Cells("TelMaison").Value
                 pas = pas + 1
                 Trouver(infosPlaceHolders(pas))
             End If
-            If ligneCourante.Cells("Cell").Value <> "" Then
+            If Convert.ToString(ligneCourante.Cells("Cell").Value) <> "" Then
                 Colonne1.SelectedText = "Cellulaire: " + ligneCourante.Cells("Cell").Value
                 pas = pas + 1
                 Trouver(infosPlaceHolders(pas))
             End If
-            If ligneCourante.Cells("Fax").Value <> "" Then
+            If Convert.ToString(ligneCourante.Cells("Fax").Value) <> "" Then
                 Colonne1.SelectedText = "Fax: " + ligneCourante.Cells("Fax").Value
                 pas = pas + 1
                 Trouver(infosPlaceHolders(pas))
             End If
-            If ligneCourante.Cells("Courriel").Value <> "" Then
+            If Convert.ToString(ligneCourante.Cells("Courriel").Value) <> "" Then
                 Colonne1.SelectedText = "Courriel: " + ligneCourante.Cells("Courriel").Value
                 pas = pas + 1
             End If
@@ -409,7 +409,7 @@ Public Class Contacts
             Colonne1.SelectedText = " " & Convert.ToString(ligneCourante.Cells("Notes").Value)
 
             Trouver("<NotesTitre>")
-            If ligneCourante.Cells("Notes").Value = "" Then
+            If Convert.ToString(ligneCourante.Cells("Notes").Value) = "" Then
                 Colonne1.SelectedText = " "
             Else
                 Colonne1.SelectedText = "Notes"
@@ -776,18 +776,20 @@ Public Class Contacts
 
             Dim villeEtProvince As String
 
-            If ligneCourante.Cells("Province").Value = "" Then
+            If Convert.ToString(ligneCourante.Cells("Province").Value) = "" Then
                 villeEtProvince = CStr(ligneCourante.Cells("Ville").Value)
             Else
                 villeEtProvince = CStr(ligneCourante.Cells("Ville").Value + " (" + ligneCourante.Cells("Province").Value + ")")
             End If
 
-            e.Graphics.DrawString(CStr(ligneCourante.Cells("NomFiche").Value), New Font("Arial Black", 12), System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150)
+            Using fontNom As New Font("Arial Black", 12), fontAdr As New Font("Arial", 11)
+                e.Graphics.DrawString(CStr(ligneCourante.Cells("NomFiche").Value), fontNom, System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150)
 
-            e.Graphics.DrawString(CStr(ligneCourante.Cells("NoRue").Value), New Font("Arial", 11), System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 30)
+                e.Graphics.DrawString(CStr(ligneCourante.Cells("NoRue").Value), fontAdr, System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 30)
 
-            e.Graphics.DrawString(villeEtProvince, New Font("Arial", 11), System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 50)
-            e.Graphics.DrawString(CStr(ligneCourante.Cells("CodePostal").Value), New Font("Arial", 11), System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 70)
+                e.Graphics.DrawString(villeEtProvince, fontAdr, System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 50)
+                e.Graphics.DrawString(CStr(ligneCourante.Cells("CodePostal").Value), fontAdr, System.Drawing.Brushes.Black, e.MarginBounds.Left + 360, e.MarginBounds.Top + 150 + 70)
+            End Using
             ligneCourante = Nothing
         End If
     End Sub
