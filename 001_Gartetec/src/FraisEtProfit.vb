@@ -43,10 +43,10 @@ Public Class FraisEtProfit
         PourcentFraisCombo.Text = pourcentFrais
         ' PreviousItem (up arrow) adds 1 and NextItem subtracts 1. Stepping stops at 99 and 0, the
         ' same range the validation message gives.
-        If e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentFrais = 99 Then
+        If e.ButtonType = SpinButtonItem.PreviousItem And pourcentFrais + 1 <= 99 Then
             pourcentFrais += 1
             PourcentFraisCombo.Text = pourcentFrais
-        ElseIf e.ButtonType = SpinButtonItem.NextItem And Not pourcentFrais = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.NextItem And pourcentFrais - 1 >= 0 Then
             pourcentFrais -= 1
             PourcentFraisCombo.Text = pourcentFrais
         End If
@@ -79,10 +79,10 @@ Public Class FraisEtProfit
 
     Private Sub PourcentProfitCombo_EditorSpinButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs) Handles PourcentProfitCombo.EditorSpinButtonClick
         PourcentProfitCombo.Text = pourcentProfit
-        If e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentProfit = 99 Then
+        If e.ButtonType = SpinButtonItem.PreviousItem And pourcentProfit + 1 <= 99 Then
             pourcentProfit += 1
             PourcentProfitCombo.Text = pourcentProfit
-        ElseIf e.ButtonType = SpinButtonItem.NextItem And Not pourcentProfit = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.NextItem And pourcentProfit - 1 >= 0 Then
             pourcentProfit -= 1
             PourcentProfitCombo.Text = pourcentProfit
         End If
@@ -109,10 +109,10 @@ Public Class FraisEtProfit
 
     Private Sub PourcentAdminCombo_EditorSpinButtonClick(ByVal sender As System.Object, ByVal e As Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs) Handles PourcentAdminCombo.EditorSpinButtonClick
         PourcentAdminCombo.Text = pourcentAdmin
-        If e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentAdmin = 99 Then
+        If e.ButtonType = SpinButtonItem.PreviousItem And pourcentAdmin + 1 <= 99 Then
             pourcentAdmin += 1
             PourcentAdminCombo.Text = pourcentAdmin
-        ElseIf e.ButtonType = SpinButtonItem.NextItem And Not pourcentAdmin = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.NextItem And pourcentAdmin - 1 >= 0 Then
             pourcentAdmin -= 1
             PourcentAdminCombo.Text = pourcentAdmin
         End If

@@ -188,10 +188,10 @@ Partial Public Class MainBase
         ' The text is reset from the field first, which discards any unvalidated text. The spin
         ' keeps values between 0 and 99.
         PourcentFraisCombo.Text = pourcentFrais
-        If e.ButtonType = SpinButtonItem.NextItem And Not pourcentFrais = 99 Then
+        If e.ButtonType = SpinButtonItem.NextItem And pourcentFrais + 1 <= 99 Then
             pourcentFrais = pourcentFrais + 1
             PourcentFraisCombo.Text = pourcentFrais
-        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentFrais = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And pourcentFrais - 1 >= 0 Then
             pourcentFrais = pourcentFrais - 1
             PourcentFraisCombo.Text = pourcentFrais
         End If
@@ -224,11 +224,11 @@ Partial Public Class MainBase
     ''' </summary>
     Friend Sub PourcentProfitCombo_EditorSpinButtonClick(sender As System.Object, e As SpinButtonClickEventArgs) Handles PourcentProfitCombo.EditorSpinButtonClick
         PourcentProfitCombo.Text = pourcentProfit
-        If e.ButtonType = SpinButtonItem.NextItem And Not pourcentProfit = 99 Then
+        If e.ButtonType = SpinButtonItem.NextItem And pourcentProfit + 1 <= 99 Then
             pourcentProfit = pourcentProfit + 1
             PourcentProfitCombo.Text = pourcentProfit
 
-        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentProfit = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And pourcentProfit - 1 >= 0 Then
             pourcentProfit = pourcentProfit - 1
             PourcentProfitCombo.Text = pourcentProfit
         End If
@@ -254,10 +254,10 @@ Partial Public Class MainBase
     ''' </summary>
     Friend Sub PourcentAdminCombo_EditorSpinButtonClick(sender As System.Object, e As SpinButtonClickEventArgs) Handles PourcentAdminCombo.EditorSpinButtonClick
         PourcentAdminCombo.Text = pourcentAdmin
-        If e.ButtonType = SpinButtonItem.NextItem And Not pourcentAdmin = 99 Then
+        If e.ButtonType = SpinButtonItem.NextItem And pourcentAdmin + 1 <= 99 Then
             pourcentAdmin = pourcentAdmin + 1
             PourcentAdminCombo.Text = pourcentAdmin
-        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentAdmin = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And pourcentAdmin - 1 >= 0 Then
             pourcentAdmin = pourcentAdmin - 1
             PourcentAdminCombo.Text = pourcentAdmin
         End If
@@ -284,10 +284,10 @@ Partial Public Class MainBase
     ''' </summary>
     Friend Sub PourcentDeprCombo_EditorSpinButtonClick(sender As System.Object, e As SpinButtonClickEventArgs) Handles PourcentDeprCombo.EditorSpinButtonClick
         PourcentDeprCombo.Text = pourcentDepr
-        If e.ButtonType = SpinButtonItem.NextItem And Not pourcentDepr = 99 Then
+        If e.ButtonType = SpinButtonItem.NextItem And pourcentDepr + 1 <= 99 Then
             pourcentDepr = pourcentDepr + 1
             PourcentDeprCombo.Text = pourcentDepr
-        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And Not pourcentDepr = 0 Then
+        ElseIf e.ButtonType = SpinButtonItem.PreviousItem And pourcentDepr - 1 >= 0 Then
             pourcentDepr = pourcentDepr - 1
             PourcentDeprCombo.Text = pourcentDepr
         End If

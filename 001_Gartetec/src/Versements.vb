@@ -36,10 +36,10 @@ Public Class Versements
         Me.pourcentSignatureCombo.Text = pourcentSignature
 
         ' Steps stay within 0 to 99; at either end the click leaves the value unchanged.
-        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Next And pourcentSignature <> 99 Then
+        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Next And pourcentSignature + 1 <= 99 Then
             pourcentSignature = pourcentSignature + 1
             Me.pourcentSignatureCombo.Text = pourcentSignature
-        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Previous And pourcentSignature <> 0 Then
+        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Previous And pourcentSignature - 1 >= 0 Then
             pourcentSignature = pourcentSignature - 1
             Me.pourcentSignatureCombo.Text = pourcentSignature
 
@@ -76,10 +76,10 @@ Public Class Versements
 
         Me.pourcentMiTravauxCombo.Text = pourcentMiTravaux
 
-        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Next And pourcentMiTravaux <> 99 Then
+        If e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Next And pourcentMiTravaux + 1 <= 99 Then
             pourcentMiTravaux = pourcentMiTravaux + 1
             Me.pourcentMiTravauxCombo.Text = pourcentMiTravaux
-        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Previous And pourcentMiTravaux <> 0 Then
+        ElseIf e.ButtonType = Infragistics.Win.UltraWinEditors.SpinButtonItem.Previous And pourcentMiTravaux - 1 >= 0 Then
             pourcentMiTravaux = pourcentMiTravaux - 1
             Me.pourcentMiTravauxCombo.Text = pourcentMiTravaux
 
