@@ -52,9 +52,10 @@ Partial Public Class AjoutItem2
                 'Si l'utilisateur a laissé la valeur vide, je la mets à zéro
                 If Me.TableauCouts.ActiveCell.Text = "" Then
                     ' CancelUpdate discards the typed text first, so the 0 written next is the
-                    ' only pending value. Exiting here also skips the calculator hide at the end.
+                    ' only pending value.
                     Me.TableauCouts.ActiveCell.CancelUpdate()
                     Me.TableauCouts.ActiveCell.Value = 0
+                    If VarGlob.calcuGlob.Visible Then VarGlob.calcuGlob.Hide()
                     Exit Sub
 
                     'Sinon, la valeur non-vide entrée n'est pas valide
@@ -66,6 +67,7 @@ Partial Public Class AjoutItem2
                         If e.ForceExit Then
                             Me.TableauCouts.ActiveCell.CancelUpdate()
                             Me.TableauCouts.ActiveCell.Value = Me.TableauCouts.ActiveCell.OriginalValue
+                            If VarGlob.calcuGlob.Visible Then VarGlob.calcuGlob.Hide()
                             Exit Sub
                             'Sinon, je reste sur la cellule actuelle
                         Else
@@ -95,6 +97,7 @@ Partial Public Class AjoutItem2
                         If e.ForceExit Then
                             Me.TableauCouts.ActiveCell.CancelUpdate()
                             Me.TableauCouts.ActiveCell.Value = Me.TableauCouts.ActiveCell.OriginalValue
+                            If VarGlob.calcuGlob.Visible Then VarGlob.calcuGlob.Hide()
                             Exit Sub
                             'Sinon, je reste sur la cellule actuelle
                         Else
