@@ -61,6 +61,26 @@ Public Class J09_Dimensions
     End Sub
 
     ''' <summary>
+    ''' A level's inner walls typed in text mode count once, however often the level is activated
+    ''' again.
+    ''' </summary>
+    <Fact>
+    Public Sub J09_les_murs_interieurs_d_un_niveau_comptent_une_fois_a_chaque_activation()
+        Dim fen As MainBase = PieceTextuelle()
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = J08_Arbre.Noeud(fen, "Rez-de-chaussée")
+                        Cliquer(fen.ModeGraphique)
+                    End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Saisir(fen, 0, "Murs int.Pi", "10")
+        Saisir(fen, 0, "LongueurPi", "10")
+        Saisir(fen, 0, "LargeurPi", "12")
+        For Each nom In {"Cuisine", "Rez-de-chaussée", "Cuisine", "Rez-de-chaussée"}
+            Ui.Executer(Sub() fen.Pieces.ActiveNode = J08_Arbre.Noeud(fen, nom))
+        Next
+        Assert.Equal(10.0, fen.mursIntVal)
+    End Sub
+
+    ''' <summary>
     ''' Clicks in an adjustment's box, types the value and leaves it.
     ''' </summary>
     Private Sub Ajuster(ByVal aju As Infragistics.Win.UltraWinEditors.UltraTextEditor, ByVal texte As String)
