@@ -230,6 +230,28 @@ Public Class J23_Couts
     End Sub
 
     ''' <summary>
+    ''' In the kitchen's cabinet job the user deletes the labour line, then makes the material line
+    ''' (10 x 50 $) a "Mat. et m.d." line: its 500 $ must count once, as Divers, not again as Matériel.
+    ''' </summary>
+    <Fact>
+    Public Sub J23_une_ligne_de_cout_devenue_mat_et_md_apres_une_suppression_compte_une_fois()
+        Dim fen As MainBase = PetitProjet()
+        Dim p As ProprietesPiece = fen.fenetreProprietesPiece
+        Ui.Executer(Sub()
+                        p.TableauCouts.Rows(1).Selected = True
+                        p.SupprCout.PerformClick()
+                    End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Ui.Executer(Sub()
+                        Dim rangee As UltraGridRow = p.TableauCouts.Rows(0)
+                        rangee.Cells("Type").Value = "Mat. et m.d."
+                        p.coutRowUpdate(rangee)
+                    End Sub)
+        Dim activite As UltraGridRow = p.TableauActivites.ActiveRow
+        Assert.Equal("0/500/500", String.Join("/", {"Matériel", "Divers", "Total"}.Select(Function(c) CDbl(activite.Cells(c).Value))))
+        Assert.Equal("Coût division: " & Montant(500), Barre(fen, "CoutDivision"))
+    End Sub
+
+    ''' <summary>
     ''' Types a value in a percentage editor and leaves it, as the user does.
     ''' </summary>
     Private Sub Saisir(ByVal editeur As Control, ByVal texte As String, ByVal suivant As Control)
@@ -336,6 +358,50 @@ Public Class J23_Couts
         Assert.Equal("51|0", textes)
         Assert.Equal("51.0/0.0", Sql("db/projet.db", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
         Assert.Equal("50.0/0.0", Sql("templates/vide.bft", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
+    End Sub
+
+    ''' <summary>
+    ''' The user types 60 % at the signature and 50 % midway, then OK: the error shows, the window
+    ''' stays open and neither the project nor the template takes the rates.
+    ''' </summary>
+    <Fact>
+    Public Sub J24_des_versements_de_plus_de_cent_pour_cent_sont_refuses()
+        Dim fen As MainBase = PetitProjet()
+        Dim resultat As DialogResult
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Échéanciers des versements...",
+                          Reponse(Of Versements)(Sub(t)
+                                                     Saisir(t.pourcentSignatureCombo, "60", t.pourcentMiTravauxCombo)
+                                                     Saisir(t.pourcentMiTravauxCombo, "50", t.AppliquerFutur)
+                                                     t.Accept.PerformClick()
+                                                     resultat = t.DialogResult
+                                                     t.DialogResult = DialogResult.Cancel
+                                                 End Sub))
+        Assert.Contains("Erreur: La somme des pourcentages ne doit pas dépasser 100", Ui.Vus)
+        Assert.Equal(DialogResult.None, resultat)
+        Assert.Equal("50.0/0.0", Sql("db/projet.db", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
+        Assert.Equal("50.0/0.0", Sql("templates/vide.bft", "SELECT PourcentVersementSignature || '/' || PourcentVersementMiTravaux FROM AutresProprietes"))
+    End Sub
+
+    ''' <summary>
+    ''' The user clicks the TVQ's down arrow ten times from 9,975 %, then OK: the rate stops at
+    ''' 0,975 % and never goes below zero, in the window and in the project.
+    ''' </summary>
+    <Fact>
+    Public Sub J24_la_fleche_de_la_tvq_ne_passe_pas_sous_zero()
+        Dim fen As MainBase = PetitProjet()
+        Dim texte As String = Nothing
+        Programme.Cliquer(fen, "Taxes", Reponse(Of Taxes)(Sub(t)
+                                                              For i As Integer = 1 To 10
+                                                                  Declencher(t, "PourcentTVQCombo_EditorSpinButtonClick", New Infragistics.Win.UltraWinEditors.SpinButtonClickEventArgs(Nothing, Infragistics.Win.UltraWinEditors.SpinButtonItem.NextItem))
+                                                              Next
+                                                              texte = t.PourcentTVQCombo.Text
+                                                              t.AppliquerFutur.Checked = False
+                                                              t.Accept.PerformClick()
+                                                          End Sub))
+        Assert.Equal("0,975", texte)
+        Assert.Equal(0.975, CDbl(Sql("db/projet.db", "SELECT PourcentTVQ FROM AutresProprietes")), 6)
+        Assert.Equal(5.975, fen.pourcentTaxes, 6)
     End Sub
 
     ''' <summary>
