@@ -216,4 +216,27 @@ Public Class J04_Projets
                                              End Sub)
         Assert.Equal("Chalet", J08_Arbre.Noeud(fen, "Chalet").Text)
     End Sub
+
+    ''' <summary>
+    ''' A saved project whose level row is lost leaves two rooms without a parent: opening it tells the user of each
+    ''' room and puts both under the project instead of hanging.
+    ''' </summary>
+    <Fact>
+    Public Sub J05_ouvrir_un_projet_dont_deux_pieces_ont_perdu_leur_niveau_les_place_sous_le_projet()
+        Dim fen As MainBase = J08_Arbre.Arbre()
+        Dim fichier As String = EnregistrerSous(fen, "orphelines.bfx")
+        Programme.Lire(fichier, "DELETE FROM PiecesEtNiveaux WHERE Nom = 'Rez-de-chaussée'")
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 o.TableauProjets.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Fichier").Value) = fichier).Activate()
+                                                 o.OK.PerformClick()
+                                             End Sub)
+        For Each piece As String In {"Cuisine", "Salon"}
+            Assert.Contains(": Erreur: Impossible de trouver ou placer la pièce " & piece & ". Elle sera ajoutée à la fin du projet. SVP contacter le support technique si vous avez besoin d'aide", Ui.Vus)
+            Assert.Same(fen.Pieces.Nodes(0), J08_Arbre.Noeud(fen, piece).Parent)
+        Next
+        Assert.Equal("orphelines.bfx - Gartetec", fen.Text)
+    End Sub
 End Class
