@@ -108,6 +108,27 @@ Public Class J21_Rapports
         Next
     End Sub
 
+    ''' <summary>
+    ''' A level holding a room and an apartment with its own room, each with labour from the price list: the PC cost
+    ''' report's roll-up gives the level the labour of both.
+    ''' </summary>
+    <Fact>
+    Public Sub J21_le_rapport_CoutPC_additionne_au_niveau_sa_piece_et_son_appartement()
+        Dim cuisine As UltraTreeNode = Nothing
+        Dim fen As MainBase = J11_Activites.AvecPiece(cuisine)
+        Dim pp As ProprietesPiece = fen.fenetreProprietesPiece
+        J11_Activites.CreerItem(fen, "Gypse", "35")
+        J11_Activites.Accepter(fen, "Gypse")
+        J11_Activites.Executer(Sub() J11_Activites.Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Quantité", "2"))
+        J08_Arbre.Ajouter(fen, "Appartement", "Rez-de-chaussée", "Logement 1")
+        J08_Arbre.Ajouter(fen, "Pièce", "Rez-de-chaussée/Logement 1", "Chambre")
+        J11_Activites.Executer(Sub() fen.Pieces.ActiveNode = J08_Arbre.Noeud(fen, "Chambre"))
+        J11_Activites.Accepter(fen, "Gypse")
+        J11_Activites.Executer(Sub() J11_Activites.Saisir(pp.TableauCouts, pp.TableauCouts.Rows(0), "Quantité", "1"))
+        Programme.Cliquer(fen, "CoutPC")
+        Assert.Equal(105.0, CDbl(Programme.Lire("SELECT CoutEnfantsMD FROM PiecesEtNiveaux WHERE Nom = 'Rez-de-chaussée'")))
+    End Sub
+
     <Fact>
     Public Sub J22_combiner_fusionne_par_pdftk_les_rapports_faits_derriere_la_verification()
         Dim fen As MainBase = Programme.Demarrer()
