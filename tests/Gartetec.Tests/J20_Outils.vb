@@ -82,6 +82,25 @@ Public Class J20_Outils
         Assert.Equal(2, activeApres)
     End Sub
 
+    ''' <summary>
+    ''' With the verification pane open, the user deletes a room (Supprimer, answered Oui): the check runs again
+    ''' without an error and the room is gone from the tree and from the check's list.
+    ''' </summary>
+    <Fact>
+    Public Sub J20_supprimer_une_piece_pendant_la_verification_la_refait_sans_erreur()
+        Dim fen As MainBase = J08_Arbre.Arbre()
+        Programme.Cliquer(fen, "Verifier")
+        Dim cuisine As UltraTreeNode = J08_Arbre.Noeud(fen, "Cuisine")
+        Ui.Vus.Clear()
+        Ui.Executer(Sub()
+                        fen.Pieces.ActiveNode = cuisine
+                        fen.Supprimer_Click(fen.Supprimer, EventArgs.Empty)
+                    End Sub, Sub(f) CType(f, CustomDialog).Accept.PerformClick())
+        Assert.StartsWith("Confirmer la suppression ?", Ui.Vus.Single())
+        Assert.Equal("Salon", J08_Arbre.Noeud(fen, "Rez-de-chaussée").Nodes.Cast(Of UltraTreeNode).Single().Text)
+        Assert.DoesNotContain(cuisine, fen.TableauVerification.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) r.Cells("Node").Value))
+    End Sub
+
     <Fact>
     Public Sub J31_filtre_par_categorie_comptes_pieces_en_gras_mode_et_barre_d_etat()
         Dim fen As MainBase = J08_Arbre.Arbre()
