@@ -70,6 +70,38 @@ Public Class J04_Projets
         Assert.Equal(fichier, VarGlob.pathFichierGlob)
     End Sub
 
+    ''' <summary>
+    ''' Two projects saved with the numbers "2024-0315-001" and "P-7": in the opening window a click on the "No. proj."
+    ''' header sorts them by number, P-7 first, however many digits the other holds.
+    ''' </summary>
+    <Fact>
+    Public Sub J05_ouvrir_trie_les_projets_par_numero_meme_long()
+        Dim fen As MainBase = Programme.Demarrer()
+        For Each numero As String In {"2024-0315-001", "P-7"}
+            Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+            Programme.Cliquer(fen, "InfoProjet", Sub(f)
+                                                     CType(f, InfosProjet).noProjet.Text = numero
+                                                     CType(f, InfosProjet).BoutonOK.PerformClick()
+                                                 End Sub)
+            EnregistrerSous(fen, numero & ".bfx")
+        Next
+        Ui.Vus.Clear()
+        Dim ordre As String() = Nothing
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 Try
+                                                     Dim colonne As Integer = o.TableauProjets.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = "No. proj.").Index
+                                                     GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o.TableauProjets,
+                                                         {New DataGridViewCellMouseEventArgs(colonne, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+                                                     ordre = o.TableauProjets.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("No. proj.").Value)).ToArray()
+                                                 Finally
+                                                     o.DialogResult = DialogResult.Cancel
+                                                 End Try
+                                             End Sub)
+        Assert.Empty(Ui.Vus.Where(Function(v) v.StartsWith("Exception")))
+        Assert.Equal({"P-7", "2024-0315-001"}, ordre)
+    End Sub
+
     <Fact>
     Public Sub J05_ouvrir_un_projet_recent()
         Dim fen As MainBase = Programme.Demarrer()
