@@ -84,6 +84,20 @@ Public Class J08_Arbre
         Return fen
     End Function
 
+    ''' <summary>
+    ''' "Chambre 2" then "Chambre " (a space left at the end) added to the same level: the tree sorts them without error
+    ''' and keeps both.
+    ''' </summary>
+    <Fact>
+    Public Sub J08_un_nom_de_piece_finissant_par_une_espace_se_trie_avec_ses_voisines()
+        Dim fen As MainBase = Arbre()
+        Ui.Vus.Clear()
+        Ajouter(fen, "Pièce", "Rez-de-chaussée", "Chambre 2")
+        Ajouter(fen, "Pièce", "Rez-de-chaussée", "Chambre ")
+        Assert.Empty(Ui.Vus)
+        Assert.Equal({"Chambre ", "Chambre 2", "Cuisine", "Salon"}, Noeud(fen, "Rez-de-chaussée").Nodes.Cast(Of UltraTreeNode).Select(Function(n) n.Text))
+    End Sub
+
     <Fact>
     Public Sub J08_renommer_refuse_un_nom_vide_ou_deja_pris_au_meme_endroit()
         Dim fen As MainBase = Arbre()
