@@ -54,6 +54,27 @@ Public Class B04_Categories
         End Try
     End Sub
 
+    ''' <summary>
+    ''' With no category chosen, the user switches the structure window to sub-category mode, types a name and clicks
+    ''' Ajouter: an error says to choose a category, and no sub-category is written.
+    ''' </summary>
+    <Fact>
+    Public Sub B04_une_sous_categorie_sans_categorie_choisie_est_refusee()
+        Dim fen As Contacts = Carnet.Ouvrir()
+        Try
+            Dim m As ModifierCateg = Carnet.Structure(fen)
+            Ui.Executer(Sub()
+                            m.OptionCategSCateg.CheckedIndex = 1
+                            m.NomAjoutText.Text = "Plombiers"
+                            m.AjouterBouton.PerformClick()
+                        End Sub)
+            Assert.Equal({"Erreur: Vous devez choisir une catégorie avant d'ajouter"}, Ui.Vus)
+            Assert.Empty(Carnet.Lire("SELECT NomSousCategorie FROM SousCategories"))
+        Finally
+            Carnet.Quitter(fen)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub une_sous_categorie_supprimee_ne_rend_pas_ses_contacts_a_la_suivante()
         Dim fen As Contacts = Carnet.Ouvrir()
