@@ -70,6 +70,38 @@ Public Class J04_Projets
         Assert.Equal(fichier, VarGlob.pathFichierGlob)
     End Sub
 
+    ''' <summary>
+    ''' Two projects saved with the numbers "2024-0315-001" and "P-7": in the opening window a click on the "No. proj."
+    ''' header sorts them by number, P-7 first, however many digits the other holds.
+    ''' </summary>
+    <Fact>
+    Public Sub J05_ouvrir_trie_les_projets_par_numero_meme_long()
+        Dim fen As MainBase = Programme.Demarrer()
+        For Each numero As String In {"2024-0315-001", "P-7"}
+            Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+            Programme.Cliquer(fen, "InfoProjet", Sub(f)
+                                                     CType(f, InfosProjet).noProjet.Text = numero
+                                                     CType(f, InfosProjet).BoutonOK.PerformClick()
+                                                 End Sub)
+            EnregistrerSous(fen, numero & ".bfx")
+        Next
+        Ui.Vus.Clear()
+        Dim ordre As String() = Nothing
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 Try
+                                                     Dim colonne As Integer = o.TableauProjets.Columns.Cast(Of DataGridViewColumn).First(Function(c) c.HeaderText = "No. proj.").Index
+                                                     GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(o.TableauProjets,
+                                                         {New DataGridViewCellMouseEventArgs(colonne, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+                                                     ordre = o.TableauProjets.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).Select(Function(r) CStr(r.Cells("No. proj.").Value)).ToArray()
+                                                 Finally
+                                                     o.DialogResult = DialogResult.Cancel
+                                                 End Try
+                                             End Sub)
+        Assert.Empty(Ui.Vus.Where(Function(v) v.StartsWith("Exception")))
+        Assert.Equal({"P-7", "2024-0315-001"}, ordre)
+    End Sub
+
     <Fact>
     Public Sub J05_ouvrir_un_projet_recent()
         Dim fen As MainBase = Programme.Demarrer()
@@ -215,5 +247,28 @@ Public Class J04_Projets
                                                  o.OK.PerformClick()
                                              End Sub)
         Assert.Equal("Chalet", J08_Arbre.Noeud(fen, "Chalet").Text)
+    End Sub
+
+    ''' <summary>
+    ''' A saved project whose level row is lost leaves two rooms without a parent: opening it tells the user of each
+    ''' room and puts both under the project instead of hanging.
+    ''' </summary>
+    <Fact>
+    Public Sub J05_ouvrir_un_projet_dont_deux_pieces_ont_perdu_leur_niveau_les_place_sous_le_projet()
+        Dim fen As MainBase = J08_Arbre.Arbre()
+        Dim fichier As String = EnregistrerSous(fen, "orphelines.bfx")
+        Programme.Lire(fichier, "DELETE FROM PiecesEtNiveaux WHERE Nom = 'Rez-de-chaussée'")
+        Programme.Cliquer(fen, "Nouveau Projet", Sub(f) CType(f, Nouveau).OK.PerformClick())
+        Ui.Vus.Clear()
+        Programme.Cliquer(fen, "Ouvrir ...", Sub(f)
+                                                 Dim o As OuvertureProjet = CType(f, OuvertureProjet)
+                                                 o.TableauProjets.Rows.Cast(Of Infragistics.Win.UltraWinGrid.UltraGridRow).First(Function(r) CStr(r.Cells("Fichier").Value) = fichier).Activate()
+                                                 o.OK.PerformClick()
+                                             End Sub)
+        For Each piece As String In {"Cuisine", "Salon"}
+            Assert.Contains(": Erreur: Impossible de trouver ou placer la pièce " & piece & ". Elle sera ajoutée à la fin du projet. SVP contacter le support technique si vous avez besoin d'aide", Ui.Vus)
+            Assert.Same(fen.Pieces.Nodes(0), J08_Arbre.Noeud(fen, piece).Parent)
+        Next
+        Assert.Equal("orphelines.bfx - Gartetec", fen.Text)
     End Sub
 End Class
