@@ -451,8 +451,8 @@ Partial Public Class AjoutItem2
                 DateModifText.Text = System.DateTime.Now.ToString("dd/MM/yyyy")
             Else
                 MessageBox.Show("Ce code est déjà utilisé par un autre item", "Erreur", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ' The stored code is left unchanged; only the text box is cleared.
-                CodeText.Text = ""
+                ' The stored code is left unchanged, and the box shows it again.
+                CodeText.Text = ItemsList.Selected.Rows(0).Cells("Code").Value
             End If
         End If
     End Sub

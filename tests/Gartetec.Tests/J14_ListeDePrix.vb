@@ -311,7 +311,13 @@ Public Class J14_ListeDePrix
         Assert.Equal("", ai.CodeText.Text)
         donnerCode("P1")
         Assert.Equal({"Gypse 1/2|G12", "Plâtre|P1"}, Lire(Items(), "SELECT NomItem, Code FROM Items ORDER BY NoItem"))
-    End Sub
+        ' Refused again, the box shows the item's own code, which leaving the box once more keeps.
+        donnerCode("G12")
+        Assert.Equal("P1", ai.CodeText.Text)
+        J11_Activites.Executer(Sub()
+                                   ai.CodeText.Focus()
+                                   ai.NotesText.Focus()
+                               End Sub
     <Fact>
     Public Sub J13_les_activites_d_une_feuille_d_un_autre_bdf_sont_importees_dans_la_feuille()
         Dim piece As UltraTreeNode = Nothing
