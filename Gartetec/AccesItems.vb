@@ -1267,6 +1267,9 @@ Public Class AccesItems
         Dim itemNo As Integer = -1
         Dim numLine As Integer = 0
 
+        ' A row that fails leaves items.bdi as it was: the files are closed, the working copy is
+        ' deleted and the progress window hidden before the error goes to the caller.
+        Try
         While (csvReader.ReadNextRecord())
             Dim categorie As String = csvReader.Item("Categorie")
             Dim SoudCategorie As String = csvReader.Item("SousCategorie")
@@ -1476,6 +1479,8 @@ sauteItem:
             numLine += 1
         End While
 
+        System.IO.File.Copy(VarGlob.currentDirectory + "\db\items.bdi.bak", VarGlob.currentDirectory + "\db\items.bdi", True)
+        Finally
         conn.Close()
         conn.Dispose()
 
@@ -1484,10 +1489,10 @@ sauteItem:
         textStream.Dispose()
         fileStream.Dispose()
 
-        System.IO.File.Copy(VarGlob.currentDirectory + "\db\items.bdi.bak", VarGlob.currentDirectory + "\db\items.bdi", True)
         System.IO.File.Delete(VarGlob.currentDirectory + "\db\items.bdi.bak")
 
         VarGlob.pb.Hide()
+        End Try
 
     End Sub
 

@@ -317,7 +317,9 @@ Public Class J14_ListeDePrix
         J11_Activites.Executer(Sub()
                                    ai.CodeText.Focus()
                                    ai.NotesText.Focus()
-                               End Sub
+                               End Sub)
+        Assert.Equal({"Gypse 1/2|G12", "Plâtre|P1"}, Lire(Items(), "SELECT NomItem, Code FROM Items ORDER BY NoItem"))
+    End Sub
     <Fact>
     Public Sub J13_les_activites_d_une_feuille_d_un_autre_bdf_sont_importees_dans_la_feuille()
         Dim piece As UltraTreeNode = Nothing
@@ -364,6 +366,11 @@ Public Class J14_ListeDePrix
         Programme.Cliquer(fen, "Importer une base de données d'items", Sub(f) f.DialogResult = DialogResult.Yes, J11_Activites.Fichier(csv))
         Assert.Contains(Ui.Vus, Function(v) v.StartsWith("Erreur: Erreur lors de l'ouverture du fichier.") AndAlso v.EndsWith("Valeur numérique invalide : douze"))
         Assert.Equal({"Gypse 1/2"}, Lire(Items(), "SELECT NomItem FROM Items"))
+        ' The progress window is gone, and so is the half-filled working copy.
+        Dim progres As Boolean = True
+        Ui.Executer(Sub() progres = VarGlob.pb.Visible)
+        Assert.False(progres)
+        Assert.False(File.Exists(Items() & ".bak"))
     End Sub
 
     ''' <summary>
