@@ -231,7 +231,7 @@ Public Class AccesItems
         Dim dbcmd As SqliteCommand = conn.CreateCommand()
 
         ' Cherche un numéro de sous-catégorie disponible
-        dbcmd.CommandText = "Select max(NoSousCategorie)+1 from items where NoCategorie = @destNumCateg"
+        dbcmd.CommandText = "Select max(NoSousCategorie)+1 from SousCategories where NoCategorie = @destNumCateg"
         dbcmd.Parameters.Add("@destNumCateg", destNumCateg)
         Dim destNumScateg As String = dbcmd.ExecuteScalar
         If destNumScateg Is Nothing Then
