@@ -110,20 +110,17 @@ Partial Public Class Projet
 
         'Effacer la table
         query.CommandText = "DELETE FROM " & tableName
-        ' The whole table is rewritten from the grid. Any category not present in couts loses its
-        ' stored cost and percentage.
-        executeTransaction(query)
+        ' The whole table is rewritten from the grid, in one transaction after the loop, so a row
+        ' that cannot be read leaves the table as it was. Any category not present in couts loses
+        ' its stored cost and percentage.
         For i As Integer = 0 To couts.Rows.Count - 1
-            query.Dispose()
-            query = connect.CreateCommand
             'Ajouter la catégorie (une facture)
-            query.CommandText = "INSERT INTO " & tableName & " (NomCateg, CoutReel, Pourcentage) " & _
+            query.CommandText &= "; INSERT INTO " & tableName & " (NomCateg, CoutReel, Pourcentage) " & _
                 " VALUES('" & Convert.ToString(couts.Rows(i).GetCellValue("VraiNomCateg")).Replace("'", "''") & "', " & _
                 CDbl(couts.Rows(i).GetCellValue("CoutReel")).ToString(formatBD) & _
                 ", '" & Convert.ToString(couts.Rows(i).GetCellValue("Pourcentage")).Replace("'", "''") & "')"
-
-            executeTransaction(query)
         Next
+        executeTransaction(query)
 
         connect.Close()
         query.Dispose()
@@ -365,22 +362,20 @@ Partial Public Class Projet
             ' scratch.
             query.CommandText = "DELETE FROM BarrePortes WHERE Numero = " & numero.ToString(formatBD) & "; DELETE FROM BarrePortesActivites WHERE Numero = " & numero.ToString(formatBD) & "; INSERT INTO BarrePortes(Numero, DescriptionBarre, Largeur, Hauteur, MateriauCadrage, TypePorteOuFen) VALUES(" & numero.ToString(formatBD) & ", '" & descriptionBarre.Replace("'", "''") & "', " & largeur.ToString(formatBD) & ", " & hauteur.ToString(formatBD) & ", '" & materiauCadrage.Replace("'", "''") & "', " & typePorteOuFen.ToString(formatBD) & ")"
 
-            executeTransaction(query)
-            query.Dispose()
             numeroReel = numero
         End If
 
-        ' One command is reused for every activity insert, with only its CommandText replaced each
-        ' time.
-        query = connect.CreateCommand
+        ' The activity inserts are added to the command, after the deletes of an existing bar, and
+        ' all run in one transaction below: a row that cannot be read leaves the bar as it was.
+        If numero = -1 Then query = connect.CreateCommand
 
         For Each activite As UltraWinDataSource.UltraDataRow In activitesItem.Rows
             ' Only rows checked in AjouterOuiNon are saved. Unchecked rows are lost, since the old
-            ' activities were already deleted for an existing bar.
+            ' activities are deleted for an existing bar.
             If CBool(activite.GetCellValue("AjouterOuiNon")) Then
                 ' Item activities are stored with PorteEnTantQueTelle = -1, and accessories with
                 ' 0. This is the only value that tells the two lists apart.
-                query.CommandText = _
+                query.CommandText &= "; " & _
                     "INSERT INTO BarrePortesActivites(Numero, PorteEnTantQueTelle, TypeActivite, NomItem, QteMat, UnitesMat, CoutUniMat, QteMD, UnitesMD, CoutUniMD) " & _
                     "VALUES(" & numeroReel.ToString(formatBD) & ", -1, '" & CStr(activite.GetCellValue("TypeActivite")).Replace("'", "''") & "', '" & _
                     CStr(activite.GetCellValue("NomItem")).Replace("'", "''") & "', " & _
@@ -390,13 +385,12 @@ Partial Public Class Projet
                     CDbl(activite.GetCellValue("QteMD")).ToString(formatBD) & ", '" & _
                     Convert.ToString(activite.GetCellValue("UnitesMD")).Replace("'", "''") & "', " & _
                     CDbl(activite.GetCellValue("CoutUniMD")).ToString(formatBD) & ")"
-                executeTransaction(query)
             End If
         Next
 
         For Each activite As UltraWinDataSource.UltraDataRow In activitesAccessoires.Rows
             If CBool(activite.GetCellValue("AjouterOuiNon")) Then
-                query.CommandText = "INSERT INTO BarrePortesActivites(Numero, PorteEnTantQueTelle, TypeActivite, NomItem, QteMat, UnitesMat, CoutUniMat, QteMD, UnitesMD, CoutUniMD) " & _
+                query.CommandText &= "; INSERT INTO BarrePortesActivites(Numero, PorteEnTantQueTelle, TypeActivite, NomItem, QteMat, UnitesMat, CoutUniMat, QteMD, UnitesMD, CoutUniMD) " & _
                     "VALUES(" & numeroReel.ToString(formatBD) & ", 0, '" & CStr(activite.GetCellValue("TypeActivite")).Replace("'", "''") & "', '" & _
                     CStr(activite.GetCellValue("NomItem")).Replace("'", "''") & "', " & _
                     CDbl(activite.GetCellValue("QteMat")).ToString(formatBD) & ", '" & _
@@ -405,9 +399,9 @@ Partial Public Class Projet
                     CDbl(activite.GetCellValue("QteMD")).ToString(formatBD) & ", '" & _
                     Convert.ToString(activite.GetCellValue("UnitesMD")).Replace("'", "''") & "', " & _
                     CDbl(activite.GetCellValue("CoutUniMD")).ToString(formatBD) & ")"
-                executeTransaction(query)
             End If
         Next
+        executeTransaction(query)
 
         connect.Close()
         query.Dispose()
