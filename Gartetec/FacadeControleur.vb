@@ -866,23 +866,23 @@ Public Class FacadeControleur
 
     ''' <summary>
     ''' Rewrites InfosGenerales from the given fields, plus names and phones taken from the first
-    ''' Client, Exp and Ass contacts. Each of these classifications needs a row with text values,
-    ''' because the values read from it are passed to Replace in the UPDATE.
+    ''' Client, Exp and Ass contacts. A classification with no row leaves its names and phones
+    ''' empty.
     ''' </summary>
     Public Sub modifierInfosProj(ByVal noProjet As String, ByVal noProjetExt As String, ByVal description As String, ByVal typeProjet As String, ByVal typeBatiment As String, ByVal NoRueProjet As String, ByVal VilleProjet As String, ByVal ProvinceProjet As String, ByVal PaysProjet As String, ByVal CodePostalProjet As String, ByVal preparePar As String)
         'Contacts Client
-        Dim NomComplClient As String
-        Dim TelTravailClient As String
-        Dim TelMaisonClient As String
-        Dim TelCellClient As String
+        Dim NomComplClient As String = ""
+        Dim TelTravailClient As String = ""
+        Dim TelMaisonClient As String = ""
+        Dim TelCellClient As String = ""
         'Contacts Expert
         Dim NomComplExp As String
-        Dim ExpertFrom As String = Nothing
-        Dim ExpertFromCard As String = Nothing
+        Dim ExpertFrom As String = ""
+        Dim ExpertFromCard As String = ""
         'Contacts Assureur
         Dim NomComplAss As String
-        Dim AssFrom As String = Nothing
-        Dim AssFromCard As String = Nothing
+        Dim AssFrom As String = ""
+        Dim AssFromCard As String = ""
 
         'adresse
         Dim Adresse As String
