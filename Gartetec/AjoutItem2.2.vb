@@ -483,7 +483,7 @@ Partial Public Class AjoutItem2
     Private Sub Accept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Accept.Click
         ' Needs an open room; the item values are read from the selected rows of all three lists
         ' and the current name and type boxes.
-        If (ItemsList.ActiveRow IsNot Nothing) And (fenetrePrin.Pieces.ActiveNode IsNot Nothing) Then
+        If (ItemsList.Selected.Rows.Count > 0) And (fenetrePrin.Pieces.ActiveNode IsNot Nothing) Then
             fenetreProprietesPiece.ajouterActivite(ItemsList.Selected.Rows(0).Cells("Numero").Value, nomItemText.Text, _
                                                    TypeActivitesCombo.Text, False, False, False, False, "", CategoriesList.Selected.Rows(0).Cells("Nom").Value, SousCategList.Selected.Rows(0).Cells("Nom").Value, _
                                                    ItemsList.Selected.Rows(0).Cells("FournitQte").Value, ItemsList.Selected.Rows(0).Cells("FournitUnites").Value, fenetreProprietesPiece.fenetrePrin.nextNoActivite)
