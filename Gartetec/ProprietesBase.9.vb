@@ -138,12 +138,12 @@ Partial Public Class ProprietesBase
                 If combo.Name = "PourcentPerimetreText" Then
                     TableauActivites.ActiveRow.Cells("PourcentPerimetre").Value = combo.Tag
                 End If
+                ' The description and quantity depend on the percentages, so both are refreshed
+                ' only after a valid entry.
+                DescriptionText.Text = genereDescription()
+                TableauActivites.ActiveRow.Cells("Description").Value = DescriptionText.Text
+                ajusterQuantite()
             End If
-            ' The description and quantity depend on the percentages, so both are refreshed only
-            ' after a valid entry.
-            DescriptionText.Text = genereDescription()
-            TableauActivites.ActiveRow.Cells("Description").Value = DescriptionText.Text
-            ajusterQuantite()
         End If
         combo.Value = CDbl(combo.Tag * 100D).ToString("N0") & "%"
     End Sub
