@@ -338,6 +338,18 @@ Partial Public Class Projet
             executeTransaction(myCommand)
         Next
 
+        ' Hours lines take heuresParUnite times the measure in unitesPourHeures: the surface, or else
+        ' the perimeter.
+        Dim qteTemps As Double = convertitSurf(surfTotale, UNITESSURFACETXT, unitesPourHeures)
+        If qteTemps = 0 Then qteTemps = convertitLong(periTotal, UNITESLONGTXT, unitesPourHeures)
+        qteTemps = Math.Round(qteTemps * heuresParUnite, 4)
+        For t As Integer = 0 To listIdTemps.Count() - 1
+            myCommand.Dispose()
+            myCommand = sqlConnect.CreateCommand
+            myCommand.CommandText = "UPDATE CoutsActivite SET Quantite = " & qteTemps.ToString(formatBD) & ", TotalCout = " & Convert.ToString(Math.Round(qteTemps * listCoutTemps(t), 2), formatBD) & " WHERE NoLigne = " & listIdTemps(t).ToString() & " AND NoActivite = " & noActivite.ToString()
+            executeTransaction(myCommand)
+        Next
+
         ' These reads come after the quantity updates so the totals reflect the new values. Only
         ' the first Matériel line and the first Main d'oeuvre line are read. If none exists, the
         ' ByRef values are left as passed in.
