@@ -571,12 +571,8 @@ Public Class Piece
             End If
             sqlitedatareaderProjet.Close()
             sqlitedatareaderProjet.Dispose()
-            ' A zero sum leaves the level's stored value as it was, so a level whose children are
-            ' all zero keeps its previous figure.
-            If sum <> 0 Then
-                sqlitecommandprojet.CommandText = "UPDATE PiecesEtNiveaux SET MursIntGraphique = " + sum.ToString(formatBD) + " WHERE NoPiece = " + CType(niveaux(i), Integer).ToString
-                sqlitecommandprojet.ExecuteNonQuery()
-            End If
+            sqlitecommandprojet.CommandText = "UPDATE PiecesEtNiveaux SET MursIntGraphique = " + sum.ToString(formatBD) + " WHERE NoPiece = " + CType(niveaux(i), Integer).ToString
+            sqlitecommandprojet.ExecuteNonQuery()
         Next
 
         SqliteconnectionProjet.Close()
