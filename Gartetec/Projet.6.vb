@@ -450,7 +450,7 @@ Partial Public Class Projet
             Case "Coût unitaire"
                 ' The comma is taken as decimal separator, e.g. "12,50" becomes "12.50". Only
                 ' digits and a single dot pass, since the value goes into the SQL text unquoted;
-                ' anything else returns Nothing.
+                ' anything else, or nothing, returns Nothing.
                 ValeurRecherchee = ValeurRecherchee.Replace(",", ".") 'séparateur de decimal
                 If System.Text.RegularExpressions.Regex.IsMatch(ValeurRecherchee, "[^0-9\.]") = True Then
                     ANCIENrecherche = Nothing
@@ -460,7 +460,7 @@ Partial Public Class Projet
                     ANCIENrecherche = Nothing
                     Exit Function
                 End If
-                If ValeurRecherchee = "." Then
+                If ValeurRecherchee = "." Or ValeurRecherchee = "" Then
                     ANCIENrecherche = Nothing
                     Exit Function
                 End If
@@ -480,7 +480,7 @@ Partial Public Class Projet
                     ANCIENrecherche = Nothing
                     Exit Function
                 End If
-                If ValeurRecherchee = "." Then
+                If ValeurRecherchee = "." Or ValeurRecherchee = "" Then
                     ANCIENrecherche = Nothing
                     Exit Function
                 End If
